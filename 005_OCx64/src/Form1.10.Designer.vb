@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Mover_BR As System.Windows.Forms.Panel
+    Friend WithEvents windowPanel0 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents MenüleisteNichtAusblendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents leftContainer As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LesezeichenAnwendungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents ListView4 As System.Windows.Forms.ListView
+    Friend WithEvents ListView3 As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Timer15 As System.Windows.Forms.Timer
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents Line6 As System.Windows.Forms.PictureBox
+    Friend WithEvents Line3 As System.Windows.Forms.Panel
+    Friend WithEvents Line7 As System.Windows.Forms.Panel
+    Friend WithEvents Line8 As System.Windows.Forms.Panel
+    Friend WithEvents Line9 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PluginD1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginD2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginD3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PluginE1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginE2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginE3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PluginD4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginD5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginE4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PluginE5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip6 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents KopierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VerschiebenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LöschenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UmbenennenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PluginK1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

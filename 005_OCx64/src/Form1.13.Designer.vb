@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DuplizierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SicherLöschenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NeuToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrdnerToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DateiMitEditorToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZIPArchivToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BearbeitenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Timer23 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip7 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ÖffnenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VerknüpfungAufDemDesktopErstellenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip8 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents LesezeichenverwaltenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ÖffnenToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BereinigenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BeschreibungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents editDescrLabel As System.Windows.Forms.Label
+    Friend WithEvents Timer24 As System.Windows.Forms.Timer
+    Friend WithEvents NeuerTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer25 As System.Windows.Forms.Timer
+    Friend WithEvents Timer26 As System.Windows.Forms.Timer
+    Friend WithEvents PrüfenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Line13 As System.Windows.Forms.Panel
+    Friend WithEvents Line12 As System.Windows.Forms.Panel
+    Friend WithEvents Line11 As System.Windows.Forms.Panel
+    Friend WithEvents Line14 As System.Windows.Forms.Panel
+    Friend WithEvents EntpackenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer27 As System.Windows.Forms.Timer
+    Friend WithEvents FreischaltcodekaufenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer28 As System.Windows.Forms.Timer
+    Friend WithEvents ToolStripButton22 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents InZIPArchivPackenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ToolStripButton36 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton37 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents USBLink As System.Windows.Forms.Label
+    Friend WithEvents DateienVonUSBGerätHerunterladenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DateilisteExportierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer29 As System.Windows.Forms.Timer
+    Friend WithEvents BatteriestandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Layout5ToolStripButton As System.Windows.Forms.ToolStripButton
+End Class

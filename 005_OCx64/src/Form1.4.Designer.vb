@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents suchContainer As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel8 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MainMenu As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip5 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents StatusleisteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TastenbelegungToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton15 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip8 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton18 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton19 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton20 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Timer7 As System.Windows.Forms.Timer
+    Friend WithEvents ContextMenuStrip2 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents PfadInZwischenablageKopierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents PfadInZwischenablageKopierenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents nav1C As System.Windows.Forms.Label
+    Friend WithEvents nav2C As System.Windows.Forms.Label
+    Friend WithEvents Timer8 As System.Windows.Forms.Timer
+    Friend WithEvents FavMenu As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip12 As System.Windows.Forms.ToolStrip
+    Friend WithEvents LesezeichenHinzufügenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LesezeichenVerwaltenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Fav0 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Fav1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Fav2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Fav3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Fav4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Fav5 As System.Windows.Forms.ToolStripButton
+End Class
