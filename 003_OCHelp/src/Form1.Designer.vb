@@ -459,7 +459,7 @@ Partial Class Form1
         Me.ListBox2.Location = New System.Drawing.Point(833, 41)
         Me.ListBox2.Name = "ListBox2"
         Me.ListBox2.Size = New System.Drawing.Size(120, 95)
-        Me.ListBox2.Sorted = True
+        Me.ListBox2.Sorted = False
         Me.ListBox2.TabIndex = 8
         Me.ListBox2.Visible = False
         '

@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Help viewer window. It shows topics from OCx64.och, searches topic titles, downloads the FAQ and
 ''' developer notes, and passes the key and file-extension tables on to OCx64Ext.exe. Language comes
 ''' from Form3.lang.Text, where "1" means English.
@@ -599,16 +599,14 @@ Public Class Form1
                 If (nr = "24" Or nr = "24EN" Or nr = "54" Or nr = "54EN") Then
                     doit = InStr(" " & LCase(a1), LCase(TextBox1.Text), CompareMethod.Text)
                     If (doit > 0) Then
-                        ListBox1.Items.Add(a1)
-                        ' ListBox2 holds "title#id" in the same sorted order as ListBox1.
-                        ' ListBox1_DoubleClick reads the id from it by the same index.
-                        ListBox2.Items.Add(a1 & "#" & nr)
+                        ' ListBox2 holds "title#id" at the index where the sorted ListBox1 put
+                        ' the title. ListBox1_DoubleClick reads the id from it by the same index.
+                        ListBox2.Items.Insert(ListBox1.Items.Add(a1), a1 & "#" & nr)
                     End If
                 Else
                     doit = InStr(" " & LCase(a), LCase(TextBox1.Text), CompareMethod.Text)
                     If (doit > 0) Then
-                        ListBox1.Items.Add(a)
-                        ListBox2.Items.Add(a & "#" & nr)
+                        ListBox2.Items.Insert(ListBox1.Items.Add(a), a & "#" & nr)
                     End If
                 End If
 

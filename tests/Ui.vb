@@ -1,0 +1,55 @@
+Imports System.Reflection
+
+''' <summary>
+''' Test helper: pumps the message loop, and closes the modal boxes (MsgBox, dialogs) that a job
+''' opens, keeping what each said, so that a test can run the program's own code on one thread.
+''' </summary>
+Public Module Ui
+    ''' <summary>The text (message, else caption) of each box that was closed.</summary>
+    Public Seen As New List(Of String)
+    Private WithEvents closer As Timer
+
+    ''' <summary>Closes every MsgBox from now on. Clears Seen.</summary>
+    Public Sub CloseBoxes()
+        Seen.Clear()
+        If closer Is Nothing Then
+            closer = New Timer With {.Interval = 100}
+            closer.Start()
+        End If
+    End Sub
+
+    Private Sub closer_Tick(sender As Object, e As EventArgs) Handles closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Seen.Add(If(fi Is Nothing, f.Text, CStr(fi.GetValue(f))))
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Lets timers and events run for the given time.</summary>
+    Public Sub Pump(ms As Integer)
+        Dim till = Now.AddMilliseconds(ms)
+        Do While Now < till
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>A new empty folder under the temp folder.</summary>
+    Public Function TempDir() As String
+        Dim d = Path.Combine(Path.GetTempPath(), "octest_" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ''' <summary>Calls a Private/Friend member of a form of the programs, as its event would.</summary>
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    Public Sub SetReg(section As String, key As String, value As String)
+        SaveSetting("Operation Center x64 Platform", section, key, value)
+    End Sub
+End Module
