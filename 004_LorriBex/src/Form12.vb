@@ -90,13 +90,10 @@ Public Class Form12
                     Dim g As Graphics
                     image = New Bitmap(Form4.tempField.Image.Width, Form4.tempField.Image.Height)
                     g = Graphics.FromImage(image)
-                    Try
-                        g.DrawImage(Form4.tempField.Image, points)
-                    Finally
-                        If (Not (g Is Nothing)) Then
-                            CType(g, System.IDisposable).Dispose()
-                        End If
-                    End Try
+                    g.DrawImage(Form4.tempField.Image, points)
+                    If (Not (g Is Nothing)) Then
+                        CType(g, System.IDisposable).Dispose()
+                    End If
                     Form4.tempField.Image = image
                 End If
 
@@ -111,13 +108,10 @@ Public Class Form12
                     Dim g As Graphics
                     image = New Bitmap(Form4.tempField.Image.Height, Form4.tempField.Image.Width)
                     g = Graphics.FromImage(image)
-                    Try
-                        g.DrawImage(Form4.tempField.Image, points)
-                    Finally
-                        If (Not (g Is Nothing)) Then
-                            CType(g, System.IDisposable).Dispose()
-                        End If
-                    End Try
+                    g.DrawImage(Form4.tempField.Image, points)
+                    If (Not (g Is Nothing)) Then
+                        CType(g, System.IDisposable).Dispose()
+                    End If
                     Form4.tempField.Image = image
                 End If
 
@@ -132,13 +126,10 @@ Public Class Form12
                     Dim g As Graphics
                     image = New Bitmap(Form4.tempField.Image.Height, Form4.tempField.Image.Width)
                     g = Graphics.FromImage(image)
-                    Try
-                        g.DrawImage(Form4.tempField.Image, points)
-                    Finally
-                        If (Not (g Is Nothing)) Then
-                            CType(g, System.IDisposable).Dispose()
-                        End If
-                    End Try
+                    g.DrawImage(Form4.tempField.Image, points)
+                    If (Not (g Is Nothing)) Then
+                        CType(g, System.IDisposable).Dispose()
+                    End If
                     Form4.tempField.Image = image
                 End If
 
@@ -293,12 +284,12 @@ Public Class Form12
                 original = LCase(Form4.Location.Text)
                 ziel = LCase(Form14.TextBox1.Text)
 
-                If Right(original, 1) = "\" Then
-                    original = Left(original, Len(original) - 1)
+                If Strings.Right(original, 1) = "\" Then
+                    original = Strings.Left(original, Len(original) - 1)
                 End If
 
-                If Right(ziel, 1) = "\" Then
-                    ziel = Left(ziel, Len(ziel) - 1)
+                If Strings.Right(ziel, 1) = "\" Then
+                    ziel = Strings.Left(ziel, Len(ziel) - 1)
                 End If
 
 
@@ -359,8 +350,8 @@ Public Class Form12
                 ' character not allowed in file names or at a hyphen: ".../pic.jpg?w=2" gives
                 ' "jpg". A URL without a dot gives an empty extension.
                 For n = Len(Form2.CheckedListBox1.CheckedItems.Item(i).ToString) To 1 Step -1
-                    If Right(Left(Form2.CheckedListBox1.CheckedItems.Item(i).ToString, n), 1) = "." Then
-                        ext = Right(Form2.CheckedListBox1.CheckedItems.Item(i).ToString, Len(Form2.CheckedListBox1.CheckedItems.Item(i).ToString) - n)
+                    If Strings.Right(Strings.Left(Form2.CheckedListBox1.CheckedItems.Item(i).ToString, n), 1) = "." Then
+                        ext = Strings.Right(Form2.CheckedListBox1.CheckedItems.Item(i).ToString, Len(Form2.CheckedListBox1.CheckedItems.Item(i).ToString) - n)
                         Exit For
                     End If
                 Next
@@ -368,8 +359,8 @@ Public Class Form12
                 Dim j As Integer
 
                 For j = 1 To Len(ext)
-                    If Right(Left(ext, j), 1) = "/" Or Right(Left(ext, j), 1) = "\" Or Right(Left(ext, j), 1) = ":" Or Right(Left(ext, j), 1) = "?" Or Right(Left(ext, j), 1) = "*" Or Right(Left(ext, j), 1) = """" Or Right(Left(ext, j), 1) = "<" Or Right(Left(ext, j), 1) = ">" Or Right(Left(ext, j), 1) = "|" Or Right(Left(ext, j), 1) = "-" Then
-                        ext = Left(ext, j - 1)
+                    If Strings.Right(Strings.Left(ext, j), 1) = "/" Or Strings.Right(Strings.Left(ext, j), 1) = "\" Or Strings.Right(Strings.Left(ext, j), 1) = ":" Or Strings.Right(Strings.Left(ext, j), 1) = "?" Or Strings.Right(Strings.Left(ext, j), 1) = "*" Or Strings.Right(Strings.Left(ext, j), 1) = """" Or Strings.Right(Strings.Left(ext, j), 1) = "<" Or Strings.Right(Strings.Left(ext, j), 1) = ">" Or Strings.Right(Strings.Left(ext, j), 1) = "|" Or Strings.Right(Strings.Left(ext, j), 1) = "-" Then
+                        ext = Strings.Left(ext, j - 1)
                         Exit For
                     End If
                 Next

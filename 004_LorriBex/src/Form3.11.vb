@@ -57,7 +57,7 @@ Partial Public Class Form3
             ' Walks back to the last backslash to keep the folder with its trailing backslash, so
             ' "C:\Pics\a.jpg" gives "C:\Pics\".
             For irg = Len(LorriBex.Form4.Dateien.Items(ImageSelected).ToString) To 1 Step -1
-                If Right(Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg), 1) = "\" Then file = Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg) : Exit For
+                If Strings.Right(Strings.Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg), 1) = "\" Then file = Strings.Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg) : Exit For
             Next irg
 20:
             ' Descriptions.oc holds pairs of lines, file name then description, and the name is
@@ -105,7 +105,7 @@ Partial Public Class Form3
             msg = Dir(LorriBex.Form4.Dateien.Items(ImagesStart + MarkID).ToString, FileAttribute.Hidden Or FileAttribute.ReadOnly Or FileAttribute.System)
             file = ""
             For irg = Len(LorriBex.Form4.Dateien.Items(ImageSelected).ToString) To 1 Step -1
-                If Right(Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg), 1) = "\" Then file = Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg) : Exit For
+                If Strings.Right(Strings.Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg), 1) = "\" Then file = Strings.Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg) : Exit For
             Next irg
 20:
             FileOpen(1, file + "Descriptions.oc", OpenMode.Input)

@@ -19,27 +19,17 @@ Partial Public Class Form3
     Dim ImagesPerLine As Object
     Dim ImagesVisibleUntil As Object
     Dim ImagesVisibleUntilCopy As Object
-    Dim ImagesStart As Object
-    Dim ImageSizePlus As Object
     Dim oldX As Object
     Dim oldY As Object
     Dim ScreenMeasures As Object
     Dim moveResize As Object
-    Dim viaF3 As Object
-    Dim URLcalled As Object
     Dim MarkID As Object
-    Dim filterAktiv As Object
-    Dim einlesenAktiv As Object
     ''' <summary>
     ''' A String field starts as Nothing, not as an empty string, and the same holds for secPath,
     ''' originalStatusString and fileToEdit. The VB = operator treats Nothing and "" as equal, but
     ''' calling a member such as Length on Nothing throws NullReferenceException.
     ''' </summary>
     Dim lastFolder As String
-    Dim insideFolderBrowser As Object
-    Dim onStartUp As Object
-    Dim startGoOn As Object
-    Dim showWindowAgain As Object
     Dim startExtSignalTimer As Object
     ''' <summary>
     ''' Unlike the designer fields, imageList1 is not WithEvents, and neither are toolTip0 and
@@ -47,29 +37,10 @@ Partial Public Class Form3
     ''' attached with AddHandler.
     ''' </summary>
     Dim imageList1 As ImageList
-    Dim shiftPressed As Object
-    Dim strgPressed As Object
-    Dim notDouble As Object
-    Dim lastImgTimer As Object
-    Dim lastImgPos As Object
-    Dim lastMinimized As Object
-    Dim noStartRepeat As Object
     Dim diaSchauIntervall As Object
     Dim diaSchauEffekt As Object
-    Dim auswNow As Object
-    Dim ausgewaehlt As Object
-    Dim noResizingOneTime As Object
-    Dim regFilterWindow0 As Object
-    Dim blockWhileSearch As Object
     Dim createAbbrechen As Object
-    Dim justStarted As Object
-    Dim drvCnt As Object
     Dim secPath As String
-    Dim myWindowState As Object
-    Dim thumbnailSize As Object
-    Dim soundsOn As Object
-    Dim ignoreNextSound As Object
-    Dim thumbnailPrintBeginning As Object
     Dim lastFontArt As Object
     Dim originalStatusString As String
     Dim fileToEdit As String
