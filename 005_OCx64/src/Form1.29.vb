@@ -129,7 +129,7 @@ Partial Public Class Form1
 
         End If
 
-        Me.TextBox1.Text = maskSlot
+        Form4.TextBox1.Text = maskSlot
         Form4.ShowDialog()
     End Sub
 
