@@ -337,6 +337,28 @@ Partial Public Class Form25
         End If
     End Sub
 
+    ''' <summary>
+    ''' Lists the name (second line) of every plug-in file, enabled or disabled; the buttons wait
+    ''' for a selection.
+    ''' </summary>
+    Sub loadPlugInList()
+        On Error Resume Next
+        Dim temp As String
+        Dim pluginDir As String = SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\Plug-Ins\"
+        ListBox2.Items.Clear()
+        temp = Dir(pluginDir & "*.ocpl*", vbNormal)
+        Do Until temp = ""
+            FileOpen(1, pluginDir + temp, OpenMode.Input)
+            Dim z As String = LineInput(1)
+            ListBox2.Items.Add(LineInput(1))
+            FileClose(1)
+            temp = Dir()
+        Loop
+        Button5.Enabled = False
+        Button6.Enabled = False
+        Button7.Enabled = False
+    End Sub
+
     Private Sub ListBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox2.SelectedIndexChanged
         On Error Resume Next
         Dim temp As String

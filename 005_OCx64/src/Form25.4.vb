@@ -257,7 +257,12 @@ Partial Public Class Form25
         Form1.EinlesenLokal()
     End Sub
 
-    Private Sub Form25_Load(sender As Object, e As EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
+        On Error Resume Next
+        Button3.Enabled = True
+    End Sub
+
+    Private Sub Form25_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 End Class
