@@ -191,12 +191,12 @@ Partial Public Class Form1
         checkHideMenu()
         Dim TreeNode3 As New TreeNode
         If Form2.Fenster.Text = "2" Then
-            ' The first three characters give the drive root, e.g. "C:\Users\" gives "C:\".
-            TreeNode3.Text = Microsoft.VisualBasic.Left(Form2.Location_b.Text, 3)
-            TreeNode3.Tag = Microsoft.VisualBasic.Left(Form2.Location_b.Text, 3)
+            ' The root of the pane's folder, e.g. "C:\Users\" gives "C:\" (and "/" on Linux).
+            TreeNode3.Text = IO.Path.GetPathRoot(Form2.Location_b.Text)
+            TreeNode3.Tag = IO.Path.GetPathRoot(Form2.Location_b.Text)
         Else
-            TreeNode3.Text = Microsoft.VisualBasic.Left(Form2.Location.Text, 3)
-            TreeNode3.Tag = Microsoft.VisualBasic.Left(Form2.Location.Text, 3)
+            TreeNode3.Text = IO.Path.GetPathRoot(Form2.Location.Text)
+            TreeNode3.Tag = IO.Path.GetPathRoot(Form2.Location.Text)
         End If
         ' The empty child node makes the root show as expandable before its folders are loaded.
         TreeNode3.Nodes.Add("")
