@@ -34,7 +34,8 @@ Public Class Form11
         End If
         ' A used Form8 would close the main form (cmdSearch), so a fresh one is taken.
         Form8.Close()
-        Form8.dirPath.Text = TextBox1.Text
+        ' Form8 compares the subfolders it finds, written with "\", against dirPath.
+        Form8.dirPath.Text = Replace(TextBox1.Text, "/", "\")
         Form8.TempField.Text = TextBox3.Text
         Form8.MinSizeX.Text = "0"
         Form8.MinSizeY.Text = "0"

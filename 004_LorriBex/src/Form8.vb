@@ -76,7 +76,7 @@ Public Class Form8
 
             For Each dra In aryDi2
 
-                TempVar = dra.FullName
+                TempVar = Replace(dra.FullName, "/", "\")
 
                 If Strings.Right(TempVar, 1) = "\" Then
                 Else
@@ -262,7 +262,7 @@ Public Class Form8
 
                     If PreMarker = 1 Then
 
-                        PreChecker.Image = New Bitmap((ListBox1.Items(i).ToString & Ausgabe.Name))
+                        PreChecker.Image = New Bitmap(Replace(ListBox1.Items(i).ToString & Ausgabe.Name, "\", IO.Path.DirectorySeparatorChar))
 
                         ' Both bounds are inclusive.
                         If PreChecker.Image.Width >= Int(MinSizeX.Text) And PreChecker.Image.Height >= Int(MinSizeY.Text) Then
@@ -320,7 +320,7 @@ Public Class Form8
 
                         ' Scaling to 100 x 100 makes the average cost the same for any source
                         ' size.
-                        Pic = New Bitmap(System.Drawing.Image.FromFile(ListBox1.Items(i).ToString & Ausgabe.Name), 100, 100)
+                        Pic = New Bitmap(System.Drawing.Image.FromFile(Replace(ListBox1.Items(i).ToString & Ausgabe.Name, "\", IO.Path.DirectorySeparatorChar)), 100, 100)
 
                         Using G As Graphics = Graphics.FromImage(Pic)
 

@@ -41,7 +41,8 @@ Public Class Form9
         If TextBox3.Text = "" Then TextBox3.Text = "0"
         If TextBox4.Text = "" Then TextBox4.Text = "99999"
         If TextBox5.Text = "" Then TextBox5.Text = "99999"
-        Form8.dirPath.Text = TextBox1.Text
+        ' Form8 compares the subfolders it finds, written with "\", against dirPath.
+        Form8.dirPath.Text = Replace(TextBox1.Text, "/", "\")
         Form8.MinSizeX.Text = TextBox2.Text
         Form8.MinSizeY.Text = TextBox3.Text
         Form8.MaxSizeX.Text = TextBox4.Text
