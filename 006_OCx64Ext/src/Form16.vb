@@ -276,7 +276,7 @@ Public Class Form16
         ' After this call, each path that reports a result passes 0 (failure) or 1 (success) to
         ' Form1.extSignalAuswertung.
         Form1.startExtSignals()
-        SaveSetting("Operation Center x64 Platform", "Temporary", TextBox2.Text, tempText)
+        SaveSetting("Operation Center x64 Platform", "Temporary", "Download_Pfad", tempText)
 
         Step1.Visible = False
         Step2.Visible = True
@@ -445,7 +445,10 @@ Public Class Form16
                         tempTimeout = 40000
                     End If
 
-                    My.Computer.Network.DownloadFile(url(zz) + tempNC, TextBox2.Text + target, "", "", True, tempTimeout, True, CType(b = 1, Microsoft.VisualBasic.FileIO.UICancelOption))
+                    Err.Clear()
+                    My.Computer.Network.DownloadFile(url(zz) + tempNC, TextBox2.Text + target, "", "", True, tempTimeout, True, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                    ' A cancel in the progress dialog raises OperationCanceledException.
+                    If TypeOf Err.GetException() Is OperationCanceledException Then b = 1
 
                     If b = 1 Then
                         If (Form1.lang.Text = "1") Then

@@ -13,17 +13,17 @@ Partial Public Class Form36
         Dim typeBild As Integer = 0
         ' Lowercased last 4 or 5 characters, so ".JPG" and ".jpeg" both count. These types open in
         ' the built-in viewer, and all others go to OCEdit.exe with /v.
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".bmp" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".dib" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".gif" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".jpg" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".jpe" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 5)) = ".jpeg" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".png" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".tif" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 5)) = ".tiff" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".wmf" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".rle" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".bmp" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".dib" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".gif" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".jpg" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".jpe" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 5)) = ".jpeg" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".png" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".tif" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 5)) = ".tiff" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".wmf" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".rle" Then typeBild = 1
 
         If typeBild = 1 Then
             ' The full path is subitem 1 followed by the name with no separator, so subitem 1 must
@@ -51,17 +51,17 @@ Partial Public Class Form36
     Private Sub BearbeitenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BearbeitenToolStripMenuItem.Click
         On Error Resume Next
         Dim typeBild As Integer = 0
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".bmp" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".dib" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".gif" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".jpg" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".jpe" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 5)) = ".jpeg" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".png" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".tif" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 5)) = ".tiff" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".wmf" Then typeBild = 1
-        If LCase(Right(ListView1.SelectedItems(0).Text, 4)) = ".rle" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".bmp" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".dib" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".gif" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".jpg" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".jpe" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 5)) = ".jpeg" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".png" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".tif" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 5)) = ".tiff" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".wmf" Then typeBild = 1
+        If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".rle" Then typeBild = 1
 
         Me.Cursor = Cursors.WaitCursor
         ' The registry value defaults to 1, so the program's own editors are used unless the
@@ -95,7 +95,7 @@ Partial Public Class Form36
         On Error Resume Next
         ' Keeps the first two characters of the entry plus "\". For example, "C: (Local)" gives
         ' "C:\". Entries must start with the drive letter and colon.
-        selPath = Left(ComboBox1.Text, 2) & "\"
+        selPath = Strings.Left(ComboBox1.Text, 2) & "\"
     End Sub
 
     Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
@@ -306,7 +306,7 @@ Partial Public Class Form36
             Dim pfad = FolderBrowserDialog1.SelectedPath
             ' The chosen folder is given a trailing "\" so it has the same form as subitem 1 for
             ' the comparison below and for building the target path.
-            If Right(pfad, 1) = "\" Then
+            If Strings.Right(pfad, 1) = "\" Then
             Else
                 pfad = pfad & "\"
             End If
@@ -376,7 +376,7 @@ Partial Public Class Form36
         LöschenToolStripMenuItem_Click(Me, e)
     End Sub
 
-    Private Sub Label12_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label12_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label12.MouseDown
         On Error Resume Next
         ' Only the left button acts.
         If e.Button = Windows.Forms.MouseButtons.Left Then Else Exit Sub
@@ -427,7 +427,7 @@ Partial Public Class Form36
         Label15.Visible = True
     End Sub
 
-    Private Sub Label13_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Label13_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label13.MouseDown
         On Error Resume Next
         ' Only the left button acts.
         If e.Button = Windows.Forms.MouseButtons.Left Then Else Exit Sub

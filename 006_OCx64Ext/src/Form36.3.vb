@@ -101,7 +101,7 @@ Partial Public Class Form36
         Form1.iconSizeMeasure.Font = ListView1.Font
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         On Error Resume Next
         ' The font is rebuilt only when the stored Font_Size differs from the last one applied.
         ' The default is 8.
@@ -111,7 +111,7 @@ Partial Public Class Form36
         setFontArt(GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8))
     End Sub
 
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         On Error Resume Next
         ' This is a one-shot timer that picks the start view from the command-line switch,
         ' ignoring case.
@@ -167,7 +167,7 @@ Partial Public Class Form36
         AcceptButton = Button2
     End Sub
 
-    Private Sub VerknüpfungAufDemDesktopErstellenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub VerknüpfungAufDemDesktopErstellenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VerknüpfungAufDemDesktopErstellenToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         ' The copy's name on the desktop is the name part that Dir returns for the path in column
@@ -176,7 +176,7 @@ Partial Public Class Form36
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub DateinameToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DateinameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DateinameToolStripMenuItem.Click
         On Error Resume Next
         ' If the same column is already chosen, the sorter is not replaced, so the list is not
         ' sorted again.
@@ -189,7 +189,7 @@ Partial Public Class Form36
         Me.ListView1.ListViewItemSorter = listViewSorter
     End Sub
 
-    Private Sub GrößeToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub GrößeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GrößeToolStripMenuItem.Click
         On Error Resume Next
         If LastColumn = 2 Then
             Exit Sub
@@ -202,7 +202,7 @@ Partial Public Class Form36
         Me.ListView1.ListViewItemSorter = listViewSorter
     End Sub
 
-    Private Sub TypToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub TypToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TypToolStripMenuItem.Click
         On Error Resume Next
         If LastColumn = 3 Then
             Exit Sub
@@ -213,7 +213,7 @@ Partial Public Class Form36
         Me.ListView1.ListViewItemSorter = listViewSorter
     End Sub
 
-    Private Sub ZuletztGeändertToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ZuletztGeändertToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ZuletztGeändertToolStripMenuItem.Click
         On Error Resume Next
         If LastColumn = 4 Then
             Exit Sub
@@ -225,7 +225,7 @@ Partial Public Class Form36
         Me.ListView1.ListViewItemSorter = listViewSorter
     End Sub
 
-    Private Sub BeschreibungToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub BeschreibungToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BeschreibungToolStripMenuItem.Click
         On Error Resume Next
         ' Sorting by column 5 is offered only while that column is wider than 1 pixel.
         If Not (ListView1.Columns(5).Width > 1) Then Exit Sub
@@ -238,13 +238,13 @@ Partial Public Class Form36
         Me.ListView1.ListViewItemSorter = listViewSorter
     End Sub
 
-    Private Sub Timer3_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         On Error Resume Next
         Timer3.Enabled = False
         infoPanel.Visible = False
     End Sub
 
-    Private Sub Label15_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Label15_MouseDown(sender As Object, e As MouseEventArgs) Handles Label15.MouseDown
         On Error Resume Next
         If Not (e.Button = MouseButtons.Left) Then Exit Sub
         Button1.Visible = False
@@ -288,7 +288,7 @@ Partial Public Class Form36
         End If
     End Sub
 
-    Private Sub Timer4_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         On Error Resume Next
         Timer4.Enabled = False
         If TextBox5.Text = "" Then Exit Sub
@@ -504,12 +504,12 @@ Partial Public Class Form36
 
     End Sub
 
-    Private Sub TextBox5_GotFocus(sender As Object, e As EventArgs)
+    Private Sub TextBox5_GotFocus(sender As Object, e As EventArgs) Handles TextBox5.GotFocus
         On Error Resume Next
         TextBox5.SelectAll()
     End Sub
 
-    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox5_TextChanged(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         On Error Resume Next
         abbruchIndex = 1
         ' Turning the timer off and on restarts its interval. The search runs only once typing
@@ -518,7 +518,7 @@ Partial Public Class Form36
         Timer4.Enabled = True
     End Sub
 
-    Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         On Error Resume Next
         If Not (e.Button = Windows.Forms.MouseButtons.Left) Then Exit Sub
         DeleteSetting("Operation Center x64 Platform", "Settings", "Search_Index_Date")
@@ -527,14 +527,14 @@ Partial Public Class Form36
         Form53.ShowDialog()
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
         On Error Resume Next
         abbruchIndex = 1
         Timer4.Enabled = False
         Timer4.Enabled = True
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox4.CheckedChanged
         ' Any option change cancels the running scan and schedules a fresh one through the same
         ' debounce as typing.
         On Error Resume Next
@@ -548,7 +548,7 @@ Partial Public Class Form36
         Timer4.Enabled = True
     End Sub
 
-    Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox5.CheckedChanged
         On Error Resume Next
         ' CheckBox2 and CheckBox5 mirror each other. This flag stops each change handler from
         ' re-entering the other in an endless loop.
@@ -573,7 +573,7 @@ Partial Public Class Form36
         insideHiddenChange = 0
     End Sub
 
-    Private Sub Timer5_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
         On Error Resume Next
         Timer5.Enabled = False
         ProgressBar1.Visible = False

@@ -11,7 +11,7 @@ Partial Public Class Form36
     ''' <summary>
     ''' Used directly as a prefix for "~indexedsearch.tmp", so it has to end with a path separator.
     ''' </summary>
-    Dim WorkDir As String
+    Dim WorkDir As String = FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\"
 
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -61,6 +61,60 @@ Partial Public Class Form36
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+
+    Private Sub Form36_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        On Error Resume Next
+        Me.Icon = Form1.Icon
+        If Form1.lang.Text = "1" Then
+            Me.Text = "Search"
+            Label1.Text = "File name"
+            Label2.Text = "Description"
+            Label13.Text = "Applications"
+            Label15.Text = "Indexed search"
+            Label11.Text = "Cancel"
+            Label12.Text = "Back"
+            Label3.Text = "File name contains (e.g. ""Vacation"", ""*.txt""):"
+            Label4.Text = "File content contains:"
+            Label5.Text = "Search in:"
+            Label6.Text = "Last modified:"
+            Label7.Text = "Size:"
+            Label8.Text = "from"
+            Label9.Text = "to"
+            Label16.Text = "File name contains:"
+            Button1.Text = "Folder..."
+            Button2.Text = "Search"
+            LinkLabel2.Text = "My Documents"
+            LinkLabel3.Text = "Rebuild index"
+            CheckBox1.Text = "Match case"
+            CheckBox2.Text = "Include hidden and system files"
+            CheckBox3.Text = "File name begins with"
+            CheckBox4.Text = "Include folders"
+            CheckBox5.Text = "Hidden and system files"
+            ÖffnenToolStripMenuItem.Text = "&Open"
+            ÖffnenmitToolStripMenuItem.Text = "Open &with..."
+            KopierenToolStripMenuItem.Text = "&Copy..."
+            LöschenToolStripMenuItem.Text = "&Delete..."
+            UmbenennenToolStripMenuItem.Text = "&Rename..."
+            VerknüpfungAufDemDesktopErstellenToolStripMenuItem.Text = "Create shortcut on the desktop"
+            ListView1.Columns(0).Text = "File name"
+            ListView1.Columns(1).Text = "Folder"
+            ListView1.Columns(2).Text = "Size"
+            ListView1.Columns(3).Text = "Type"
+            ListView1.Columns(4).Text = "Last modified"
+            ListView1.Columns(5).Text = "Description"
+            ComboBox2.Items.AddRange(New Object() {"any time", "today", "last week", "last month", "last year"})
+        Else
+            ComboBox2.Items.AddRange(New Object() {"beliebig", "heute", "in der letzten Woche", "im letzten Monat", "im letzten Jahr"})
+        End If
+        ComboBox2.SelectedIndex = 0
+        If GetSetting("Operation Center x64 Platform", "Settings", "Indexed_Search_begin", 0) = 1 Then CheckBox3.Checked = True
+        If GetSetting("Operation Center x64 Platform", "Settings", "Indexed_Search_Folders", 0) = 1 Then CheckBox4.Checked = True
+        loadDesign()
+        EinlesenLaufwerke()
+        setFontArt(GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", 8))
+        Timer1.Enabled = True
+        Timer2.Enabled = True
+    End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Every failing statement is skipped and the next one runs, so no error in this handler

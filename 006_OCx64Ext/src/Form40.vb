@@ -333,7 +333,6 @@ Public Class Form40
         End If
         Label3.Refresh()
         readURL(Form41.listHTML.Items(0).ToString)
-        anzahlDateien = anzahlDateien + 1
         Dim max As String = Form41.listHTML.Items.Count.ToString.ToString
         ' The progress maximum is capped at 300 to match the reading limit below.
         If Form41.listHTML.Items.Count > 300 Then
@@ -585,7 +584,11 @@ Public Class Form40
 
         RobotsDisallow = 0
         checkForRobotsDisallow(adr)
-        If RobotsDisallow = 1 Then Exit Sub
+        ' A disallowed page counts as done, so the crawl moves on to the next address.
+        If RobotsDisallow = 1 Then
+            Form41.listDone.Items.Add(adr)
+            Exit Sub
+        End If
 
         Dim dwnl_timeout As Integer = 5000
         If GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0) = 1 Then dwnl_timeout = 10000

@@ -97,6 +97,9 @@ Public Class Form50
             GoTo 20
         End If
         ReDim fnn(numRecords)
+        ' The spare slot is made an empty line, which sorts first and matches no name. Left
+        ' Nothing, it broke the first comparison and dropped the first duplicate's first location.
+        fnn(numRecords) = ""
         icfn = 0
         FileOpen(9, WorkDir & "~fileop.tmp", OpenMode.Input)
         Do While Not EOF(9)
