@@ -77,7 +77,7 @@ Public Class Form12
                 Check_Orientation = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
 
 
-                Form4.tempField.Image = Image.FromFile(Form4.Sammelkorb_work.Items.Item(i).ToString)
+                Form4.tempField.Image = Image.FromFile(Replace(Form4.Sammelkorb_work.Items.Item(i).ToString, "\", IO.Path.DirectorySeparatorChar))
 
                 If Check_Orientation = 3 Then
                     'Bild um 180 Grad drehen
@@ -227,7 +227,7 @@ Public Class Form12
                     ' read-only, hidden and system files, so "a.jpg" saved as PNG becomes
                     ' "a.jpg.png". TextBox1 must end with a backslash for the file to land inside
                     ' that folder.
-                    Bild.Save(Form14.TextBox1.Text & Dir(Form4.Sammelkorb_work.Items.Item(i).ToString, 7) & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                    Bild.Save(Replace(Form14.TextBox1.Text & Dir(Form4.Sammelkorb_work.Items.Item(i).ToString, 7) & ".bmp", "\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Bmp)
                     If Err.Number > 0 Then
                         fehler = 1
                     End If
@@ -261,7 +261,7 @@ Public Class Form12
                         secondPram2 = New System.Drawing.Imaging.EncoderParameter(Param2, 70)
                     End If
                     secondParams.Param(0) = secondPram2
-                    Bild.Save(Form14.TextBox1.Text & Dir(Form4.Sammelkorb_work.Items.Item(i).ToString, 7) & ".jpg", qualityRtn, secondParams)
+                    Bild.Save(Replace(Form14.TextBox1.Text & Dir(Form4.Sammelkorb_work.Items.Item(i).ToString, 7) & ".jpg", "\", IO.Path.DirectorySeparatorChar), qualityRtn, secondParams)
                     If Err.Number > 0 Then
                         fehler = 1
                     End If
@@ -269,7 +269,7 @@ Public Class Form12
 
                 If Form14.ComboBox1.Text = "PNG (*.png)" Then
                     Err.Clear()
-                    Bild.Save(Form14.TextBox1.Text & Dir(Form4.Sammelkorb_work.Items.Item(i).ToString, 7) & ".png", System.Drawing.Imaging.ImageFormat.Png)
+                    Bild.Save(Replace(Form14.TextBox1.Text & Dir(Form4.Sammelkorb_work.Items.Item(i).ToString, 7) & ".png", "\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
                     If Err.Number > 0 Then
                         fehler = 1
                     End If
@@ -365,14 +365,14 @@ Public Class Form12
                     End If
                 Next
 
+                Index_neu = Index_neu + 1
+
                 If Form4.lang.Text = "1" Then
                     Label1.Text = "Importing " & Form2.TextBox2.Text & Form2.TextBox3.Text & Format(Index_neu, "00000") & "." & ext & "..."
                 Else
                     Label1.Text = "Importiere " & Form2.TextBox2.Text & Form2.TextBox3.Text & Format(Index_neu, "00000") & "." & ext & "..."
                 End If
                 Me.Refresh()
-
-                Index_neu = Index_neu + 1
 
                 Dim server_timeout As Integer
 

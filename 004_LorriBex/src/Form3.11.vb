@@ -104,8 +104,8 @@ Partial Public Class Form3
         If ToolStripButton34.Checked = True Then
             msg = Dir(LorriBex.Form4.Dateien.Items(ImagesStart + MarkID).ToString, FileAttribute.Hidden Or FileAttribute.ReadOnly Or FileAttribute.System)
             file = ""
-            For irg = Len(LorriBex.Form4.Dateien.Items(ImageSelected).ToString) To 1 Step -1
-                If Strings.Right(Strings.Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg), 1) = "\" Then file = Strings.Left(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, irg) : Exit For
+            For irg = Len(LorriBex.Form4.Dateien.Items(ImagesStart + MarkID).ToString) To 1 Step -1
+                If Strings.Right(Strings.Left(LorriBex.Form4.Dateien.Items(ImagesStart + MarkID).ToString, irg), 1) = "\" Then file = Strings.Left(LorriBex.Form4.Dateien.Items(ImagesStart + MarkID).ToString, irg) : Exit For
             Next irg
 20:
             FileOpen(1, file + "Descriptions.oc", OpenMode.Input)

@@ -67,7 +67,7 @@ Partial Public Class Form3
             End If
 5:
             enc = System.Text.Encoding.Default
-            Form4.tempField.Image = System.Drawing.Bitmap.FromFile(Form4.Dateien.Items(i).ToString)
+            Form4.tempField.Image = System.Drawing.Bitmap.FromFile(Strings.Replace(Form4.Dateien.Items(i).ToString, "\", IO.Path.DirectorySeparatorChar))
             ' Tag 0x112 is the EXIF Orientation tag. Asc takes the first byte of its value, and
             ' the image is turned upright before scaling.
             For Each prop As System.Drawing.Imaging.PropertyItem In Form4.tempField.Image.PropertyItems
@@ -125,8 +125,8 @@ Partial Public Class Form3
                         bhn = thumbnailSize
                         bhh = thumbnailSize / (Form4.tempField.Image.Width / Form4.tempField.Image.Height)
                     Else
-                        bhn = thumbnailSize
-                        bhh = thumbnailSize / (Form4.tempField.Image.Width / Form4.tempField.Image.Height)
+                        bhh = thumbnailSize
+                        bhn = thumbnailSize / (Form4.tempField.Image.Height / Form4.tempField.Image.Width)
                     End If
                 End If
                 img = New Bitmap(bhn, bhh)
@@ -225,6 +225,25 @@ weiter:
     Public Sub MaximizeRe()
         ' A value of 0 stops Timer7 from refitting the window to the working area.
         myWindowState = 0
+    End Sub
+    Private Sub FullScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FullScreenToolStripMenuItem.Click
+        On Error Resume Next
+        ' F11 toggles: Timer7 fits the window to the working area while myWindowState is 1, and
+        ' the window bounds kept here come back when F11 is pressed again.
+        If myWindowState = 1 Then
+            MaximizeRe()
+            Me.Left = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Window_left", Me.Left)
+            Me.Top = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Window_top", Me.Top)
+            Me.Width = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Window_width", Me.Width)
+            Me.Height = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Window_height", Me.Height)
+        Else
+            SaveSetting("Operation Center x64 Platform", "Settings", "Photo_Window_left", Me.Left)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Photo_Window_top", Me.Top)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Photo_Window_width", Me.Width)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Photo_Window_height", Me.Height)
+            ScreenMeasures = ""
+            myWindowState = 1
+        End If
     End Sub
     Private Sub Panel15_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel15.MouseMove
         On Error Resume Next
@@ -334,8 +353,8 @@ weiter:
         On Error Resume Next
         If Form4.Dateien.Items.Count = 0 Then Exit Sub
         minimizeExtraWindows()
-        ' Only the single file at index ausgewaehlt is handed to the print dialog.
-        Form32.pushFilename(Form4.Dateien.Items(ausgewaehlt).ToString)
+        ' Only the selected file, at list index ImageSelected, is handed to the print dialog.
+        Form32.pushFilename(Form4.Dateien.Items(ImageSelected).ToString)
         Form32.initForm()
         Form32.ShowDialog()
     End Sub

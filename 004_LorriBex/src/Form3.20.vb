@@ -491,6 +491,15 @@ Partial Public Class Form3
         MainMenu.Visible = True
     End Sub
 
+    Public Sub SetImageSize()
+        On Error Resume Next
+        ' Every tile is the base unit that Form3_Load keeps in Form4.p_copy, times ImageSizePlus;
+        ' Timer1_Tick then lays the tiles out by P0's size.
+        For i As Integer = 0 To 199
+            Panel9.Controls("P" & i).Size = New Size(Form4.p_copy.Width * ImageSizePlus, Form4.p_copy.Height * ImageSizePlus)
+        Next
+    End Sub
+
     Public Sub loadTreeDimensions()
         On Error Resume Next
 

@@ -273,7 +273,7 @@ Partial Public Class Form3
         strgPressed = 0
         minimizeExtraWindows()
         ' Image.FromFile keeps the file open for as long as tempField holds this image.
-        Form4.tempField.Image = Image.FromFile(Form4.Dateien.Items(ImageSelected).ToString)
+        Form4.tempField.Image = Image.FromFile(Strings.Replace(Form4.Dateien.Items(ImageSelected).ToString, "\", IO.Path.DirectorySeparatorChar))
         createAbbrechen = 1
         Form13.ListBox1.Items.Clear()
 

@@ -29,6 +29,8 @@ Partial Public Class Form3
             EinlesenLokal()
             Exit Sub
         End If
+        ' A Linux path such as "/home/fotos" is kept as "\home\fotos", so every "\" step below works.
+        Form4.Location.Text = Replace(Form4.Location.Text, "/", "\")
         ' Only the first letter is upper-cased, e.g. "c:\fotos" becomes "C:\fotos".
         Form4.Location.Text = UCase(Microsoft.VisualBasic.Left(Form4.Location.Text, 1)) & Microsoft.VisualBasic.Right(Form4.Location.Text, Len(Form4.Location.Text) - 1)
         ' Every later step appends a file name or a "*.ext" pattern directly to Location.Text, so
@@ -171,6 +173,12 @@ Partial Public Class Form3
             Else
                 tmpFile = Dir(Form4.Location.Text & "*.jpeg", FileAttribute.Normal)
             End If
+            Do Until tmpFile = ""
+                Form4.Dateien.Items.Add(Form4.Location.Text & tmpFile)
+                tmpFile = Dir()
+            Loop
+            ' Dir matches case-sensitively on Linux, so camera names such as IMG_0001.JPG are read there too.
+            If Path.DirectorySeparatorChar = "/" Then tmpFile = Dir(Form4.Location.Text & "*.JPG", FileAttribute.Normal)
             Do Until tmpFile = ""
                 Form4.Dateien.Items.Add(Form4.Location.Text & tmpFile)
                 tmpFile = Dir()
@@ -370,6 +378,10 @@ Partial Public Class Form3
 
     Private Sub Form3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        ' Application.Exit below raises FormClosing again on Mono; the second call returns here.
+        Static closing As Integer
+        If closing = 1 Then Exit Sub
+        closing = 1
         createAbbrechen = 1
         noResizingOneTime = 1
         ' When myWindowState is 1, the stored bounds are loaded back before they are saved below,

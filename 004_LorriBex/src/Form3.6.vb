@@ -123,6 +123,7 @@ Partial Public Class Form3
                 End If
             End If
             If e.KeyCode = Keys.Enter Then
+                viaF3 = 1
                 DoubleClick(ImageSelected)
             End If
 
@@ -382,6 +383,7 @@ Partial Public Class Form3
         Me.Height = GetSetting("Operation Center x64 Platform", "Settings", "Photo_Window_height", My.Computer.Screen.WorkingArea.Height - (SH * 0.01))
 
         If GetSetting("Operation Center x64 Platform", "Settings", "Photo_Window_state", 0) = 1 Then
+            myWindowState = 1
         End If
         If Form4.lang.Text = "1" Then
             Me.Text = Form4.Location.Text + " – Show Photos"

@@ -312,7 +312,7 @@ Partial Public Class Form3
             End If
 ' Reached when caching is off or no valid cached thumbnail exists.
 loadImage:
-            Form4.tempField.Image = Image.FromFile(Form4.Dateien.Items.Item(i).ToString)
+            Form4.tempField.Image = Image.FromFile(Strings.Replace(Form4.Dateien.Items.Item(i).ToString, "\", IO.Path.DirectorySeparatorChar))
             Dim prop As Imaging.PropertyItem
             ' PropertyItems is read once, from the photo as loaded, so replacing tempField.Image
             ' inside the loop does not change what is iterated. Each branch measures the image
