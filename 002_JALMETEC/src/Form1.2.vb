@@ -14,9 +14,10 @@ Partial Public Class Form1
 
         EinlesenLaufwerke()
 
-        ' A missing folder falls back to the C: root before anything is read.
+        ' A missing folder falls back to the root of the program's drive (C:\, or / on Linux)
+        ' before anything is read.
         If My.Computer.FileSystem.DirectoryExists(Form3.locationLocal.Text) = False Then
-            Form3.locationLocal.Text = "C:\"
+            Form3.locationLocal.Text = IO.Path.GetPathRoot(My.Application.Info.DirectoryPath)
         End If
 
         scrollViaKeys = 0
@@ -112,7 +113,7 @@ Partial Public Class Form1
         For q = 0 To Form3.ListBox1.Items.Count - 1
             Dim fileInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Form3.locationLocal.Text & Form3.ListBox1.Items.Item(q).ToString)
             size = FormatDateTime(fileInfo.LastWriteTime, DateFormat.ShortDate) & " " & FormatDateTime(fileInfo.LastWriteTime, DateFormat.ShortTime)
-            rawdateC = fileInfo.LastWriteTime.ToString("yyyyMMddhhmmss")
+            rawdateC = fileInfo.LastWriteTime.ToString("yyyyMMddHHmmss")
             ' This loop runs before the file loop, so files2 is still empty and FolderItem still
             ' reads "Ordner". Moving it after the file loop would give folders the last file's
             ' size and type.
@@ -185,7 +186,7 @@ Partial Public Class Form1
             Next
 
             size = FormatDateTime(fileSizeB.LastWriteTime, DateFormat.ShortDate) & " " & FormatDateTime(fileSizeB.LastWriteTime, DateFormat.ShortTime)
-            rawdateC = fileSizeB.LastWriteTime.ToString("yyyyMMddhhmmss")
+            rawdateC = fileSizeB.LastWriteTime.ToString("yyyyMMddHHmmss")
 
             ' Icons are cached per lower-cased extension. The first file with a new extension
             ' supplies the icon that every later file with it uses.
@@ -326,6 +327,7 @@ Partial Public Class Form1
         End If
 
         Status1.Text = files
+        status1_copy = files
 
         ' On an empty list this call fails and is skipped under On Error Resume Next.
         ListView1.FocusedItem = ListView1.Items.Item(0)

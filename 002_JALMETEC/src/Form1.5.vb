@@ -70,6 +70,64 @@ Partial Public Class Form1
         Form6.ShowDialog()
     End Sub
 
+    Private Sub buttonDownload_MouseDown(sender As Object, e As MouseEventArgs) Handles buttonDownload.MouseDown
+        On Error Resume Next
+
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+        Else
+            Exit Sub
+        End If
+
+        hideMenus()
+
+        Form3.Fenster_Copy.Text = Form3.Fenster.Text
+
+        Dim showErrorMsg As Integer = 0
+        Dim tRowA As Integer = 0
+
+        For tRowA = 0 To ListView2.SelectedItems.Count - 1
+            If ListView2.SelectedItems(tRowA).Text = ".." Then
+                ListView2.SelectedItems(tRowA).Selected = False
+                Exit For
+            End If
+        Next
+
+        ' Server entries cannot be probed on disk, so folders are told by the type column.
+        For tRowA = 0 To ListView2.SelectedItems.Count - 1
+            If ListView2.SelectedItems(tRowA).SubItems(2).Text = "Ordner" Then
+                showErrorMsg = 1
+            End If
+        Next
+
+        If ListView2.SelectedItems.Count = 0 Then Exit Sub
+
+        If showErrorMsg = 1 Then
+            If Form3.lang.Text = "1" Then
+                MsgBox("Only files can be copied, no folders.", vbInformation, "Copy")
+            Else
+                MsgBox("Es können nur Dateien kopiert werden, keine Ordner.", vbInformation, "Kopieren")
+            End If
+            Exit Sub
+        End If
+
+        Form6.initForm(1)
+        Form6.ShowDialog()
+    End Sub
+
+    Private Sub buttonDelete_MouseDown(sender As Object, e As MouseEventArgs) Handles buttonDelete.MouseDown
+        On Error Resume Next
+
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+        Else
+            Exit Sub
+        End If
+
+        hideMenus()
+
+        ' Löschen acts on the active pane (Form3.Fenster).
+        Löschen()
+    End Sub
+
     Public Sub EinlesenServer()
         On Error Resume Next
 
@@ -236,9 +294,9 @@ Partial Public Class Form1
                 End If
             Next
 
-            ' The second field decides the kind: "2" is listed as a folder here and "1" as a file
-            ' in the second pass; lines with any other value are skipped by both passes.
-            If parts(1).ToString = "2" Then
+            ' The first letter of the permissions decides the kind: "d" is listed as a folder here
+            ' and "-" as a file in the second pass; other entries are skipped by both passes.
+            If Microsoft.VisualBasic.Left(parts(0).ToString, 1) = "d" Then
                 ListView2.Items.Add(New ListViewItem(New String(6) {sizeATemp, "", "Ordner", "", "", "", ""}, "Ordner"))
                 TestZ = TestZ + 1
             End If
@@ -257,7 +315,7 @@ Partial Public Class Form1
 
             sizeC = ""
 
-            If parts(1).ToString = "1" Then
+            If Microsoft.VisualBasic.Left(parts(0).ToString, 1) = "-" Then
 
                 ' Reset per file so a file without a size gets an empty sort key instead of the
                 ' previous one.
@@ -266,7 +324,7 @@ Partial Public Class Form1
                 ' The size is taken from the fifth field, and only when the sixth field is filled.
                 If Len(parts(5).ToString) > 0 Then
 
-                    sizeUC = CLng(parts(4))
+                    sizeUC += CLng(parts(4))
                     sizeX = CLng(parts(4))
 
                     ' "n0" groups digits by the current culture, e.g. 1234567 shows as
@@ -399,6 +457,7 @@ NUL:
         End If
 
         Status2.Text = Gesamt_Objekte
+        status2_copy = Gesamt_Objekte
 
         ListView2.FocusedItem = ListView2.Items(0)
         ListView2.Focus()
@@ -624,6 +683,127 @@ NUL:
         SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window1_Col1", ListView1.Columns.Item(1).Width)
         SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window1_Col2", ListView1.Columns.Item(2).Width)
         SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window1_Col3", ListView1.Columns.Item(3).Width)
+    End Sub
+
+    ' FTP-Server _________________________________________________________________________________________________________
+    Private Sub ListView2_AfterLabelEdit(sender As Object, e As LabelEditEventArgs) Handles ListView2.AfterLabelEdit 'Nach bearbeiten eines Listenfeldes wird auf dem Server umbenannt
+        On Error Resume Next
+        If e.Label Is Nothing OrElse labelEditOld = e.Label.ToString Then
+            e.CancelEdit = True
+            Exit Sub
+        End If
+
+        ' RenameTo names the target within the folder of the old entry.
+        Dim FtpWebRequest As FtpWebRequest = Form2.ftpAnfrage(Form3.locationServer.Text & labelEditOld, WebRequestMethods.Ftp.Rename)
+        FtpWebRequest.RenameTo = e.Label.ToString
+
+        Err.Clear()
+        FtpWebRequest.GetResponse().Close()
+
+        If Err.Number > 0 Then 'Ordner/Datei wurde nicht umbenannt
+            e.CancelEdit = True
+            If ListView2.Items(e.Item).SubItems(2).Text = "Ordner" Then
+                If Form3.lang.Text = "1" Then
+                    MsgBox("The folder could not be renamed.", vbOKOnly + vbCritical, "Rename")
+                Else
+                    MsgBox("Der Ordner konnte nicht umbenannt werden.", vbOKOnly + vbCritical, "Umbenennen")
+                End If
+            Else
+                If Form3.lang.Text = "1" Then
+                    MsgBox("The file could not be renamed.", vbOKOnly + vbCritical, "Rename")
+                Else
+                    MsgBox("Die Datei konnte nicht umbenannt werden.", vbOKOnly + vbCritical, "Umbenennen")
+                End If
+            End If
+        End If
+
+    End Sub
+
+    Private Sub ListView2_BeforeLabelEdit(sender As Object, e As LabelEditEventArgs) Handles ListView2.BeforeLabelEdit 'Anzeige editierung des Namens - Dieser wird temporär gespeichert
+        On Error Resume Next
+        If Timer3.Enabled = True Then 'JALMETEC kopiert gerade
+            e.CancelEdit = True
+            Exit Sub
+        End If
+
+        labelEditOld = Me.ListView2.Items(e.Item).Text
+    End Sub
+
+    Private Sub ListView2_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListView2.ColumnClick
+
+        On Error Resume Next
+
+        Form3.Fenster.Text = "2"
+
+        If e.Column = 0 Then ' Name
+
+            If LastColumn2 = 0 Then 'Abermalzig Klicken auf selbe Spalte legt Sort-Order fest
+            Else
+                LastColumn2 = 0
+                ListView2.Items.Clear()
+                ListView2.Sorting = Windows.Forms.SortOrder.None
+                ListView2.Sorting = Windows.Forms.SortOrder.Descending
+                ListView2.Sorting = Windows.Forms.SortOrder.None
+                ListView2.Sorting = Windows.Forms.SortOrder.Descending
+                ListView2.Sorting = Windows.Forms.SortOrder.None
+
+                EinlesenServer()
+
+                SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort2", 0)
+
+                Exit Sub
+            End If
+
+            LastColumn2 = 0
+
+            If ListView2.Sorting = Windows.Forms.SortOrder.Descending Then
+                ListView2.Sorting = Windows.Forms.SortOrder.None
+                EinlesenServer()
+                SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort2", 0)
+            Else
+                ListView2.Sorting = Windows.Forms.SortOrder.Descending
+                SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort2", 5)
+            End If
+
+            Exit Sub
+
+        End If
+
+        If e.Column = LastColumn2 Then
+            Exit Sub
+        End If
+
+        If e.Column = 1 Then 'Größe
+            LastColumn2 = 1
+            ListView2.ListViewItemSorter = New ListViewItemComparer(4)
+            SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort2", 1)
+        End If
+
+        ' The server list carries no date, so as in the sort menu there is no date sort here.
+        If e.Column = 2 Then ' Typ
+            LastColumn2 = 2
+            ListView2.ListViewItemSorter = New ListViewItemComparer(2)
+            SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort2", 2)
+        End If
+
+    End Sub
+
+    Private Sub ListView2_ColumnWidthChanged(sender As Object, e As ColumnWidthChangedEventArgs) Handles ListView2.ColumnWidthChanged
+        On Error Resume Next
+        If e.ColumnIndex = 4 Or e.ColumnIndex = 5 Then
+            If ListView2.Columns.Item(4).Width > 0 Or ListView2.Columns.Item(5).Width > 0 Then
+                ListView2.Columns.Item(4).Width = 0
+                ListView2.Columns.Item(5).Width = 0
+            End If
+        End If
+
+        If startUpCompleted = 0 Then Exit Sub
+
+        If e.ColumnIndex > 2 Then Exit Sub
+        SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window2_Col0", ListView2.Columns.Item(0).Width)
+        SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window2_Col1", ListView2.Columns.Item(1).Width)
+        SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window2_Col2", ListView2.Columns.Item(2).Width)
+        SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Window2_Col3", ListView2.Columns.Item(3).Width)
     End Sub
 
 

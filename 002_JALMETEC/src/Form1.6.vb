@@ -373,6 +373,47 @@ Partial Public Class Form1
             Exit Sub
         End If
     End Sub
+    Private Sub ListView1_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyUp
+        On Error Resume Next
+        If e.KeyCode = Keys.Menu Then
+            Taste = 0
+        End If
+    End Sub
+    Private Sub ListView1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
+        On Error Resume Next
+        hideMenus()
+        ' Clicking the local list makes pane 1 the target of every later file operation.
+        Form3.Fenster.Text = "1"
+    End Sub
+    Private Sub ListView1_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseMove
+        On Error Resume Next
+        If navOpenedByKey = 0 Then
+            hideMenus()
+        Else
+            Exit Sub
+        End If
+    End Sub
+    ''' <summary>
+    ''' Opens the double-clicked entry as context "Öffnen" does: a folder is entered, ".." goes up.
+    ''' </summary>
+    Private Sub ListView1_DoubleClick(sender As Object, e As System.EventArgs) Handles ListView1.DoubleClick
+        On Error Resume Next
+        Form3.Fenster.Text = "1"
+        ÖffnenToolStripMenuItem_Click(Me, e)
+    End Sub
+    Private Sub ListView2_DoubleClick(sender As Object, e As System.EventArgs) Handles ListView2.DoubleClick
+        On Error Resume Next
+        Form3.Fenster.Text = "2"
+        ' Only folders are entered; server files are not opened. The server path ends in "/".
+        If ListView2.SelectedItems(0).SubItems(2).Text = "Ordner" Then
+            If ListView2.SelectedItems(0).Text = ".." Then
+                Übergeordnet()
+            Else
+                Form3.locationServer.Text = Form3.locationServer.Text & ListView2.SelectedItems(0).Text & "/"
+                EinlesenServer()
+            End If
+        End If
+    End Sub
     ''' <summary>
     ''' Editing applies only to one existing local file. The extension decides between the image
     ''' editor and the text editor.

@@ -160,7 +160,7 @@ Partial Public Class Form1
 
         If Form3.Fenster.Text = "2" Then
             For i = Len(Form3.locationServer.Text) - 1 To 1 Step -1
-                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationServer.Text, i), 1) = "\" Then
+                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationServer.Text, i), 1) = "/" Then
                     Form3.locationServer.Text = Microsoft.VisualBasic.Left(Form3.locationServer.Text, i)
                     EinlesenServer()
                     Exit Sub
@@ -168,9 +168,10 @@ Partial Public Class Form1
             Next
         Else
             ' The same backward scan on the local path turns "C:\Daten\Bilder\" into "C:\Daten\".
-            ' "C:\" has no earlier backslash, so it stays unchanged and is not reloaded.
+            ' "C:\" has no earlier backslash, so it stays unchanged and is not reloaded. A "/" of a
+            ' Linux path counts as well.
             For i = Len(Form3.locationLocal.Text) - 1 To 1 Step -1
-                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Then
+                If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i), 1) = "/" Then
                     Form3.locationLocal.Text = Microsoft.VisualBasic.Left(Form3.locationLocal.Text, i)
                     EinlesenLokal()
                     Exit Sub
@@ -190,8 +191,8 @@ Partial Public Class Form1
             ' Left(…,2) keeps the drive letter and colon, so "D:\Musik\Alt\" becomes "D:\".
             Form3.locationServer.Text = Microsoft.VisualBasic.Left(Form3.locationServer.Text, 2) & "\"
         Else
-            ' Keeps the drive letter and colon of the local path: "C:\Daten\" becomes "C:\".
-            Form3.locationLocal.Text = Microsoft.VisualBasic.Left(Form3.locationLocal.Text, 2) & "\"
+            ' Keeps the root of the local path: "C:\Daten\" becomes "C:\" (and "/home/" "/").
+            Form3.locationLocal.Text = IO.Path.GetPathRoot(Form3.locationLocal.Text)
         End If
 
         EinlesenLokal()
@@ -248,10 +249,10 @@ Partial Public Class Form1
 
         If Form3.Fenster.Text = "2" Then
             ' 1 is stored for the detail view.
-            SaveSetting("Operation Center x64 Platform", "Settings", "Window2_List", 1)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Window2_List_FTP", 1)
             ListView2.View = View.Details
         Else
-            SaveSetting("Operation Center x64 Platform", "Settings", "Window1_List", 1)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Window1_List_FTP", 1)
             ListView1.View = View.Details
         End If
     End Sub

@@ -384,9 +384,9 @@ Partial Public Class Form1
     Sub objSelected()
         On Error Resume Next
         Dim objExist As Integer = 0
-        ' With scrollViaKeys = 1 the existence check is skipped.
-        If scrollViaKeys = 1 Then GoTo 5
-        ' The check always uses the first selected item of the local list and locationLocal. If
+        ' With scrollViaKeys = 1, or for the server pane, the existence check is skipped.
+        If scrollViaKeys = 1 Or Form3.Fenster.Text = "2" Then GoTo 5
+        ' The check uses the first selected item of the local list and locationLocal. If
         ' that entry is neither a folder, a file nor "..", the local list is reloaded and no
         ' status is written.
         If My.Computer.FileSystem.DirectoryExists(Form3.locationLocal.Text & ListView1.SelectedItems.Item(0).Text) Then objExist = 1
@@ -417,10 +417,10 @@ Partial Public Class Form1
                     End If
                 End If
             End If
-            ' FileLen fails on folders and missing files. On Error Resume Next skips that
-            ' addition, so only file sizes count.
+            ' Column 4 holds the byte count of server files and is empty for folders. On Error
+            ' Resume Next skips a failed addition, so only file sizes count.
             For i As Integer = 0 To ListView2.SelectedItems.Count - 1
-                summe = summe + FileSystem.FileLen(Form3.locationServer.Text & ListView2.SelectedItems.Item(i).Text)
+                summe = summe + CLng(ListView2.SelectedItems.Item(i).SubItems(4).Text)
             Next
             Dim der_status As String
             Dim anz_ As Integer

@@ -250,7 +250,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView2.SelectedIndexChanged
-
+        On Error Resume Next
+        objSelected()
     End Sub
 
 
@@ -543,12 +544,12 @@ Partial Public Class Form1
     Private Sub TypToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TypToolStripMenuItem.Click
         On Error Resume Next
         If navContainerFenster = 2 Then
-            LastColumn2 = 1
+            LastColumn2 = 2
             ' Type is sub-item column 2, the same column that holds "Ordner"/"Folder".
             ListView2.ListViewItemSorter = New ListViewItemComparer(2)
             SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort2", 2)
         Else
-            LastColumn = 1
+            LastColumn = 2
             ListView1.ListViewItemSorter = New ListViewItemComparer(2)
             SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort", 2)
         End If
@@ -561,7 +562,7 @@ Partial Public Class Form1
         If navContainerFenster = 2 Then
             Exit Sub
         End If
-        LastColumn = 1
+        LastColumn = 3
         ' Last modified is sub-item column 5.
         ListView1.ListViewItemSorter = New ListViewItemComparer(5)
         SaveSetting("Operation Center x64 Platform", "Settings", "FTP_Sort", 3)
