@@ -22,11 +22,15 @@ Partial Class Form1
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.lang = New System.Windows.Forms.Label()
         Me.dpiMeasure = New System.Windows.Forms.PictureBox()
         Me.iconSizeMeasure = New System.Windows.Forms.Label()
         Me.isOptical = New System.Windows.Forms.Label()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.ColorDialog1 = New System.Windows.Forms.ColorDialog()
         CType(Me.dpiMeasure, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -65,6 +69,14 @@ Partial Class Form1
         Me.isOptical.TabIndex = 3
         Me.isOptical.Text = "0"
         '
+        'SaveFileDialog1
+        '
+        Me.SaveFileDialog1.OverwritePrompt = True
+        '
+        'ColorDialog1
+        '
+        Me.ColorDialog1.FullOpen = True
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
@@ -91,4 +103,7 @@ Partial Class Form1
     Friend WithEvents dpiMeasure As System.Windows.Forms.PictureBox
     Friend WithEvents iconSizeMeasure As System.Windows.Forms.Label
     Friend WithEvents isOptical As System.Windows.Forms.Label
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
 End Class

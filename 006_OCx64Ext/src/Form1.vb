@@ -49,6 +49,57 @@ Public Class Form1
         ElseIf Strings.Left(s, 8) = "/peditor" Then
             Form29.openPicture(Mid(Trim(c), 9))
             showJob(Form29)
+        ElseIf s = "/chkorientation" Then
+            chkOrientation()
+            Me.Close()
+        ElseIf s = "/msge" Or s = "/msgf" Then
+            playSignal(s = "/msge")
+            Me.Close()
+        ElseIf s = "/md5" Then
+            startMd5()
+            If Not Form58.Visible Then Me.Close()
+        ElseIf s = "/restart" Then
+            restartOCx64()
+            Me.Close()
+        ElseIf Strings.Left(s, 7) = "/export" Then
+            SaveFileDialog1.Filter = "Text (*.txt)|*.txt"
+            SaveFileDialog1.FileName = "Dateiliste.txt"
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then exportList(Mid(Trim(c), 8), SaveFileDialog1.FileName)
+            Me.Close()
+        ElseIf s = "/capture" Then
+            SaveFileDialog1.Filter = "PNG (*.png)|*.png|JPEG (*.jpg)|*.jpg|Bitmap (*.bmp)|*.bmp"
+            SaveFileDialog1.FileName = "Screenshot.png"
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then saveScreen(SaveFileDialog1.FileName)
+            Me.Close()
+        ElseIf s = "/color" Then
+            ColorDialog1.Color = Color.FromArgb(GetSetting("Operation Center x64 Platform", "Settings", "gui_colorR", 38), GetSetting("Operation Center x64 Platform", "Settings", "gui_colorG", 38), GetSetting("Operation Center x64 Platform", "Settings", "gui_colorB", 42))
+            If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then saveGuiColor(ColorDialog1.Color)
+            Me.Close()
+        ElseIf Strings.Left(s, 11) = "/bereinigen" Then
+            startTool("cleanmgr.exe /d " & Mid(Trim(c), 12, 1))
+            Me.Close()
+        ElseIf Strings.Left(s, 11) = "/checkdrive" Then
+            startTool("chkdsk.exe " & Mid(Trim(c), 12, 1) & ":")
+            Me.Close()
+        ElseIf s = "/datenrettung" Then
+            startTool("winfr.exe")
+            Me.Close()
+        ElseIf s = "/power" Then
+            monitorStandby()
+            Me.Close()
+        ElseIf s = "/ascii" Then
+            showJob(Form59)
+        ElseIf s = "/eclp" Then
+            showJob(Form60)
+        ElseIf s = "/textbausteine" Then
+            showJob(Form61)
+        ElseIf s = "/pc" Then
+            showJob(Form62)
+        ElseIf Strings.Left(s, 17) = "/speicherbelegung" Then
+            Form63.Label1.Text = Mid(Trim(c), 18, 1) & ":\"
+            showJob(Form63)
+        ElseIf s = "/feedback" Then
+            showJob(Form64)
         Else
             Me.Close()
         End If
