@@ -231,7 +231,7 @@ Partial Public Class Form1
             ' Column 3 shows the culture-formatted date, and column 6 holds a digits-only
             ' timestamp used as its sort key.
             sortDat = FormatDateTime(fileinfor.LastWriteTime, DateFormat.ShortDate) + " " + FormatDateTime(fileinfor.LastWriteTime, DateFormat.ShortTime)
-            Dim csvSD As String = fileinfor.LastWriteTime.ToString("yyyyMMddhhmmss")
+            Dim csvSD As String = fileinfor.LastWriteTime.ToString("yyyyMMddHHmmss")
 
             ' With no description file, descriptor keeps its empty value for every row.
             If descrInside = 2 Then
@@ -365,7 +365,7 @@ skipD11:
 
             sortDat = FormatDateTime(fileinfor.LastWriteTime, DateFormat.ShortDate) + " " + FormatDateTime(fileinfor.LastWriteTime, DateFormat.ShortTime)
 
-            Dim csvSD As String = fileinfor.LastWriteTime.ToString("yyyyMMddhhmmss")
+            Dim csvSD As String = fileinfor.LastWriteTime.ToString("yyyyMMddHHmmss")
 
             If fastRead = 0 Then
                 'ImageKey noch prüfen

@@ -230,6 +230,60 @@ Partial Public Class Form1
         Form41.ShowDialog()
 
     End Sub
+
+    Public Sub Verschieben()
+        ' On Error Resume Next
+        Form2.Fenster_Copy.Text = Form2.Fenster.Text
+        Me.Cursor = Cursors.WaitCursor
+        checkHideMenu()
+        Form2.Temp.Text = ""
+
+        prepareFileOPs()
+
+        If Form2.Fenster_Copy.Text <> Form2.Fenster.Text Then
+            End
+        End If
+        If Form2.DateiOps.Items.Count = 0 Then
+            Me.Cursor = Cursors.Arrow
+            Exit Sub
+        End If
+
+        secPathCheck()
+        ' With both panes shown, the default move target is the other pane's path.
+        If Dateifenster2.Visible Then
+            If Form2.Fenster.Text = "2" Then
+                FolderBrowserDialog1.SelectedPath = Form2.Location.Text
+            Else
+                FolderBrowserDialog1.SelectedPath = Form2.Location_b.Text
+            End If
+        End If
+
+        Form41.Close()
+        If ZweitesDateifensterToolStripMenuItem1.Checked Then
+            If Form2.Fenster.Text = "2" Then
+                Form41.TextBox1.Text = Form2.Location.Text
+            Else
+                Form41.TextBox1.Text = Form2.Location_b.Text
+            End If
+        End If
+        Form41.Opacity = 1
+
+        If Form2.lang.Text = "1" Then
+            Form41.Text = "Move"
+            Form41.Button2.Text = "Cancel"
+        Else
+            Form41.Text = "Verschieben"
+
+        End If
+        Form41.PictureBox1.Image = Form2.moveSym.Image
+
+
+        Me.Cursor = Cursors.Arrow
+
+        Form41.initForm()
+        Form41.ShowDialog()
+
+    End Sub
     Public Sub Löschen()
         ' On Error Resume Next
         Form2.Fenster_Copy.Text = Form2.Fenster.Text
@@ -427,6 +481,43 @@ Partial Public Class Form1
         Me.Opacity = 1
         Form7.initForm()
         Form7.ShowDialog()
+
+    End Sub
+
+    ''' <summary>
+    ''' Secure delete: every file of the selection, also inside selected folders, is overwritten
+    ''' with zeros of its own length before it is deleted.
+    ''' </summary>
+    Public Sub SicherLöschen()
+        On Error Resume Next
+        prepareFileOPs()
+        If Form2.DateiOps.Items.Count = 0 Then Exit Sub
+
+        Dim del
+        Dim anz As String = Strings.Right(Str(Form2.DateiOps.Items.Count), Len(Str(Form2.DateiOps.Items.Count)) - 1)
+        If Form2.lang.Text = "1" Then
+            del = MsgBox(anz & " element(s) will be overwritten and deleted." & vbCrLf & "Recovering is not possible. Do you want to continue?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Secure Delete")
+        Else
+            del = MsgBox(anz & " Element(e) werden überschrieben und gelöscht." & vbCrLf & "Eine Wiederherstellung ist nicht möglich. Möchten Sie fortfahren?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Sicher löschen")
+        End If
+        If del <> MsgBoxResult.Yes Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim p As String
+        For i = 0 To Form2.DateiOps.Items.Count - 1
+            p = Form2.DateiOps.Items(i).ToString
+            If Strings.Right(p, 1) = "\" Then
+                For Each f As String In My.Computer.FileSystem.GetFiles(p, FileIO.SearchOption.SearchAllSubDirectories)
+                    My.Computer.FileSystem.WriteAllBytes(f, New Byte(FileLen(f) - 1) {}, False)
+                Next
+                My.Computer.FileSystem.DeleteDirectory(p, FileIO.DeleteDirectoryOption.DeleteAllContents)
+            Else
+                My.Computer.FileSystem.WriteAllBytes(p, New Byte(FileLen(p) - 1) {}, False)
+                My.Computer.FileSystem.DeleteFile(p)
+            End If
+        Next
+        EinlesenLokal()
+        Me.Cursor = Cursors.Arrow
 
     End Sub
 

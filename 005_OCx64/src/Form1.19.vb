@@ -345,7 +345,7 @@ Partial Public Class Form1
             If v = Keys.Delete Then Löschen()
             If v = Keys.Add Then GruppeAuswählen()
             If v = Keys.Subtract Then GruppenauswahlAufheben()
-            If v = Keys.F1 Then OperationCenterHilfeToolStripMenuItem_Click(Me, e())
+            If v = Keys.F1 Then OperationCenterHilfeToolStripMenuItem_Click(Me, EventArgs.Empty)
             If v = Keys.F2 Then Umbenennen()
             If v = Keys.F3 Then
 
@@ -362,9 +362,9 @@ Partial Public Class Form1
             If v = Keys.F6 Then Verschieben()
 
 
-            If v = Keys.F7 Then OrdnerToolStripMenuItem_Click(Me, e())
+            If v = Keys.F7 Then OrdnerToolStripMenuItem_Click(Me, EventArgs.Empty)
             If v = Keys.F8 Then Löschen()
-            If v = 128 Then FotoverwaltungToolStripMenuItem_Click(Me, e())
+            If v = Keys.F9 Then FotoverwaltungToolStripMenuItem_Click(Me, EventArgs.Empty)
 
 
         End If

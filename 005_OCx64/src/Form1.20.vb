@@ -238,6 +238,133 @@ Partial Public Class Form1
         Timer9.Enabled = True
 
     End Sub
+    Private Sub ListView1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseUp
+        On Error Resume Next
+
+        ' Quickview is called with an empty name when the click leaves nothing selected.
+        If ListView1.SelectedItems.Count = 0 Then Quickview("", 1)
+
+    End Sub
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+        On Error Resume Next
+
+        Dim fileCheck As Integer
+
+        fileCheck = 0
+        ' During keyboard scrolling the existence check is left to the KeyUp handler, and only the
+        ' timer is restarted.
+        If scrollViaKeys = 1 Then GoTo 10
+        If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & ListView1.SelectedItems(0).Text) Then fileCheck = 1
+        If My.Computer.FileSystem.FileExists(Form2.Location.Text & ListView1.SelectedItems(0).Text) Then fileCheck = 1
+
+        If ListView1.SelectedItems(0).Text = ".." Then fileCheck = 1
+        If fileCheck = 0 Then
+            Call EinlesenLokal()
+            Exit Sub
+        End If
+10:
+        ' Disabling and re-enabling restarts the timer's interval. Rapid selection changes
+        ' therefore keep postponing its tick until selection settles.
+        Timer9.Enabled = False
+        Timer9.Enabled = True
+
+    End Sub
+
+    Private Sub ListView2_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView2.AfterLabelEdit
+        On Error Resume Next
+        If e.Label Is Nothing Then e.CancelEdit = True : Exit Sub
+        If labelEditOld = e.Label.ToString Then e.CancelEdit = True : Exit Sub
+        Dim NewIsFilefolder As Integer = 0
+        Dim OldIsFilefolder As Integer = 0
+        If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & labelEditOld) Then OldIsFilefolder = 1
+        If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & e.Label.ToString) Then NewIsFilefolder = 1
+        If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & e.Label.ToString) Then NewIsFilefolder = 1
+
+        ' Rename runs only when no file or folder with the new name exists; otherwise the old item
+        ' stays and the message below reports the failure.
+        If NewIsFilefolder = 0 Then
+            ' The item passes through the fixed name ___RENAME___TEMP; if the second step leaves
+            ' it there, the next line moves it back to its old name.
+            Rename(Form2.Location_b.Text & labelEditOld, Form2.Location_b.Text & "___RENAME___TEMP")
+            Rename(Form2.Location_b.Text & "___RENAME___TEMP", Form2.Location_b.Text & e.Label.ToString)
+            If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & "___RENAME___TEMP") Or My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & "___RENAME___TEMP") Then Rename(Form2.Location_b.Text & "___RENAME___TEMP", Form2.Location_b.Text & labelEditOld)
+        End If
+
+        ' Under On Error Resume Next a failed Rename raises nothing, so success is judged only by
+        ' whether the old path is gone.
+        If OldIsFilefolder = 1 Then
+            If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & labelEditOld) Then
+                e.CancelEdit = True
+                If Form2.lang.Text = "1" Then
+                    MsgBox("The folder could not be renamed.", vbCritical, "Rename")
+                Else
+                    MsgBox("Der Ordner konnte nicht umbenannt werden.", vbCritical, "Umbenennen")
+                End If
+            End If
+        Else
+            If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & labelEditOld) Then
+                e.CancelEdit = True
+                If Form2.lang.Text = "1" Then
+                    MsgBox("The file could not be renamed.", vbCritical, "Rename")
+                Else
+                    MsgBox("Die Datei konnte nicht umbenannt werden.", vbCritical, "Umbenennen")
+                End If
+            End If
+        End If
+    End Sub
+    Private Sub ListView2_BeforeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView2.BeforeLabelEdit
+        On Error Resume Next
+        ' GotFocus restarts Timer11 when focus arrives from the other pane; while it runs, label
+        ' edits are refused.
+        If Timer11.Enabled = True Then e.CancelEdit = True : Exit Sub
+        ' A leftover temp file would make the first rename step collide, so editing is refused
+        ' while it exists.
+        If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & "___RENAME___TEMP") Then e.CancelEdit = True : Exit Sub
+        ' The ".." parent entry is never renamed.
+        If ListView2.Items(e.Item).Text = ".." Then e.CancelEdit = True : Exit Sub
+        labelEditOld = ListView2.Items(e.Item).Text
+    End Sub
+
+    Private Sub ListView2_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView2.ColumnClick
+        On Error Resume Next
+        Form2.Fenster.Text = "2"
+        If e.Column = 0 Then
+            ' Coming from another column, the sorting is cycled and left at None, then the list is
+            ' reloaded so it shows the order EinlesenLokal produces.
+            If LastColumn2 = 0 Then : Else
+                LastColumn2 = 0
+                ListView2.Sorting = System.Windows.Forms.SortOrder.None
+                ListView2.Sorting = System.Windows.Forms.SortOrder.Descending
+                ListView2.Sorting = System.Windows.Forms.SortOrder.None
+                ListView2.Sorting = System.Windows.Forms.SortOrder.Descending
+                ListView2.Sorting = System.Windows.Forms.SortOrder.None
+                EinlesenLokal()
+                SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 0)
+                Exit Sub
+            End If
+            LastColumn2 = 0
+            If ListView2.Sorting = System.Windows.Forms.SortOrder.Descending Then
+                ListView2.Sorting = System.Windows.Forms.SortOrder.None
+                EinlesenLokal()
+                SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 0)
+            Else
+                ListView2.Sorting = System.Windows.Forms.SortOrder.Descending
+                setHighlight()
+                SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 5)
+            End If
+            Exit Sub
+        End If
+        ' A second click on the same column 1 to 4 does nothing; only the name column toggles.
+        If e.Column = LastColumn2 Then Exit Sub
+        ' Columns 1 and 3 pass 5 and 6 to the comparer, the numbers of the zero-width hidden
+        ' columns, while columns 2 and 4 pass their own number. The saved Sort value is the
+        ' clicked column, with 0 for the reloaded order and 5 for name descending.
+        If e.Column = 1 Then LastColumn2 = 1 : ListView2.ListViewItemSorter = New ListViewItemComparer(5) : SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 1)
+        If e.Column = 2 Then LastColumn2 = 2 : ListView2.ListViewItemSorter = New ListViewItemComparer(2) : SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 2)
+        If e.Column = 3 Then LastColumn2 = 3 : ListView2.ListViewItemSorter = New ListViewItemComparer(6) : SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 3)
+        If e.Column = 4 Then LastColumn2 = 4 : ListView2.ListViewItemSorter = New ListViewItemComparer(4) : SaveSetting("Operation Center x64 Platform", "Settings", "Sort2", 4)
+        setHighlight()
+    End Sub
 
 
     ''' <summary>

@@ -333,6 +333,40 @@ Partial Public Class Form1
             SaveSetting("Operation Center x64 Platform", "Settings", "Dateifenster_Breite", bWidth)
         End If
     End Sub
+    ' Panel5 is the splitter of the stacked panes, as Panel3 is of the side-by-side ones.
+    Private Sub Panel5_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel5.MouseDown
+        On Error Resume Next
+        hideMenus()
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+
+            oldY = e.Y
+
+        End If
+    End Sub
+
+    Private Sub Panel5_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel5.MouseMove
+        On Error Resume Next
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+
+            If Dateifenster1.Height - (oldY - e.Y) < 0 Then
+            Else
+                Dateifenster2.Height = Dateifenster2.Height + (oldY - e.Y)
+            End If
+            Timer2.Enabled = False
+            Timer2.Enabled = True
+        End If
+    End Sub
+
+    Private Sub Panel5_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Panel5.MouseUp
+        On Error Resume Next
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            Dim bHeight As Double
+            Dim aHeight As Integer
+            aHeight = Dateifenster1.Height + Dateifenster2.Height
+            bHeight = Dateifenster2.Height / CDbl(aHeight)
+            SaveSetting("Operation Center x64 Platform", "Settings", "Dateifenster_Breite", bHeight)
+        End If
+    End Sub
     Private Sub NavCDrv0_MouseDown(sender As Object, e As MouseEventArgs) Handles NavCDrv0.MouseDown
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Left Then

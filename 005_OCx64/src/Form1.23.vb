@@ -68,7 +68,7 @@ Partial Public Class Form1
   Me.Cursor=Cursors.Arrow
   Exit Sub
  End If
- If LCase(ToolStripTextBox1.Text.ToString) = "dir" Or LCase(Left(ToolStripTextBox1.Text.ToString, 4)) = "dir " Or LCase(ToolStripTextBox1.Text.ToString) = "attrib" Or LCase(Left(ToolStripTextBox1.Text.ToString, 7)) = "attrib " Then
+ If LCase(ToolStripTextBox1.Text.ToString) = "dir" Or LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 4)) = "dir " Or LCase(ToolStripTextBox1.Text.ToString) = "attrib" Or LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 7)) = "attrib " Then
   ' The batch file deletes itself as its last line, so while an earlier listing window still waits
   ' at its pause, a new dir or attrib command returns without doing anything.
   If My.Computer.FileSystem.FileExists(Form2.WorkDir.Text & "~rundir.bat") Then
@@ -80,10 +80,10 @@ Partial Public Class Form1
   If FORM2.Fenster.Text = "2" Then
    ' The drive is switched before chdir because chdir alone does not change the current drive in
    ' cmd. For example, "D:" comes first, then "chdir D:\data\".
-   PrintLine(1, "@" & Left(Form2.Location_b.Text, 2))
+   PrintLine(1, "@" & Strings.Left(Form2.Location_b.Text, 2))
    PrintLine(1, "@chdir " & Form2.Location_b.Text)
   Else
-   PrintLine(1, "@" & Left(Form2.Location.Text, 2))
+   PrintLine(1, "@" & Strings.Left(Form2.Location.Text, 2))
    PrintLine(1, "@chdir " & Form2.Location.Text)
   End If
   PrintLine(1, "@cls")
@@ -191,7 +191,7 @@ Partial Public Class Form1
  Dim Unsicher As Integer, Test As Integer
  Unsicher = 0
  If Len(ToolStripTextBox1.Text.ToString) = 2 Then
-  If Right(ToolStripTextBox1.Text.ToString, 1) = ":" Then
+  If Strings.Right(ToolStripTextBox1.Text.ToString, 1) = ":" Then
    ToolStripTextBox1.Text = ToolStripTextBox1.Text & "\"
   End If
  End If
@@ -199,28 +199,28 @@ Partial Public Class Form1
  ' backslash after it), "\\host" (backslash as the second character), and any text containing
  ' "..", including a name with two dots in a row.
  If Len(ToolStripTextBox1.Text.ToString) > 2 Then
-  If Left(ToolStripTextBox1.Text.ToString, 2) = ":\" Then
+  If Strings.Left(ToolStripTextBox1.Text.ToString, 2) = ":\" Then
    Unsicher = 1
   End If
-  If Right(Left(ToolStripTextBox1.Text.ToString, 2), 1) = "\" Then
+  If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, 2), 1) = "\" Then
    Unsicher = 1
   End If
-  If Right(Left(ToolStripTextBox1.Text.ToString, 2), 1) = ":" Then
-   If Right(Left(ToolStripTextBox1.Text.ToString, 3), 1) = "\" Then
+  If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, 2), 1) = ":" Then
+   If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, 3), 1) = "\" Then
    Else
     Unsicher = 1
    End If
   End If
   For Test = 1 To Len(ToolStripTextBox1.Text.ToString)
-   If Right(Left(ToolStripTextBox1.Text.ToString, Test), 2) = ".." Then
+   If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, Test), 2) = ".." Then
     Unsicher = 1
    End If
-   If Right(Left(ToolStripTextBox1.Text.ToString, Test), 3) = "\.\" Then
+   If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, Test), 3) = "\.\" Then
     Unsicher = 1
    End If
   Next Test
  End If
- If Left(ToolStripTextBox1.Text.ToString, 2) = ".\" Then
+ If Strings.Left(ToolStripTextBox1.Text.ToString, 2) = ".\" Then
   Unsicher = 1
  End If
  If Unsicher = 1 Then
@@ -233,37 +233,37 @@ Partial Public Class Form1
  End If
  Dim URLia As Integer
  URLia = 0
- If LCase(Left(ToolStripTextBox1.Text.ToString, 4)) = "www." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 4)) = "www." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 5)) = "www0." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 5)) = "www0." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 5)) = "www1." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 5)) = "www1." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 5)) = "www2." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 5)) = "www2." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 5)) = "www3." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 5)) = "www3." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 2)) = "m." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 2)) = "m." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 6)) = "mobil." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 6)) = "mobil." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 7)) = "mobile." Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 7)) = "mobile." Then
   URLia = 2
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 7)) = "http://" Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 7)) = "http://" Then
   URLia = 1
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 8)) = "https://" Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 8)) = "https://" Then
   URLia = 1
  End If
- If LCase(Left(ToolStripTextBox1.Text.ToString, 6)) = "ftp://" Then
+ If LCase(Strings.Left(ToolStripTextBox1.Text.ToString, 6)) = "ftp://" Then
    Me.Cursor=Cursors.WaitCursor
   ' The custom FTP program is used only if its stored path names an existing file. It is started
   ' without the typed address.
@@ -300,18 +300,18 @@ Partial Public Class Form1
   ' A drive path only gets its letter uppercased, so "c:\x" becomes "C:\x". A leading "\" joins
   ' the active pane's drive, so "\tools" becomes "D:\tools". Any other text is appended to the
   ' pane location, which always ends in "\", so "sub" under "D:\data\" becomes "D:\data\sub".
-  If Right(Left(ToolStripTextBox1.Text.ToString, 3), 2) = ":\" Then
-   Webia = UCase(Left(Webia, 1)) & Right(Webia, Len(Webia) - 1)
+  If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, 3), 2) = ":\" Then
+   Webia = UCase(Strings.Left(Webia, 1)) & Strings.Right(Webia, Len(Webia) - 1)
   Else
    If FORM2.Fenster.Text = "2" Then
-    If Left(ToolStripTextBox1.Text.ToString, 1) = "\" Then
-     Webia = Left(Form2.Location_b.Text, 2) & ToolStripTextBox1.Text.ToString
+    If Strings.Left(ToolStripTextBox1.Text.ToString, 1) = "\" Then
+     Webia = Strings.Left(Form2.Location_b.Text, 2) & ToolStripTextBox1.Text.ToString
     Else
      Webia = Form2.Location_b.Text & ToolStripTextBox1.Text.ToString
     End If
    Else
-    If Left(ToolStripTextBox1.Text.ToString, 1) = "\" Then
-     Webia = Left(Form2.Location.Text, 2) & ToolStripTextBox1.Text.ToString
+    If Strings.Left(ToolStripTextBox1.Text.ToString, 1) = "\" Then
+     Webia = Strings.Left(Form2.Location.Text, 2) & ToolStripTextBox1.Text.ToString
     Else
      Webia = Form2.Location.Text & ToolStripTextBox1.Text.ToString
     End If
@@ -337,7 +337,7 @@ Partial Public Class Form1
  End If
  If Typia = 1 Or Typia = 2 Then
   For Test = 1 To Len(Webia)
-   If Right(Left(Webia, Test), 1) = "/" Then
+   If Strings.Right(Strings.Left(Webia, Test), 1) = "/" Then
   Me.Cursor=Cursors.Arrow
     If FORM2.lang.Text = "1" Then
      Call MsgBox("Slashes are not allowed in local path data. Use a backslash (\) to sign path data.", vbCritical, "Open")
@@ -350,7 +350,7 @@ Partial Public Class Form1
  End If
  If Typia = 2 Then
   ' Pane locations always end with "\" so that the concatenation above joins correctly.
-  If Right(Webia, 1) = "\" Then
+  If Strings.Right(Webia, 1) = "\" Then
   Else
    Webia = Webia & "\"
   End If
@@ -407,9 +407,9 @@ Partial Public Class Form1
   FORM2.Fenster.Text = "1"
  End If
  If FORM2.Fenster.Text = "2" Then
-  FORM2.Location_b.Text = Left(NavCDrv4.Text, 2) & "\"
+  FORM2.Location_b.Text = Strings.Left(NavCDrv4.Text, 2) & "\"
  Else
-  FORM2.Location.Text = Left(NavCDrv4.Text, 2) & "\"
+  FORM2.Location.Text = Strings.Left(NavCDrv4.Text, 2) & "\"
  End If
  Call EinlesenLokal()
  NavContainer.Visible = False

@@ -396,6 +396,17 @@ Partial Public Class Form1
         Kopieren()
     End Sub
 
+    '-----Löschen-----
+    Private Sub ToolStripButton3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ToolStripButton3.MouseDown
+        On Error Resume Next
+        If e.Button = MouseButtons.Left Then
+        Else
+            Exit Sub
+        End If
+
+        Löschen()
+    End Sub
+
     '--SUCHE-----------------------------------------------------------------------------
     Private Sub LinkLabel7_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LinkLabel7.GotFocus
         On Error Resume Next

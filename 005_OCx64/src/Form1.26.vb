@@ -109,6 +109,36 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Views a file as the USB wizard (Form32) does: pictures in Form47, all other files in OCEdit.exe
+    ''' with "/v". An empty name views the file shown in the preview.
+    ''' </summary>
+    Public Sub Betrachten(ByVal dn As String)
+        On Error Resume Next
+        If dn = "" Then dn = lastQuickviewDn
+        If My.Computer.FileSystem.FileExists(dn) = False Then Exit Sub
+
+        Dim imageType As Integer = 2
+        For Each ext As String In New String() {".bmp", ".dib", ".gif", ".jpg", ".jpe", ".jpeg", ".png", ".tif", ".tiff", ".wmf", ".rle", ".ico"}
+            If LCase(Microsoft.VisualBasic.Right(dn, Len(ext))) = ext Then imageType = 1
+        Next
+
+        If imageType = 2 Then
+            Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & dn & "/v", AppWinStyle.NormalFocus, False, -1)
+        Else
+            Dim Str2 = "Betrachten"
+            If Form2.lang.Text = "1" Then
+                Str2 = "View"
+            End If
+            Dim fs As New IO.FileStream(dn, IO.FileMode.Open, IO.FileAccess.Read)
+            Form47.PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            fs.Close()
+            Form47.initForm()
+            Form47.Text = Dir(dn, vbReadOnly Or vbHidden Or vbSystem) & " - " & Str2
+            Form47.ShowDialog()
+        End If
+    End Sub
+
     Private Sub PfadInZwischenablageKopierenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles PfadInZwischenablageKopierenToolStripMenuItem.Click
         On Error Resume Next
 
@@ -362,6 +392,7 @@ Partial Public Class Form1
             cntA = cntA + 1
             passO = Dir()
         End While
+        EinlesenFavoriten()
 
         If cntA > 0 Then
             ' With bookmarks present, the whole ToolStrip12 is shown except for the spacer. With
@@ -479,6 +510,25 @@ Partial Public Class Form1
         Form26.initForm()
         Form26.ShowDialog()
 
+    End Sub
+
+    ''' <summary>
+    ''' The bookmarks are the *.Bookmark files in WorkDir; the active pane opens that folder, where
+    ''' they are renamed or deleted like any file.
+    ''' </summary>
+    Private Sub LesezeichenVerwaltenToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LesezeichenVerwaltenToolStripButton.Click
+        On Error Resume Next
+        Dim curWindow As String = Form2.Fenster.Text
+        FavMenu.Visible = False
+        Form2.Fenster.Text = curWindow
+        If curWindow = "2" Then
+            Form2.Location_b.Text = Form2.WorkDir.Text
+            ListView2.Focus()
+        Else
+            Form2.Location.Text = Form2.WorkDir.Text
+            ListView1.Focus()
+        End If
+        EinlesenLokal()
     End Sub
 
 End Class

@@ -126,6 +126,55 @@ Partial Public Class Form1
         tab1_tab = 0
         resizing(2)
     End Sub
+    ''' <summary>
+    ''' Slot 0 keeps the first tab of panel one in tab1_location0/tab1_contents0/tab1_max0, slot 1 the
+    ''' second in tab1_location/tab1_contents/tab1_max: the folder and the names selected in it.
+    ''' </summary>
+    Sub tab1Save(ByVal slot As Integer)
+        On Error Resume Next
+        Dim i As Integer
+        If slot = 0 Then
+            tab1_location0 = Form2.Location.Text
+            tab1_max0 = ListView1.SelectedItems.Count
+            For i = 0 To tab1_max0 - 1
+                tab1_contents0(i) = ListView1.SelectedItems(i).Text
+            Next
+        Else
+            tab1_location = Form2.Location.Text
+            tab1_max = ListView1.SelectedItems.Count
+            For i = 0 To tab1_max - 1
+                tab1_contents(i) = ListView1.SelectedItems(i).Text
+            Next
+        End If
+    End Sub
+    Sub tab1Load(ByVal slot As Integer)
+        On Error Resume Next
+        Dim i As Integer
+        Form2.Fenster.Text = "1"
+        If slot = 0 Then Form2.Location.Text = tab1_location0 Else Form2.Location.Text = tab1_location
+        EinlesenLokal()
+        For Each item As ListViewItem In ListView1.Items
+            If slot = 0 Then
+                For i = 0 To tab1_max0 - 1
+                    If item.Text = tab1_contents0(i) Then item.Selected = True
+                Next
+            Else
+                For i = 0 To tab1_max - 1
+                    If item.Text = tab1_contents(i) Then item.Selected = True
+                Next
+            End If
+        Next
+        ListView1.Focus()
+    End Sub
+    Private Sub Tab1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Tab1.MouseDown
+        On Error Resume Next
+        tab1_tab2close = 1
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            tab1click()
+        Else
+            Exit Sub
+        End If
+    End Sub
     Private Sub Tab2_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Tab2.MouseDown
         On Error Resume Next
         ' The first tab becomes the close target on any button, as the second tab does in
@@ -247,6 +296,46 @@ Partial Public Class Form1
         Tab2.BackColor = farbe1
         tab2_tab = 0
         resizing(2)
+    End Sub
+    ''' <summary>
+    ''' Slot 0 keeps the first tab of panel two in tab2_location0/tab2_contents0/tab2_max0, slot 1 the
+    ''' second in tab2_location/tab2_contents/tab2_max: the folder and the names selected in it.
+    ''' </summary>
+    Sub tab2Save(ByVal slot As Integer)
+        On Error Resume Next
+        Dim i As Integer
+        If slot = 0 Then
+            tab2_location0 = Form2.Location_b.Text
+            tab2_max0 = ListView2.SelectedItems.Count
+            For i = 0 To tab2_max0 - 1
+                tab2_contents0(i) = ListView2.SelectedItems(i).Text
+            Next
+        Else
+            tab2_location = Form2.Location_b.Text
+            tab2_max = ListView2.SelectedItems.Count
+            For i = 0 To tab2_max - 1
+                tab2_contents(i) = ListView2.SelectedItems(i).Text
+            Next
+        End If
+    End Sub
+    Sub tab2Load(ByVal slot As Integer)
+        On Error Resume Next
+        Dim i As Integer
+        Form2.Fenster.Text = "2"
+        If slot = 0 Then Form2.Location_b.Text = tab2_location0 Else Form2.Location_b.Text = tab2_location
+        EinlesenLokal()
+        For Each item As ListViewItem In ListView2.Items
+            If slot = 0 Then
+                For i = 0 To tab2_max0 - 1
+                    If item.Text = tab2_contents0(i) Then item.Selected = True
+                Next
+            Else
+                For i = 0 To tab2_max - 1
+                    If item.Text = tab2_contents(i) Then item.Selected = True
+                Next
+            End If
+        Next
+        ListView2.Focus()
     End Sub
     Private Sub ContextMenuStrip4_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip4.Opening
         On Error Resume Next

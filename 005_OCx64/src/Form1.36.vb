@@ -325,6 +325,151 @@ Partial Public Class Form1
 
 #Region "Feature: Favorite Bar"
 
+    ''' <summary>
+    ''' Each WorkDir\<name>.Bookmark holds the folder in its first line. Its name goes to the next
+    ''' of Fav0-Fav34 and to ListView3; the buttons left over are hidden.
+    ''' </summary>
+    Public Sub EinlesenFavoriten()
+        On Error Resume Next
+        Dim cntA As Integer = 0
+        ListView3.Items.Clear()
+        Dim passO As String = Dir(Form2.WorkDir.Text & "*.Bookmark")
+        While Not passO = "" And cntA < 35
+            passO = Microsoft.VisualBasic.Left(passO, Len(passO) - 9)
+            ToolStrip12.Items("Fav" & cntA).Text = passO
+            ToolStrip12.Items("Fav" & cntA).Visible = True
+            ListView3.Items.Add(passO)
+            cntA = cntA + 1
+            passO = Dir()
+        End While
+        For i As Integer = cntA To 34
+            ToolStrip12.Items("Fav" & i).Visible = False
+        Next
+    End Sub
+
+    Public Sub openFav(ByVal favName As String)
+        On Error Resume Next
+        Dim p As String = ""
+        FileOpen(1, Form2.WorkDir.Text & favName & ".Bookmark", OpenMode.Input)
+        p = LineInput(1)
+        FileClose(1)
+
+        Dim aktiveSeite As String = Form2.Fenster.Text
+        hideMenus()
+        Form2.Fenster.Text = aktiveSeite
+
+        If Microsoft.VisualBasic.Right(p, 1) <> "\" Then p = p & "\"
+
+        If Form2.Fenster.Text = "2" Then
+            Form2.Location_b.Text = p
+        Else
+            Form2.Location.Text = p
+        End If
+
+        EinlesenLokal()
+
+    End Sub
+
+    Private Sub Fav0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav0.Click
+        On Error Resume Next
+        openFav(Fav0.Text)
+    End Sub
+
+    Private Sub Fav1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav1.Click
+        On Error Resume Next
+        openFav(Fav1.Text)
+    End Sub
+
+    Private Sub Fav2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav2.Click
+        On Error Resume Next
+        openFav(Fav2.Text)
+    End Sub
+
+    Private Sub Fav3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav3.Click
+        On Error Resume Next
+        openFav(Fav3.Text)
+    End Sub
+
+    Private Sub Fav4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav4.Click
+        On Error Resume Next
+        openFav(Fav4.Text)
+    End Sub
+
+    Private Sub Fav5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav5.Click
+        On Error Resume Next
+        openFav(Fav5.Text)
+    End Sub
+
+    Private Sub Fav6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav6.Click
+        On Error Resume Next
+        openFav(Fav6.Text)
+    End Sub
+
+    Private Sub Fav7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav7.Click
+        On Error Resume Next
+        openFav(Fav7.Text)
+    End Sub
+
+    Private Sub Fav8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav8.Click
+        On Error Resume Next
+        openFav(Fav8.Text)
+    End Sub
+
+    Private Sub Fav9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav9.Click
+        On Error Resume Next
+        openFav(Fav9.Text)
+    End Sub
+
+    Private Sub Fav10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav10.Click
+        On Error Resume Next
+        openFav(Fav10.Text)
+    End Sub
+
+    Private Sub Fav11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav11.Click
+        On Error Resume Next
+        openFav(Fav11.Text)
+    End Sub
+
+    Private Sub Fav12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav12.Click
+        On Error Resume Next
+        openFav(Fav12.Text)
+    End Sub
+
+    Private Sub Fav13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav13.Click
+        On Error Resume Next
+        openFav(Fav13.Text)
+    End Sub
+
+    Private Sub Fav14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav14.Click
+        On Error Resume Next
+        openFav(Fav14.Text)
+    End Sub
+
+    Private Sub Fav15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav15.Click
+        On Error Resume Next
+        openFav(Fav15.Text)
+    End Sub
+
+    Private Sub Fav16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav16.Click
+        On Error Resume Next
+        openFav(Fav16.Text)
+    End Sub
+
+    Private Sub Fav17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav17.Click
+        On Error Resume Next
+        openFav(Fav17.Text)
+    End Sub
+
+    Private Sub Fav18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav18.Click
+        On Error Resume Next
+        openFav(Fav18.Text)
+    End Sub
+
+    Private Sub Fav19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav19.Click
+        On Error Resume Next
+        openFav(Fav19.Text)
+    End Sub
+
     Private Sub Fav20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Fav20.Click
         On Error Resume Next
         openFav(Fav20.Text)

@@ -232,6 +232,29 @@ Partial Public Class Form1
 		Ende()
 	End Sub
 
+	' Full screen: PictureBox6 minimises, PictureBox7 leaves full screen, PictureBox4 closes.
+	Private Sub PictureBox6_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox6.MouseDown
+		On Error Resume Next
+		If e.Button = MouseButtons.Left Then
+		Else : Exit Sub : End If
+		If BatteriestandToolStripMenuItem.Checked = True Then Form33.Hide()
+		Me.WindowState = FormWindowState.Minimized
+	End Sub
+
+	Private Sub PictureBox7_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox7.MouseDown
+		On Error Resume Next
+		If e.Button = MouseButtons.Left Then
+		Else : Exit Sub : End If
+		vollbildModus()
+	End Sub
+
+	Private Sub PictureBox4_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseDown
+		On Error Resume Next
+		If e.Button = MouseButtons.Left Then
+		Else : Exit Sub : End If
+		Ende()
+	End Sub
+
 
 	Private Sub Label2_DoubleClick(sender As Object, e As System.EventArgs) Handles Label2.DoubleClick
 		On Error Resume Next

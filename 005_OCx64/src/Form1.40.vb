@@ -12,7 +12,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private insideQuitting As Object
-    Private LastColumn2 As Object
 
     ''' <summary>
     ''' The name is saved before lastQuickviewDn is overwritten with ":/?". A Windows path cannot

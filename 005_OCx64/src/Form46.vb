@@ -20,7 +20,7 @@ Public Class Form46
             Loop
         Next
         Dim fehler As Integer = 0
-        Dim daten(20) As String
+        Dim daten(21) As String
         Dim vgl As Integer
         daten(0) = "OCx64.exe"
         daten(1) = "OCx64.exe.manifest"

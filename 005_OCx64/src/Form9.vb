@@ -154,7 +154,7 @@ Public Class Form9
                 Me.Label1.Text = Me.Label1.Text & vbCrLf & vbCrLf & "Dieses Produkt wurde lizenziert für:" & vbCrLf & "unbekannter Benutzer"
             End If
         End If
-        PictureBox1.Image = Form1.Icon.Clone()
+        PictureBox1.Image = Form1.Icon.ToBitmap()
         resizing()
         ' Each showing starts without the link choice from the last one.
         linkClicked = 0
