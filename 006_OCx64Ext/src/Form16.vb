@@ -449,6 +449,8 @@ Public Class Form16
                     My.Computer.Network.DownloadFile(url(zz) + tempNC, TextBox2.Text + target, "", "", True, tempTimeout, True, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                     ' A cancel in the progress dialog raises OperationCanceledException.
                     If TypeOf Err.GetException() Is OperationCanceledException Then b = 1
+                    ' Mono's run-time has no working progress dialog; the file is then fetched without it.
+                    If TypeOf Err.GetException() Is NullReferenceException Then My.Computer.Network.DownloadFile(url(zz) + tempNC, TextBox2.Text + target, "", "", False, tempTimeout, True)
 
                     If b = 1 Then
                         If (Form1.lang.Text = "1") Then

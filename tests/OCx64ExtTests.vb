@@ -1,0 +1,241 @@
+Imports System.Reflection
+Imports OCx64Ext.My.MyProject
+
+''' <summary>OCx64Ext: each switch's job, through the program's own forms.</summary>
+<Collection("UI")>
+Public Class OCx64ExtTests
+    Friend Shared ReadOnly WorkDir As String = FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\"
+
+    ''' <summary>Answers the next message box with the button that has this text.</summary>
+    Friend Shared Sub AnswerBox(answer As String)
+        ' Ui's closer would close the box first: it rests until this box is answered.
+        Dim closer = CType(GetType(Ui).GetField("_closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
+        If closer IsNot Nothing Then closer.Stop()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       t.Stop()
+                                       If closer IsNot Nothing Then closer.Start()
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = answer).PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    Friend Shared Sub SetField(target As Object, name As String, value As Object)
+        target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(target, value)
+    End Sub
+
+    ''' <summary>Serves a folder over HTTP on 127.0.0.1; url gets its address.</summary>
+    Friend Shared Function Serve(folder As String, ByRef url As String) As Process
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim p = Process.Start(New ProcessStartInfo("python3", "-m http.server " & port & " --bind 127.0.0.1 --directory " & folder) With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        url = "http://127.0.0.1:" & port & "/"
+        For i = 1 To 50
+            Try
+                Using c As New Net.WebClient
+                    c.DownloadString(url)
+                End Using
+                Exit For
+            Catch
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return p
+    End Function
+
+    ''' <summary>Runs OCx64Ext.exe with a switch, as the other programs start it.</summary>
+    Friend Shared Function Run(args As String) As Process
+        Return Process.Start(New ProcessStartInfo("mono", Chr(34) & Path.Combine(OCx64Ext.My.Application.Info.DirectoryPath, "OCx64Ext.exe") & Chr(34) & " " & args) With {.UseShellExecute = False})
+    End Function
+
+    ''' <summary>Waits for a registry value that another process writes.</summary>
+    Friend Shared Function WaitReg(section As String, key As String, ms As Integer) As String
+        Dim till = Now.AddMilliseconds(ms)
+        Do While Now < till
+            Dim v = GetSetting("Operation Center x64 Platform", section, key, "")
+            If v <> "" Then Return v
+            Ui.Pump(100)
+        Loop
+        Return ""
+    End Function
+
+    Private Function Search36(folder As String, text As String) As ListView
+        Dim f = Forms.Form36
+        f.Show()
+        SetField(f, "selPath", folder & "\")
+        f.TextBox1.Text = text
+        Ui.CallPrivate(f, "Button2_Click", f, EventArgs.Empty)
+        Return f.ListView1
+    End Function
+
+    Private Function Names(lv As ListView) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Search0_finds_names_in_subfolders_with_the_filters()
+        Ui.CloseBoxes()
+        Dim d = Ui.TempDir()
+        Directory.CreateDirectory(Path.Combine(d, "sub"))
+        File.WriteAllText(Path.Combine(d, "Urlaub1.txt"), "Strand")
+        File.WriteAllText(Path.Combine(d, "sub", "urlaub2.txt"), New String("x"c, 3000))
+        File.WriteAllText(Path.Combine(d, "other.txt"), "Urlaub")
+        File.WriteAllText(Path.Combine(d, ".urlaub3.txt"), "")
+        Forms.Form36 = Nothing
+        Dim lv = Search36(d, "urlaub")
+        Assert.Equal({"Urlaub1.txt", "urlaub2.txt"}, Names(lv).OrderBy(Function(s) s.ToLower()))
+        Dim it = lv.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "urlaub2.txt")
+        Assert.True(File.Exists(it.SubItems(1).Text & it.Text))
+        Assert.Equal("00000000000000003000", it.SubItems(6).Text)
+        Forms.Form36.TextBox3.Text = "2"
+        Assert.Equal({"urlaub2.txt"}, Names(Search36(d, "urlaub")))
+        Forms.Form36.TextBox3.Text = ""
+        Forms.Form36.TextBox2.Text = "strand"
+        Assert.Equal({"Urlaub1.txt"}, Names(Search36(d, "*.txt")))
+        Forms.Form36.TextBox2.Text = ""
+        Assert.Empty(Ui.Seen)
+    End Sub
+
+    <Fact>
+    Public Sub Search0_result_list_views_deletes_and_sorts()
+        Ui.CloseBoxes()
+        Dim d = Ui.TempDir()
+        Using b As New Drawing.Bitmap(4, 3)
+            b.Save(Path.Combine(d, "b.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
+        File.WriteAllText(Path.Combine(d, "a.txt"), New String("x"c, 10))
+        File.WriteAllText(Path.Combine(d, "c.txt"), New String("x"c, 9))
+        Forms.Form36 = Nothing
+        Dim lv = Search36(d, "*")
+        Dim f = Forms.Form36
+        ' Size sorts by the padded key: 9 bytes before 10 bytes.
+        Ui.CallPrivate(f, "ListView1_ColumnClick", f, New ColumnClickEventArgs(2))
+        lv.Sort()
+        Assert.Equal({"c.txt", "a.txt", "b.png"}, Names(lv))
+        ' View: a picture opens in the viewer Form2.
+        lv.Items(2).Selected = True
+        Dim shown As Drawing.Size
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               If Forms.Form2.Visible Then t.Stop() : shown = Forms.Form2.PictureBox1.Image.Size : Forms.Form2.Close()
+                           End Sub
+        t.Start()
+        Ui.CallPrivate(f, "BetrachtenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal(New Drawing.Size(4, 3), shown)
+        ' Delete asks first, then removes the file and its row.
+        lv.Items(0).Selected = True
+        AnswerBox("No")
+        Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.True(File.Exists(Path.Combine(d, "c.txt")))
+        AnswerBox("Yes")
+        Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.False(File.Exists(Path.Combine(d, "c.txt")))
+        Assert.Equal({"a.txt", "b.png"}, Names(lv))
+    End Sub
+
+    <Fact>
+    Public Sub Search1_lists_files_whose_description_matches()
+        Ui.CloseBoxes()
+        Dim d = Ui.TempDir()
+        Directory.CreateDirectory(Path.Combine(d, "fotos"))
+        File.WriteAllText(Path.Combine(d, "fotos", "a.jpg"), "")
+        File.WriteAllText(Path.Combine(d, "fotos", "b.jpg"), "")
+        File.WriteAllLines(Path.Combine(d, "fotos", "Descriptions.oc"), {"a.jpg", "Ferien am Meer", "b.jpg", "Steuer", "gone.jpg", "Meer ohne Datei"})
+        Forms.Form36 = Nothing
+        Forms.Form36.Show()
+        Forms.Form36.search1()
+        Dim lv = Search36(d, "meer")
+        Assert.Equal({"a.jpg"}, Names(lv))
+        Assert.Equal("Ferien am Meer", lv.Items(0).SubItems(5).Text)
+        Assert.True(lv.Columns(5).Width > 0)
+    End Sub
+
+    <Fact>
+    Public Sub Download_fetches_the_URLs_into_the_folder()
+        Ui.CloseBoxes()
+        Dim src = Ui.TempDir(), dst = Ui.TempDir()
+        File.WriteAllText(Path.Combine(src, "eins.txt"), "erste Datei")
+        Dim url As String = ""
+        Dim server = Serve(src, url)
+        Try
+            Ui.SetReg("Timestamp", "download", "")
+            Dim f = Forms.Form16
+            f.Show()
+            f.TextBox1.Text = url & "eins.txt" & vbCrLf & url & "fehlt.txt"
+            f.TextBox2.Text = dst & "\"
+            Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Assert.Equal("erste Datei", File.ReadAllText(Path.Combine(dst, "eins.txt")))
+            Assert.False(File.Exists(Path.Combine(dst, "fehlt.txt")))
+            Assert.Equal({"Mindestens ein Download ist fehlgeschlagen."}, Ui.Seen)
+            Assert.Equal(dst & "\", GetSetting("Operation Center x64 Platform", "Temporary", "Download_Pfad"))
+        Finally
+            server.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Website_crawls_with_robots_txt_and_downloads_the_pages()
+        Ui.CloseBoxes()
+        Dim site = Ui.TempDir(), dst = Ui.TempDir()
+        Directory.CreateDirectory(WorkDir)
+        Directory.CreateDirectory(Path.Combine(site, "privat"))
+        File.WriteAllText(Path.Combine(site, "robots.txt"), "User-agent: *" & vbLf & "Disallow: /privat/" & vbLf)
+        File.WriteAllText(Path.Combine(site, "index.html"), "<html><a href=""privat/x.html"">x</a> <a href=""a.html"">a</a></html>")
+        File.WriteAllText(Path.Combine(site, "a.html"), "<html><a href=""b.html"">b</a></html>")
+        File.WriteAllText(Path.Combine(site, "b.html"), "<html>B</html>")
+        File.WriteAllText(Path.Combine(site, "privat", "x.html"), "<html>X</html>")
+        Dim url As String = ""
+        Dim server = Serve(site, url)
+        Try
+            Ui.SetReg("Timestamp", "website", "")
+            Dim f = Forms.Form40
+            f.Show()
+            f.TextBox1.Text = url
+            Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Dim found = f.CheckedListBox1.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray()
+            Assert.Contains(url & "b.html", found)
+            ' The disallowed page is passed over, not read again and again: each page counts once.
+            Assert.Equal({url, url & "privat/x.html", url & "a.html", url & "b.html"}, Forms.Form41.listDone.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            f.TextBox2.Text = dst & "\"
+            Ui.CallPrivate(f, "LinkLabel4_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Assert.Equal("<html>B</html>", File.ReadAllText(Path.Combine(dst, "b.html")))
+            Assert.True(File.Exists(Path.Combine(dst, "a.html")))
+        Finally
+            server.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Helpext_shows_the_handed_over_text_and_follows_updates()
+        Ui.CloseBoxes()
+        Ui.SetReg("Timestamp", "helpext", "")
+        Ui.SetReg("Temporary", "HelpExt", "{\rtf1 Erster Text}")
+        Dim f = Forms.Form48
+        f.initForm()
+        Assert.Equal("Erster Text", f.RichTextBox1.Text.Trim())
+        Ui.SetReg("Temporary", "HelpExt", "{\rtf1 Zweiter Text}")
+        Ui.SetReg("Temporary", "update_helpext", "1")
+        Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
+        Assert.Equal("Zweiter Text", f.RichTextBox1.Text.Trim())
+        Ui.SetReg("Timestamp", "helpext", "")
+    End Sub
+
+    <Fact>
+    Public Sub Dotnet452_answers_in_the_registry()
+        Ui.SetReg("Temporary", ".net452", "")
+        Dim p = Run("/dotnet452")
+        Try
+            ' Mono has no .NET Framework setup key, so the answer is 0 ("missing").
+            Assert.Equal("0", WaitReg("Temporary", ".net452", 20000))
+        Finally
+            If Not p.HasExited Then p.Kill()
+        End Try
+    End Sub
+
+End Class
