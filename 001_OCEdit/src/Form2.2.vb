@@ -294,6 +294,8 @@ Partial Public Class Form2
             ' When the caret is at 0 with nothing selected, n keeps its value. That is 0 on the
             ' first pass, which makes the search start at the top of the text.
             If RichTextBox1.SelectionStart + RichTextBox1.SelectionLength = 0 Then
+            ElseIf RichTextBox1.SelectionLength = 0 Then
+                n = RichTextBox1.SelectionStart + 1
             Else
                 n = RichTextBox1.SelectionStart + 2
             End If
@@ -406,6 +408,7 @@ Partial Public Class Form2
             ' In table mode the cell value is copied first and then blanked.
             Clipboard.SetText(DataGridView1.CurrentCell.Value)
             DataGridView1.CurrentCell.Value = ""
+            afterFieldEdit()
         Else
             If isRichtext = 1 Then
                 Clipboard.SetText(RichTextBox1.SelectedRtf)
@@ -424,6 +427,7 @@ Partial Public Class Form2
         hideMenus()
         If isCSV = 1 Then
             DataGridView1.CurrentCell.Value = ""
+            afterFieldEdit()
         Else
             RichTextBox1.SelectedText = ""
         End If
@@ -514,8 +518,8 @@ Partial Public Class Form2
                 End If
             End If
             Cursor = Cursors.Arrow
+            changed = 0
         End If
-        changed = 0
         updateStatus()
 
         If stat = 1 Then

@@ -20,11 +20,10 @@ Partial Public Class Form2
         hideMenus()
 
         SaveFileDialog1.Filter = "CSV-Dateien (*.csv)|*.csv|Alle Dateien (*.*)|*.*"
-        If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Me.Cursor = Cursors.WaitCursor
-            Call saveCSV(SaveFileDialog1.FileName)
-            Me.Cursor = Cursors.Arrow
-        End If
+        If SaveFileDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Me.Cursor = Cursors.WaitCursor
+        Call saveCSV(SaveFileDialog1.FileName)
+        Me.Cursor = Cursors.Arrow
         dateiName = SaveFileDialog1.FileName
 
         If Form3.lang.Text = "1" Then
@@ -307,6 +306,7 @@ Partial Public Class Form2
 
         End If
 
+        changed = 0
     End Sub
 
 
@@ -347,6 +347,8 @@ Partial Public Class Form2
                     columnnumber = columnnumber + 1
                 End If
             Next so
+            ' A last field without a ';' after it is a column too.
+            If cellvalue <> "" And Strings.Right(cellvalue, 1) <> ";" Then columnnumber = columnnumber + 1
 
 
             If columnnumber > DataGridView1.ColumnCount Then
@@ -395,6 +397,13 @@ Partial Public Class Form2
                 End If
 20:
             Next i
+
+            ' The last field of a line without a ';' after it.
+            If cellText <> "" Then
+                DataGridView1(columnnumber, curRow).Value = cellText
+                cellText = ""
+                columnnumber = columnnumber + 1
+            End If
 
             If columnnumber > DataGridView1.ColumnCount Then
                 DataGridView1.ColumnCount = columnnumber

@@ -255,6 +255,7 @@ Partial Public Class Form2
         ' Menu states are refreshed each time the menu opens, so they match the current selection.
         If RichTextBox1.CanUndo = True Then RückgängigToolStripMenuItem1.Enabled = True Else RückgängigToolStripMenuItem1.Enabled = False
         If RichTextBox1.SelectionProtected = True Then AuswahlvorÄnderungenSchützenToolStripMenuItem.Checked = True Else AuswahlvorÄnderungenSchützenToolStripMenuItem.Checked = False
+        If isRichtext = 1 Then OhneFormatierungToolStripMenuItem.Enabled = True Else OhneFormatierungToolStripMenuItem.Enabled = False
     End Sub
 
     Private Sub AllesmarkierenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AllesmarkierenToolStripMenuItem.Click

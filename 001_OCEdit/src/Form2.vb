@@ -61,6 +61,7 @@ Partial Public Class Form2
         hideMenus()
         If isCSV = 1 Then
             DataGridView1.CurrentCell.Value = Clipboard.GetText()
+            afterFieldEdit()
         Else
             If isRichtext = 1 Then
                 If LCase(Strings.Left(Clipboard.GetText(), 5)) = "{\rtf" Then
