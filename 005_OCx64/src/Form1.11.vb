@@ -31,8 +31,12 @@ Partial Public Class Form1
         resizing(1)
     End Sub
 
+    ' Under Mono, Application.Exit raises FormClosing again, which calls Ende again: it runs once.
+    Dim endeRunning As Integer = 0
     Public Sub Ende()
         On Error Resume Next
+        If endeRunning = 1 Then Exit Sub
+        endeRunning = 1
         My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text + "~apps.tmp")
         My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text + "~webcam.tmp")
         My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text + "~runcmd.tmp")

@@ -331,9 +331,9 @@ Partial Public Class Form1
         PluginK3ToolStripMenuItem.Visible = False
         PluginK4ToolStripMenuItem.Visible = False
         PluginK5ToolStripMenuItem.Visible = False
-        ToolStripMenuItem8.Visible = False
+        ToolStripMenuItem17.Visible = False
         ToolStripMenuItem10.Visible = False
-        ToolStripMenuItem12.Visible = False
+        ToolStripMenuItem23.Visible = False
 
         y = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         y = y & "\Operation Center x64 Platform\Plug-Ins\"
@@ -488,7 +488,7 @@ Partial Public Class Form1
 
         ' The counters start at 1, so a value above 1 means at least one entry was added to that
         ' menu and its separator is shown.
-        If PD > 1 Then ToolStripMenuItem8.Visible = True
+        If PD > 1 Then ToolStripMenuItem17.Visible = True
         If PE > 1 Then ToolStripMenuItem10.Visible = True
         If PK > 1 Then ToolStripMenuItem23.Visible = True
 

@@ -385,10 +385,14 @@ Partial Public Class Form1
 
         If Taste = 2 Then
 
+            ' The description column of the active pane decides.
+            Dim lvKeys As ListView = ListView1
+            If Form2.Fenster.Text = "2" Then lvKeys = ListView2
+
             If Form2.lang.Text = "1" Then
 
                 ' Ctrl+F7 is listed only while the description column is wide enough to be shown.
-                If Me.ListView2.Columns(4).Width > 1 Then
+                If lvKeys.Columns(4).Width > 1 Then
 
                     Label3.Text = "Ctrl+F1: List     Ctrl+F2: Details     Ctrl+F3 Sort by Name     Ctrl+F4 Sort by Size     Ctrl+F5 Sort by Type     Ctrl+F6 Sort by Date     Ctrl+F7 Sort by Description"
 
@@ -398,7 +402,7 @@ Partial Public Class Form1
                 End If
 
             Else
-                If Me.ListView1.Columns(4).Width > 1 Then
+                If lvKeys.Columns(4).Width > 1 Then
                     Label3.Text = "Strg+F1: Liste     Strg+F2: Details     Strg+F3 Sortieren nach Name     Strg+F4 Sortieren nach Größe     Strg+F5 Sortieren nach Typ     Strg+F6 Sortieren nach Datum     Strg+F7 Sortieren nach Beschreibung"
 
                 Else

@@ -523,8 +523,50 @@ Partial Public Class Form1
         If ok = 1 Then Form2.DateiOps.Items.Add(dn)
     End Sub
 
+    ''' <summary>
+    ''' Prints the file that Drucken chose: a picture fitted into the margins, any other file as
+    ''' text (RTF through a RichTextBox), page after page. printRest keeps the text still to print.
+    ''' </summary>
+    Dim printRest As String = Nothing
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        On Error Resume Next
+        Dim d As String
+        If Form2.Fenster.Text = "2" Then
+            d = Form2.Location_b.Text + ListView2.SelectedItems.Item(0).Text
+        Else
+            d = Form2.Location.Text + ListView1.SelectedItems.Item(0).Text
+        End If
 
+        If printRest Is Nothing Then
+            Dim img As Image = Nothing
+            Dim fs As New IO.FileStream(d, IO.FileMode.Open, IO.FileAccess.Read)
+            img = Image.FromStream(fs)
+            fs.Close()
+            If img IsNot Nothing Then
+                ' The picture keeps its aspect ratio inside the margin bounds.
+                Dim z As Double = Math.Min(e.MarginBounds.Width / img.Width, e.MarginBounds.Height / img.Height)
+                e.Graphics.DrawImage(img, e.MarginBounds.Left, e.MarginBounds.Top, CInt(img.Width * z), CInt(img.Height * z))
+                img.Dispose()
+                e.HasMorePages = False
+                Exit Sub
+            End If
+            If LCase(Strings.Right(d, 4)) = ".rtf" Then
+                Dim rtb As New RichTextBox
+                rtb.LoadFile(d)
+                printRest = rtb.Text
+                rtb.Dispose()
+            Else
+                printRest = My.Computer.FileSystem.ReadAllText(d)
+            End If
+        End If
+
+        Dim printFont As New Font("Courier New", 10)
+        Dim chars, lines As Integer
+        e.Graphics.MeasureString(printRest, printFont, e.MarginBounds.Size, StringFormat.GenericTypographic, chars, lines)
+        e.Graphics.DrawString(Strings.Left(printRest, chars), printFont, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        printRest = Mid(printRest, chars + 1)
+        e.HasMorePages = (printRest <> "")
+        If Not e.HasMorePages Then printRest = Nothing
     End Sub
 
     ''' <summary>

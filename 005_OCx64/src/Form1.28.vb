@@ -15,10 +15,10 @@ Partial Public Class Form1
         If t = "In anderes Fenster verschieben" Or t = "Move to other file window" Then
             Call moveToOtherWindow()
         End If
-        If t = "Datei bearbeiten" Or t = "Edit this file" Then
+        If t = "Diese Datei bearbeiten" Or t = "Edit this file" Then
             Call Bearbeiten()
         End If
-        If t = "Datei drucken" Or t = "Print this file" Then
+        If t = "Diese Datei drucken" Or t = "Print this file" Then
             Call Drucken()
         End If
         If t = "ZIP-Archiv extrahieren" Or t = "Extract ZIP archive" Then
