@@ -163,10 +163,11 @@ Partial Public Class Form2
 
             ' Works on Form3.editField so SelectAll and the colour change never move
             ' RichTextBox1's selection. Only the final Rtf copy touches the visible box.
-            Form3.editField.Rtf = RichTextBox1.Rtf
+            Form3.editField.Text = RichTextBox1.Text
             Form3.editField.SelectAll()
             Form3.editField.SelectionColor = Color.Black
             RichTextBox1.Rtf = Form3.editField.Rtf
+            cutRtfEnd()
 
             RichTextBox1.SelectionStart = curPos
             RichTextBox1.SelectionLength = curLength
@@ -193,7 +194,7 @@ Partial Public Class Form2
         Dim curPos As Integer = RichTextBox1.SelectionStart
         Dim curLength As Integer = RichTextBox1.SelectionLength
 
-        Form3.editField.Rtf = RichTextBox1.Rtf
+        Form3.editField.Text = RichTextBox1.Text
         Form3.editField.SelectAll()
         Form3.editField.SelectionColor = Color.FromArgb(32, 32, 32)
 
@@ -281,6 +282,7 @@ Partial Public Class Form2
         ' Assigning Rtf replaces the whole content and resets the caret. The selection and the
         ' changed flag are put back so recolouring alone leaves both as they were.
         RichTextBox1.Rtf = Form3.editField.Rtf
+        cutRtfEnd()
         RichTextBox1.SelectionStart = curPos
         RichTextBox1.SelectionLength = curLength
         changed = tempChanged

@@ -9,6 +9,12 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
+        ' Runs once: a window that was already started with its own command line keeps it.
+        If ComboBox1.Items.Count = 0 Then starten(Command())
+    End Sub
+
+    Sub starten(befehl As String)
+        On Error Resume Next
         If GetSetting("Operation Center x64 Platform", "Boot", "Language", "") = "EN" Then Form3.lang.Text = "1"
         If Form3.lang.Text = "1" Then englischeTexte()
         loadDesign()
@@ -23,7 +29,7 @@ Partial Public Class Form2
         standardWidth = Me.Width
         standardHeight = Me.Height
 
-        Dim datei As String = Trim(Replace(Command(), """", ""))
+        Dim datei As String = Trim(Replace(befehl, """", ""))
         If LCase(Strings.Right(datei, 2)) = "/v" Then
             isViewOnly = 1
             datei = Trim(Strings.Left(datei, Len(datei) - 2))
@@ -36,14 +42,11 @@ Partial Public Class Form2
             Me.Text = "Bearbeiten"
         End If
         If isViewOnly = 1 And Form3.lang.Text = "1" Then Me.Text = "View"
-        If datei = "" Then
-            convertToText()
-            freshWindow = 1
-        Else
-            loadAtStart(datei)
-        End If
+        If datei = "" Then convertToText() Else loadAtStart(datei)
         If SyntaxHervorhebungToolStripButton.Checked = True Then syntaxHervorhebung()
         changed = 0
+        ' An empty window loads the file that Open chooses itself.
+        If datei = "" Then freshWindow = 1
         updateStatus()
         Resizing()
         Timer3.Enabled = True
@@ -161,6 +164,18 @@ Partial Public Class Form2
         End If
         RichTextBox1.Top = 0
         RichTextBox1.Height = Panel1.Height
+    End Sub
+
+    ''' <summary>
+    ''' Mono's RTF import adds an empty line for the closing \par of the plain text copied from
+    ''' editField: it is cut off again.
+    ''' </summary>
+    Sub cutRtfEnd()
+        On Error Resume Next
+        If Len(RichTextBox1.Text) > Len(Form3.editField.Text) Then
+            RichTextBox1.Select(Len(Form3.editField.Text), Len(RichTextBox1.Text))
+            RichTextBox1.SelectedText = ""
+        End If
     End Sub
 
     Private Sub Form2_Resize(sender As Object, e As EventArgs) Handles Me.Resize
