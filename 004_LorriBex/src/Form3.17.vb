@@ -39,9 +39,9 @@ Partial Public Class Form3
         End If
 
         ' A second character of ":" marks a drive entry. Only the first two characters are kept,
-        ' so "D: (Photos)" opens "D:\".
-        If Strings.Right(Strings.Left(ListView1.SelectedItems(0).Text, 2), 1) = ":" Then
-            Form4.Location.Text = Strings.Left(ListView1.SelectedItems(0).Text, 2) & "\"
+        ' so "D: (Photos)" opens "D:\"; the Linux root "/" opens "\".
+        If Strings.Right(Strings.Left(ListView1.SelectedItems(0).Text, 2), 1) = ":" Or ListView1.SelectedItems(0).Text = "/" Then
+            Form4.Location.Text = Strings.Left(Replace(ListView1.SelectedItems(0).Text, "/", ""), 2) & "\"
             EinlesenLokal()
             ListView1.Visible = True
             ListView1.Focus()

@@ -139,7 +139,7 @@ Partial Public Class Form3
                 Using g As Graphics = Graphics.FromImage(img)
                     g.DrawImage(Form4.tempField.Image, destinationPoints)
                 End Using
-                img.Save(Form4.Thumbnails.Text & fn_bin, System.Drawing.Imaging.ImageFormat.Png)
+                img.Save(Strings.Replace(Form4.Thumbnails.Text & fn_bin, "\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
 
                 FileOpen(1, Form4.Thumbnails.Text & fn_bin & ".info", OpenMode.Output)
                 ' The first line must be the modified date, because that line is what the check

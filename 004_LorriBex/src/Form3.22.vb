@@ -215,6 +215,8 @@ Partial Public Class Form3
             headd.Text = Strings.Left(Form4.Location.Text, 3)
             headd.Tag = Strings.Left(Form4.Location.Text, 3)
         End If
+        ' A Linux path such as "\home\fotos\" has the root "\".
+        If Strings.Left(headd.Tag, 1) = "\" Then headd.Text = "\" : headd.Tag = "\"
         ' The empty child gives the root an expand marker before its real subfolders are read.
         headd.Nodes.Add("")
         Form31.TreeView1.Nodes.Add(headd)

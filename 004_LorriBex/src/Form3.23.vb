@@ -129,7 +129,7 @@ Partial Public Class Form3
 
         My.Computer.FileSystem.DeleteFile(importantSaveData & "Operation Center Wallpaper.png")
 
-        Typ.Save(importantSaveData & "Operation Center Wallpaper.png", Imaging.ImageFormat.Png)
+        Typ.Save(Strings.Replace(importantSaveData & "Operation Center Wallpaper.png", "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
 
         Form4.tempField.Image = Form4.Clear.Image.Clone
         ' The helper is started with /wallpaper only after the PNG has been written.

@@ -338,7 +338,7 @@ Partial Public Class Form3
         Form4.SortField.Items.Clear()
         ' With the Directory attribute, Dir also returns files, so each name is checked with
         ' Directory.Exists.
-        tmpFile = Dir(Form4.Location.Text, FileAttribute.ReadOnly + FileAttribute.Hidden + FileAttribute.System + FileAttribute.Directory)
+        tmpFile = Dir(Replace(Form4.Location.Text, "\", Path.DirectorySeparatorChar), FileAttribute.ReadOnly + FileAttribute.Hidden + FileAttribute.System + FileAttribute.Directory)
         Do Until tmpFile = ""
             If Directory.Exists(Form4.Location.Text & tmpFile) Then
                 If hidden = 1 Then
@@ -363,10 +363,13 @@ Partial Public Class Form3
         Next t
         drives = DriveInfo.GetDrives()
         For Each drive As System.IO.DriveInfo In drives
+            ' On Linux the root "/" is the drive, labelled with its own name; the other mount points
+            ' are folders below it.
+            If drive.Name <> "/" And Strings.Left(drive.Name, 1) = "/" Then Continue For
             ' The drive name is cut to two characters and the volume label, if any, is appended,
             ' e.g. "C:\" with label "System" becomes "C: [System]".
             driveStr = Microsoft.VisualBasic.Left(drive.Name, 2)
-            If Microsoft.VisualBasic.Len(drive.VolumeLabel) > 0 Then
+            If Microsoft.VisualBasic.Len(drive.VolumeLabel) > 0 And drive.VolumeLabel <> drive.Name Then
                 driveStr = driveStr & " [" & drive.VolumeLabel & "]"
             End If
             ListView1.Items.Add(driveStr, "Laufwerk")

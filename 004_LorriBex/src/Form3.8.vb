@@ -418,7 +418,7 @@ loadImage:
             ' FileExists check above looks for. PNG keeps the transparent border. The .info lines
             ' must stay in the order they are read at the top of the loop: timestamp first, size
             ' second.
-            thumbIcon.Save(Form4.Thumbnails.Text & tempTN, Imaging.ImageFormat.Png)
+            thumbIcon.Save(Strings.Replace(Form4.Thumbnails.Text & tempTN, "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
             FileOpen(1, Form4.Thumbnails.Text & tempTN & ".info", OpenMode.Output)
             ' FileDateTime gives the last-write time, the same source the comparison above uses,
             ' so an unchanged photo matches on the next load.
