@@ -238,4 +238,120 @@ Public Class OCx64ExtTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Multiplefiles_lists_every_location_of_names_found_twice()
+        Ui.CloseBoxes()
+        Directory.CreateDirectory(WorkDir)
+        Dim d = Ui.TempDir()
+        For Each p In {"x/a.txt", "y/a.txt", "x/b.txt", "y/c.txt", "z/c.txt"}
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(d, p)))
+            File.WriteAllText(Path.Combine(d, p), p)
+        Next
+        Ui.SetReg("Timestamp", "multiple", "")
+        Dim rows As String() = Nothing
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Not Forms.Form51.Visible Then Exit Sub
+                               t.Stop()
+                               rows = Forms.Form51.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & "|" & Path.GetFileName(i.SubItems(1).Text.TrimEnd("\"c, "/"c))).OrderBy(Function(r) r).ToArray()
+                               Forms.Form51.Timer1.Enabled = False
+                               ' Closing the list ends the program (Application.Exit): the test only hides it.
+                               RemoveHandler Forms.Form51.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), Forms.Form51, GetType(OCx64Ext.Form51).GetMethod("Form51_FormClosing", BindingFlags.NonPublic Or BindingFlags.Instance)), FormClosingEventHandler)
+                               Forms.Form51.Hide()
+                           End Sub
+        t.Start()
+        Dim f = Forms.Form49
+        f.TextBox1.Text = d
+        f.Show()
+        Ui.CallPrivate(f, "Button2_Click", f, EventArgs.Empty)
+        For i = 1 To 100
+            If rows IsNot Nothing Then Exit For
+            Ui.Pump(100)
+        Next
+        Assert.Equal({"a.txt|x", "a.txt|y", "c.txt|y", "c.txt|z"}, rows)
+        Ui.SetReg("Timestamp", "multiple", "")
+    End Sub
+
+    ''' <summary>A 6x4 JPEG, grey, whose EXIF says "turn 90 degrees clockwise" (orientation 6).</summary>
+    Friend Shared Sub TurnedJpeg(file As String)
+        Using b As New Drawing.Bitmap(6, 4), ms As New MemoryStream
+            Using g = Drawing.Graphics.FromImage(b)
+                g.Clear(Drawing.Color.FromArgb(100, 100, 100))
+            End Using
+            b.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
+            Dim j = ms.ToArray()
+            Dim app1 As Byte() = {&HFF, &HE1, 0, 34, AscW("E"c), AscW("x"c), AscW("i"c), AscW("f"c), 0, 0, AscW("I"c), AscW("I"c), &H2A, 0, 8, 0, 0, 0, 1, 0, &H12, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+            IO.File.WriteAllBytes(file, j.Take(2).Concat(app1).Concat(j.Skip(2)).ToArray())
+        End Using
+    End Sub
+
+    Private Sub WriteSlideshow(ParamArray pictures() As String)
+        Directory.CreateDirectory(WorkDir)
+        File.WriteAllLines(WorkDir & "~slideshow.tmp", pictures)
+    End Sub
+
+    <Fact>
+    Public Sub Slideshow_shows_the_pictures_turned_and_Esc_ends_it()
+        Ui.CloseBoxes()
+        Dim d = Ui.TempDir()
+        TurnedJpeg(Path.Combine(d, "p1.jpg"))
+        WriteSlideshow(Path.Combine(d, "p1.jpg"))
+        Ui.SetReg("Settings", "Dia_Schau_Effekt", "kein")
+        Forms.Form1.startSlideshow()
+        Dim f = Forms.Form42
+        For i = 1 To 150
+            If f.Leinwand.Image IsNot Nothing Then Exit For
+            Ui.Pump(100)
+        Next
+        Assert.Equal(New Drawing.Size(4, 6), f.Leinwand.Image.Size)
+        Ui.CallPrivate(f, "Form42_KeyDown", f, New KeyEventArgs(Keys.Escape))
+        Ui.Pump(1000)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Slideshow_with_fire_effect_tints_the_pictures_and_closes_the_fire()
+        Ui.CloseBoxes()
+        Dim d = Ui.TempDir()
+        TurnedJpeg(Path.Combine(d, "p1.jpg"))
+        WriteSlideshow(Path.Combine(d, "p1.jpg"))
+        Ui.SetReg("Settings", "Dia_Schau_Effekt", "Feuer")
+        Ui.SetReg("Temporary", "Dia_Schau_Fire_Start", "0")
+        Try
+            Forms.Form1.startSlideshow()
+            Dim f = Forms.Form56
+            For i = 1 To 200
+                If f.Leinwand.Image IsNot Nothing Then Exit For
+                Ui.Pump(100)
+            Next
+            Dim px = CType(f.Leinwand.Image, Drawing.Bitmap).GetPixel(1, 1)
+            Assert.True(px.R > px.G AndAlso px.G > px.B, px.ToString)
+            Ui.CallPrivate(f, "Form56_KeyDown", f, New KeyEventArgs(Keys.Escape))
+            Ui.Pump(1000)
+            Assert.True(f.IsDisposed)
+            ' The fire window has seen the close signal and taken it away.
+            For i = 1 To 50
+                If GetSetting("Operation Center x64 Platform", "Temporary", "Dia_Schau_Fire_Close", "") = "" Then Exit For
+                Ui.Pump(100)
+            Next
+            Assert.Equal("", GetSetting("Operation Center x64 Platform", "Temporary", "Dia_Schau_Fire_Close", ""))
+        Finally
+            Ui.SetReg("Settings", "Dia_Schau_Effekt", "kein")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Audiorec_starts_recording_up_to_the_Windows_call()
+        Ui.CloseBoxes()
+        Dim f = Forms.Form37
+        f.Show()
+        Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty)
+        ' winmm is absent here: the call fails and is skipped, the recording state is kept.
+        Assert.True(f.Timer1.Enabled)
+        Assert.False(f.LinkLabel3.Visible)
+        f.Timer1.Enabled = False
+        SetField(f, "recordingNow", 0)
+        f.Hide()
+    End Sub
+
 End Class

@@ -20,11 +20,10 @@ Partial Public Class Form1
     Public Sub chkOrientation()
         On Error Resume Next
         Dim o As Integer = 0
-        Dim fs As New IO.FileStream(GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", ""), IO.FileMode.Open, IO.FileAccess.Read)
-        Dim img As Image = Image.FromStream(fs, False, False)
+        ' Read from the file itself: Mono's run-time keeps no EXIF data for pictures read from a stream.
+        Dim img As Image = Image.FromFile(GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", "").Replace("\", IO.Path.DirectorySeparatorChar))
         o = img.GetPropertyItem(&H112).Value(0)
         img.Dispose()
-        fs.Close()
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", o)
     End Sub
 
@@ -112,7 +111,7 @@ Partial Public Class Form1
             Threading.Thread.Sleep(200)
         Loop
         Err.Clear()
-        Shell(My.Application.Info.DirectoryPath & "\OCx64.exe", AppWinStyle.NormalFocus)
+        Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64.exe"), AppWinStyle.NormalFocus)
         If Err.Number <> 0 Then
             If lang.Text = "1" Then
                 MsgBox("Operation Center could not be started.", MsgBoxStyle.Critical, "Operation Center")

@@ -59,7 +59,7 @@ Partial Class Form49
         '
         Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(12, 60)
-        Me.Label2.Text = "Dateien (z. B. """"*"""", """"*.jpg""""):"
+        Me.Label2.Text = "Dateien (z. B. ""*"", ""*.jpg""):"
         Me.Label2.Name = "Label2"
         Me.Label2.TabIndex = 3
         '
