@@ -146,6 +146,10 @@ Public Class OCEditTests
         Answering(Sub() f.Öffnen(), "|" & txt)
         Assert.Equal("Inhalt", f.RichTextBox1.Text)
         Assert.Equal("a.txt – Bearbeiten", f.Text)
+        Ui.CloseBoxes()
+        Ui.CallPrivate(f, "EigenschaftenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Ui.Pump(300)
+        Assert.StartsWith("Name: a.txt" & vbCrLf & "Ordner: ", Ui.Seen.Single())
     End Sub
 
     <Fact>
@@ -200,14 +204,16 @@ Public Class OCEditTests
         f.RichTextBox1.Select(0, 5)
         Ui.CallPrivate(f, "AusschneidenToolStripMenuItem1_Click", f, EventArgs.Empty)
         Assert.Equal("zwei", f.RichTextBox1.Text)
-        f.RichTextBox1.Select(4, 0)
+        Ui.CallPrivate(f, "RückgängigToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal("eins zwei", f.RichTextBox1.Text)
+        f.RichTextBox1.Select(9, 0)
         Ui.CallPrivate(f, "EinfügenToolStripMenuItem_Click", f, EventArgs.Empty)
-        Assert.Equal("zweieins ", f.RichTextBox1.Text)
-        f.RichTextBox1.Select(0, 4)
+        Assert.Equal("eins zweieins ", f.RichTextBox1.Text)
+        f.RichTextBox1.Select(5, 4)
         Ui.CallPrivate(f, "ToolStripButton1_Click", f, EventArgs.Empty)
         Assert.Equal("zwei", Clipboard.GetText())
         Ui.CallPrivate(f, "AllesmarkierenToolStripMenuItem_Click", f, EventArgs.Empty)
-        Assert.Equal(9, f.RichTextBox1.SelectionLength)
+        Assert.Equal(14, f.RichTextBox1.SelectionLength)
         Ui.CallPrivate(f, "ToolStripButton3_Click", f, EventArgs.Empty)
         Assert.Equal("", f.RichTextBox1.Text)
 
@@ -321,6 +327,9 @@ Public Class OCEditTests
             Assert.Equal(Drawing.Color.Peru.ToArgb(), f.RichTextBox1.SelectionColor.ToArgb())
             Assert.Equal(0, GetField(f, "changed"))
 
+            Ui.CallPrivate(f, "ToolStripButton11_Click", f, EventArgs.Empty)
+            Assert.True(f.professionalBar.Visible)
+
             ' A new window takes the saved states.
             f = Editor()
             Assert.False(f.SeitenbreiteBegrenzenToolStripMenuItem.Checked)
@@ -339,6 +348,9 @@ Public Class OCEditTests
         Ui.CallPrivate(f, "LöschenToolStripMenuItem1_Click", f, EventArgs.Empty)
         Assert.Equal("", f.DataGridView1(1, 0).Value)
         Assert.Equal(1, GetField(f, "changed"))
+        ' The text tools are off in a table.
+        Ui.CallPrivate(f, "ExtrasToolStripMenuItem_DropDownOpening", f, EventArgs.Empty)
+        Assert.False(f.SortierenToolStripMenuItem.Enabled)
         Answering(Sub() f.saveCSVas(), "Cancel")
         Assert.Equal(csv, GetField(f, "dateiName"))
         Assert.Equal(1, GetField(f, "changed"))
@@ -363,6 +375,35 @@ Public Class OCEditTests
             Assert.Equal("3", GetSetting("Operation Center x64 Platform", "Temporary", "md5_param"))
         Finally
             restore()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Insert_picture_asks_OCx64Ext_for_its_orientation()
+        Dim png = Path.Combine(Ui.TempDir(), "bild.png")
+        Using b As New Drawing.Bitmap(2, 1)
+            b.Save(png, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim restore = {Setting("Temporary", "Check_Orientation_of", ""), Setting("Temporary", "Check_Orientation_res", "1")}
+        Try
+            ' Stands in for OCx64Ext.exe /chkorientation: answers once it is asked about the file.
+            Dim helper As New Threading.Thread(Sub()
+                                                   Do Until GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of") = png
+                                                       Threading.Thread.Sleep(20)
+                                                   Loop
+                                                   SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", "6")
+                                               End Sub)
+            helper.IsBackground = True
+            helper.Start()
+            Dim f = Editor()
+            Dim watch = Diagnostics.Stopwatch.StartNew()
+            Answering(Sub() Ui.CallPrivate(f, "BildToolStripMenuItem_Click", f, EventArgs.Empty), "|" & png)
+            Assert.True(watch.ElapsedMilliseconds < 4000)
+            Assert.True(helper.Join(0))
+            Assert.Equal(2, OCEdit.My.MyProject.Forms.Form3.TempField.Image.Width)
+            Assert.Equal(1, GetField(f, "isRichtext"))
+        Finally
+            For Each r In restore : r() : Next
         End Try
     End Sub
 
