@@ -11,10 +11,6 @@ Friend Module OCx64T
     End Function
 
     ''' <summary>Lists both panes (folders end in "\", as the program keeps them), pane 1 active.</summary>
-    ' Mono reloads a closed registry key from disk before its last change is written there, so
-    ' a value set here could be read back old; keys held open keep one copy in memory.
-    Private ReadOnly held As Microsoft.Win32.RegistryKey() = {"Settings", "Temporary"}.Select(Function(k) Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\VB and VBA Program Settings\Operation Center x64 Platform\" & k)).ToArray()
-
     Sub Panes(d1 As String, d2 As String)
         If F2.WorkDir.Text = "" Then F2.initRes() ' as Form30 does at start
         F2.lang.Text = "0"
@@ -42,7 +38,7 @@ Friend Module OCx64T
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                Dim x = frm()
-                               If x.Visible Then t.Stop() : act(x)
+                               If x IsNot Nothing AndAlso x.Visible Then t.Stop() : act(x)
                            End Sub
         waiting.Add(t)
         t.Start()
@@ -209,5 +205,99 @@ Public Class OCx64FileOpsTests
         Assert.True(File.Exists(Path.Combine(a, "a - Kopie (2).txt")))
         Assert.True(File.Exists(Path.Combine(a, "sub - Kopie", "x.txt")))
         Assert.Equal(5, f.ListView1.Items.Cast(Of ListViewItem).Count(Function(i) i.Text <> ".."))
+    End Sub
+    <Fact>
+    Public Sub Rename_several_in_a_chosen_order()
+        Panes(Make(a, "a.txt", "b.jpg", "c.doc"), Make(b))
+        Sel("a.txt", "b.jpg")
+        Dim rows As String() = Nothing
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form42, Sub(x)
+                                                                   Dim r = CType(x, OCx64.Form42)
+                                                                   r.TextBox1.Text = "Urlaub"
+                                                                   OnceShown(Function() OCx64.My.MyProject.Forms.Form29, Sub(y)
+                                                                                                                             Dim o = CType(y, OCx64.Form29)
+                                                                                                                             o.ListView1.Items(1).Selected = True
+                                                                                                                             o.Button3.PerformClick()
+                                                                                                                             rows = o.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & ">" & i.SubItems(1).Text).ToArray()
+                                                                                                                             o.Button1.PerformClick()
+                                                                                                                         End Sub)
+                                                                   Ui.CallPrivate(r, "LinkLabel1_LinkClicked", r, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+                                                               End Sub)
+        f.Umbenennen()
+        Assert.Equal({"b.jpg>Urlaub (1).jpg", "a.txt>Urlaub (2).txt"}, rows)
+        Assert.Equal("b.jpg", File.ReadAllText(Path.Combine(a, "Urlaub (1).jpg")))
+        Assert.Equal("a.txt", File.ReadAllText(Path.Combine(a, "Urlaub (2).txt")))
+        Assert.Equal(3, Directory.GetFiles(a).Length)
+    End Sub
+
+    <Fact>
+    Public Sub Edit_description_of_one_and_several()
+        Panes(Make(a, "a.txt", "b.txt"), Make(b))
+        Sel("a.txt")
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form24, Sub(x)
+                                                                   CType(x, OCx64.Form24).TextBox1.Text = "Urlaubsfoto"
+                                                                   CType(x, OCx64.Form24).Button1.PerformClick()
+                                                               End Sub)
+        Ui.CallPrivate(f, "BeschreibungBearbeitenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Dim row = f.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "a.txt")
+        Assert.Contains("Urlaubsfoto", row.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(si) si.Text))
+
+        ' Several: one that has a description keeps it while CheckBox1 is off.
+        Sel("a.txt", "b.txt")
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form24, Sub(x)
+                                                                   CType(x, OCx64.Form24).TextBox1.Text = "Reise"
+                                                                   CType(x, OCx64.Form24).Button1.PerformClick()
+                                                               End Sub)
+        Ui.CallPrivate(f, "BeschreibungBearbeitenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal("Urlaubsfoto", f.getDescrFromFile(a & "\", "a.txt"))
+        Assert.Equal("Reise", f.getDescrFromFile(a & "\", "b.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub Add_bookmark()
+        Panes(Make(a, "Projekte/"), Make(b))
+        Dim bm = F2.WorkDir.Text & "Projekte.Bookmark"
+        File.Delete(bm)
+        Sel("Projekte")
+        Dim proposed = ""
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form26, Sub(x)
+                                                                   proposed = CType(x, OCx64.Form26).TextBox2.Text
+                                                                   CType(x, OCx64.Form26).Button1.PerformClick()
+                                                               End Sub)
+        Try
+            Ui.CallPrivate(f, "LesezeichenHinzufügenToolStripButton_Click", f, EventArgs.Empty)
+            Assert.Equal("Projekte", proposed)
+            Assert.Equal(a & "\Projekte\", File.ReadAllLines(bm)(0))
+            Assert.Contains("Projekte", f.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Finally
+            File.Delete(bm)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Compare_two_files_and_MD5()
+        File.WriteAllText(Path.Combine(b, "x.txt"), "x.txt")
+        Panes(Make(a, "x.txt", "y.txt"), b & "\")
+        f.ZweitesDateifensterToolStripMenuItem1.Checked = True
+        F2.Fenster.Text = "2" : Sel("x.txt")
+        F2.Fenster.Text = "1" : Sel("x.txt")
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form18, Sub(x)
+                                                                   Dim c = CType(x, OCx64.Form18)
+                                                                   c.Button1.PerformClick()
+                                                                   c.TextBox2.Text = a & "\y.txt"
+                                                                   c.Button1.PerformClick()
+                                                                   c.Close()
+                                                               End Sub)
+        Ui.CallPrivate(f, "DateienvergleichenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal({"Die Dateien sind identisch.", "Die Dateien sind unterschiedlich."}, Ui.Seen)
+
+        Sel("x.txt", "y.txt")
+        Dim shown = ""
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form19, Sub(x)
+                                                                   shown = CType(x, OCx64.Form19).TextBox1.Text
+                                                                   x.Close()
+                                                               End Sub)
+        Ui.CallPrivate(f, "MD5ZeigenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal("2b32e6296668ae68b59297072dd20d94  x.txt" & vbCrLf & "41f27b3c1337586d45796eceeb38691a  y.txt" & vbCrLf, shown)
     End Sub
 End Class

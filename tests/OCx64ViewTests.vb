@@ -155,10 +155,11 @@ Public Class OCx64ViewTests
     Public Sub Font_size_slider_sets_panes_font_and_keeps_it()
         Dim before = GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", "8")
         Try
+            Ui.SetReg("Settings", "Font_Size", "10")
             Ui.CallPrivate(f, "SchriftgrößeToolStripMenuItem_Click", f, EventArgs.Empty)
             Dim s = OCx64.My.MyProject.Forms.Form43
             Dim size = f.ListView1.Font.Size
-            Assert.Equal(CInt(before), s.TrackBar1.Value)
+            Assert.Equal(10, s.TrackBar1.Value)
             s.TrackBar1.Value = 12
             Assert.Equal("12", GetSetting("Operation Center x64 Platform", "Settings", "Font_Size", "8"))
             Assert.Equal("Schriftgröße: 12", s.Label1.Text)
@@ -167,5 +168,61 @@ Public Class OCx64ViewTests
         Finally
             Ui.SetReg("Settings", "Font_Size", before)
         End Try
+    End Sub
+    <Fact>
+    Public Sub View_image_from_the_USB_wizard()
+        Dim u = OCx64.My.MyProject.Forms.Form32
+        u.initForm()
+        Dim d = u.OpenFileDialog1
+        Dim bf = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim p = Png(Path.Combine(a, "p.png"))
+        OnceShown(Function() CType(GetType(FileDialog).GetField("form", bf).GetValue(d), Form), Sub(x)
+                                                                                                   CType(GetType(FileDialog).GetField("fileNameComboBox", bf).GetValue(d), ComboBox).Text = p
+                                                                                                   CType(GetType(FileDialog).GetField("openSaveButton", bf).GetValue(d), Button).PerformClick()
+                                                                                               End Sub)
+        Dim title = ""
+        Dim shown As Drawing.Image = Nothing
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form47, Sub(x)
+                                                                   title = x.Text
+                                                                   shown = CType(x, OCx64.Form47).PictureBox1.Image
+                                                                   x.Close()
+                                                               End Sub)
+        Ui.CallPrivate(u, "LinkLabel2_LinkClicked", u, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Assert.Equal("p.png - Betrachten", title)
+        Assert.Equal(4, shown.Width)
+    End Sub
+
+    <Fact>
+    Public Sub Play_WAV_from_the_preview_and_stop()
+        F2.openFileWav.Text = Path.Combine(a, "x.wav")
+        File.Copy(Path.Combine(OCx64.My.MyProject.Application.Info.DirectoryPath, "Sound_ChDir"), F2.openFileWav.Text)
+        Ui.CallPrivate(f, "wavePanel_MouseDown", f, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+        Dim w = OCx64.My.MyProject.Forms.Form50
+        Assert.True(w.Visible)
+        Ui.Pump(300)
+        Assert.False(w.Timer1.Enabled) ' playback started
+        w.Close()
+        Assert.True(w.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Convert_data_sizes_and_refuse_no_number()
+        Dim res As String() = Nothing
+        Dim left = -1
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form53, Sub(x)
+                                                                   Dim c = CType(x, OCx64.Form53)
+                                                                   c.TextBox1.Text = "1"
+                                                                   c.ComboBox1.SelectedIndex = 3 ' GB
+                                                                   c.Button1.PerformClick()
+                                                                   res = c.ListBox1.Items.Cast(Of String).ToArray()
+                                                                   c.TextBox1.Text = "zwei"
+                                                                   c.Button1.PerformClick()
+                                                                   left = c.ListBox1.Items.Count
+                                                                   x.Close()
+                                                               End Sub)
+        Ui.CallPrivate(f, "DatenmengenUmrechnenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal({Format(1073741824, "#,##0") & " Byte", Format(1048576, "#,##0") & " KB", Format(1024, "#,##0") & " MB", "1 GB", Format(1 / 1024, "#,##0.######") & " TB"}, res)
+        Assert.Equal({"Geben Sie eine Zahl ein."}, Ui.Seen)
+        Assert.Equal(0, left)
     End Sub
 End Class

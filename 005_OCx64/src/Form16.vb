@@ -9,19 +9,21 @@ Public Class Form16
     End Sub
 
     Private Sub TreeView1_BeforeExpand(sender As Object, e As TreeViewCancelEventArgs) Handles TreeView1.BeforeExpand
-        On Error Resume Next
         ' A single empty child stands for subfolders not read yet. Each folder read gets one too,
-        ' so it shows as expandable until it is opened.
-        If e.Node.Nodes.Count = 1 And e.Node.Nodes(0).Text = "" Then
+        ' so it shows as expandable until it is opened; a folder that cannot be read stays empty.
+        If e.Node.Nodes.Count = 1 AndAlso e.Node.Nodes(0).Text = "" Then
             e.Node.Nodes.Clear()
-            Dim ordner() As String = IO.Directory.GetDirectories(e.Node.Tag)
-            Array.Sort(ordner)
-            For Each d As String In ordner
-                Dim n As New TreeNode(IO.Path.GetFileName(d))
-                n.Tag = e.Node.Tag & n.Text & "\"
-                n.Nodes.Add("")
-                e.Node.Nodes.Add(n)
-            Next
+            Try
+                Dim ordner() As String = IO.Directory.GetDirectories(e.Node.Tag)
+                Array.Sort(ordner)
+                For Each d As String In ordner
+                    Dim n As New TreeNode(IO.Path.GetFileName(d))
+                    n.Tag = e.Node.Tag & n.Text & "\"
+                    n.Nodes.Add("")
+                    e.Node.Nodes.Add(n)
+                Next
+            Catch
+            End Try
         End If
     End Sub
 

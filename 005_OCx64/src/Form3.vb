@@ -12,13 +12,15 @@ Public Class Form3
     End Sub
 
     Sub searchFolder(ByVal pfad As String)
-        On Error Resume Next
         ' A folder that cannot be read is skipped with all below it.
-        For Each d As String In IO.Directory.GetFiles(pfad, txtSearchSpec.Text)
-            If Action.Text = "2" Then PrintLine(9, pfad & IO.Path.GetFileName(d))
-        Next
-        For Each d As String In IO.Directory.GetDirectories(pfad)
-            searchFolder(pfad & IO.Path.GetFileName(d) & "\")
-        Next
+        Try
+            For Each d As String In IO.Directory.GetFiles(pfad, txtSearchSpec.Text)
+                If Action.Text = "2" Then PrintLine(9, pfad & IO.Path.GetFileName(d))
+            Next
+            For Each d As String In IO.Directory.GetDirectories(pfad)
+                searchFolder(pfad & IO.Path.GetFileName(d) & "\")
+            Next
+        Catch
+        End Try
     End Sub
 End Class
