@@ -95,10 +95,10 @@ two:    If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
         Else : Exit Sub
         End If
 
-        ' Both paths are lowercased and stripped of a trailing "\", so "C:\Pics\" and "c:\pics"
-        ' compare as identical.
+        ' Both paths are lowercased, a Linux "/" read as "\", and stripped of a trailing "\", so
+        ' "C:\Pics\" and "c:\pics" compare as identical.
         quelle = LCase(Form4.Location.Text)
-        ziel = LCase(FolderBrowserDialog1.SelectedPath)
+        ziel = LCase(Replace(FolderBrowserDialog1.SelectedPath, "/", "\"))
 
         If Strings.Right(quelle, 1) = "\" Then quelle = Strings.Left(quelle, Len(quelle) - 1)
         If Strings.Right(ziel, 1) = "\" Then ziel = Strings.Left(ziel, Len(ziel) - 1)
@@ -180,7 +180,7 @@ two:    If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
         End If
 
         quelle = LCase(Form4.Location.Text)
-        ziel = LCase(FolderBrowserDialog1.SelectedPath)
+        ziel = LCase(Replace(FolderBrowserDialog1.SelectedPath, "/", "\"))
 
         If Strings.Right(quelle, 1) = "\" Then quelle = Strings.Left(quelle, Len(quelle) - 1)
         If Strings.Right(ziel, 1) = "\" Then ziel = Strings.Left(ziel, Len(ziel) - 1)
