@@ -267,7 +267,7 @@ Public Class OCx64FileOpsTests
         Try
             Ui.CallPrivate(f, "LesezeichenHinzufügenToolStripButton_Click", f, EventArgs.Empty)
             Assert.Equal("Projekte", proposed)
-            Assert.Equal(a & "\Projekte\", File.ReadAllLines(bm)(0))
+            Assert.Equal(a & "/Projekte/", File.ReadAllLines(bm)(0).Replace("\", "/"))
             Assert.Contains("Projekte", f.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Finally
             File.Delete(bm)

@@ -26,7 +26,8 @@ Public Class Form22
         On Error Resume Next
         If programm = "" Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
-        Shell("""" & programm & """ " & TextBox1.Text, AppWinStyle.NormalFocus)
+        ' The panes keep "\" also on Linux, where a program is started by its "/" path.
+        Shell("""" & Replace(programm, "\", IO.Path.DirectorySeparatorChar) & """ " & TextBox1.Text, AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
         Me.Close()
     End Sub

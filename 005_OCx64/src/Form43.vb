@@ -1,5 +1,6 @@
 Public Class Form43
-    Dim laden As Integer
+    ' 1 also while the designer sets the range, which moves TrackBar1 to its minimum.
+    Dim laden As Integer = 1
 
     ''' <summary>
     ''' Until initForm, setting the stored size on TrackBar1 changes nothing.
