@@ -143,6 +143,13 @@ Public Class LorriBexTests
         Dim names = f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
         Assert.Equal({"..", "Urlaub"}, names.Take(2))
         Assert.Equal({"/", "Desktop", "Bilder"}, names.Skip(2))
+        ' Timer6 reads the list again only when a folder or drive came or went.
+        Dim kept1 = f.ListView1.Items(1)
+        Ui.CallPrivate(f, "Timer6_Tick", f, EventArgs.Empty)
+        Assert.Same(kept1, f.ListView1.Items(1))
+        Directory.CreateDirectory(Path.Combine(d, "Zug"))
+        Ui.CallPrivate(f, "Timer6_Tick", f, EventArgs.Empty)
+        Assert.Equal("Zug", f.ListView1.Items(2).Text)
         Pick(1)
         f.listboxAction()
         Assert.Equal(Kept(d) & "Urlaub\", F4.Location.Text)

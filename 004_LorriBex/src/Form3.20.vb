@@ -415,7 +415,7 @@ Partial Public Class Form3
         End If
         ' FilelBox befüllen
 
-        Dim ab As String = Dir(Form4.Location.Text, vbReadOnly + vbHidden + vbSystem + vbDirectory)
+        Dim ab As String = Dir(Replace(Form4.Location.Text, "\", IO.Path.DirectorySeparatorChar), vbReadOnly + vbHidden + vbSystem + vbDirectory)
         While ab <> ""
             ' Dir with vbDirectory also returns files, so only names that exist as folders are
             ' counted. Location.Text must end with a path separator because names are appended to
@@ -438,6 +438,8 @@ Partial Public Class Form3
         ' DirveListBox befüllen
         Dim allDrives As System.IO.DriveInfo() = System.IO.DriveInfo.GetDrives()
         For Each d As System.IO.DriveInfo In allDrives
+            ' Counted as EinlesenLaufwerke lists them: on Linux only the root "/".
+            If d.Name <> "/" And Strings.Left(d.Name, 1) = "/" Then Continue For
             drvCnt1 = drvCnt1 + 1
         Next
 
