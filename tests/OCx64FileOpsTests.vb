@@ -82,6 +82,8 @@ Public Class OCx64FileOpsTests
         Sel("a.txt", "sub")
         OnceShown(Function() OCx64.My.MyProject.Forms.Form41, Sub(x)
                                                                    Dim g = CType(x, OCx64.Form41)
+                                                                   g.TextBox1.Text = c & "/fehlt"
+                                                                   g.Button1.PerformClick() ' refused; the dialog stays
                                                                    g.TextBox1.Text = c
                                                                    g.Button1.PerformClick()
                                                                End Sub)
@@ -89,7 +91,7 @@ Public Class OCx64FileOpsTests
         Assert.Equal("a.txt", File.ReadAllText(Path.Combine(c, "a.txt")))
         Assert.True(File.Exists(Path.Combine(c, "sub", "b.txt")))
         Assert.True(File.Exists(Path.Combine(a, "a.txt")))
-        Assert.Empty(Ui.Seen)
+        Assert.Equal({"Der Zielordner existiert nicht."}, Ui.Seen)
     End Sub
 
     <Fact>
@@ -98,8 +100,23 @@ Public Class OCx64FileOpsTests
         Panes(Make(a, "a.txt", "c.txt"), b & "\")
         F2.DateiOpsZielpfad.Text = b ' the hidden second pane keeps the earlier target
         Sel("a.txt", "c.txt")
+        Dim g = OCx64.My.MyProject.Forms.Form5
+        g.CheckBox1.Checked = False
         f.copyToOtherWindow()
-        Assert.Contains("Es existiert bereits eine Datei mit dem Namen """ & b & "\a.txt"". Soll sie überschrieben werden?", Ui.Seen)
+        ' A closed question counts as Cancel: nothing is replaced and the rest is left.
+        Assert.Equal({"Es existiert bereits eine Datei mit dem Namen """ & b & "\a.txt"". Soll sie überschrieben werden?", "Abbruch durch Nutzer."}, Ui.Seen)
+        Assert.Equal("old", File.ReadAllText(Path.Combine(b, "a.txt")))
+        Assert.False(File.Exists(Path.Combine(b, "c.txt")))
+
+        ' The copy dialog's CheckBox1 replaces without asking.
+        Ui.Seen.Clear()
+        Sel("a.txt", "c.txt")
+        g.CheckBox1.Checked = True
+        f.copyToOtherWindow()
+        g.CheckBox1.Checked = False
+        Assert.Empty(Ui.Seen)
+        Assert.Equal("a.txt", File.ReadAllText(Path.Combine(b, "a.txt")))
+        Assert.True(File.Exists(Path.Combine(b, "c.txt")))
     End Sub
 
     <Fact>
@@ -176,6 +193,14 @@ Public Class OCx64FileOpsTests
         f.GruppenauswahlAufheben()
         Assert.Equal("*.txt", prefilled)
         Assert.Equal({"c.doc", "d"}, f.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(s) s))
+
+        ' "*.*" means every object, as in Windows, also a folder without a dot.
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form4, Sub(x)
+                                                                  CType(x, OCx64.Form4).TextBox1.Text = "*.*"
+                                                                  CType(x, OCx64.Form4).Button1.PerformClick()
+                                                              End Sub)
+        f.GruppeAuswählen()
+        Assert.Equal(4, f.ListView1.SelectedItems.Count)
     End Sub
 
     <Fact>
@@ -231,6 +256,27 @@ Public Class OCx64FileOpsTests
     End Sub
 
     <Fact>
+    Public Sub Rename_one_by_one_keeps_a_name_that_is_taken()
+        Panes(Make(a, "a.txt", "b.txt", "c.doc"), Make(b))
+        Sel("a.txt", "b.txt")
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form42, Sub(x)
+                                                                   Dim r = CType(x, OCx64.Form42)
+                                                                   OnceShown(Function() OCx64.My.MyProject.Forms.Form29, Sub(y)
+                                                                                                                             Dim o = CType(y, OCx64.Form29)
+                                                                                                                             Ui.CallPrivate(o, "ListView1_AfterLabelEdit", o.ListView1, New LabelEditEventArgs(0, "c.doc"))
+                                                                                                                             Ui.CallPrivate(o, "ListView1_AfterLabelEdit", o.ListView1, New LabelEditEventArgs(1, "d.txt"))
+                                                                                                                             o.Button1.PerformClick()
+                                                                                                                         End Sub)
+                                                                   r.RadioButton3.Checked = True
+                                                                   r.Button1.PerformClick()
+                                                               End Sub)
+        f.Umbenennen()
+        Assert.Equal({"Mindestens eine Datei konnte nicht umbenannt werden."}, Ui.Seen)
+        Assert.Equal({"a.txt", "c.doc", "d.txt"}, Directory.GetFiles(a).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+        Assert.Equal("b.txt", File.ReadAllText(Path.Combine(a, "d.txt")))
+    End Sub
+
+    <Fact>
     Public Sub Edit_description_of_one_and_several()
         Panes(Make(a, "a.txt", "b.txt"), Make(b))
         Sel("a.txt")
@@ -269,6 +315,12 @@ Public Class OCx64FileOpsTests
             Assert.Equal("Projekte", proposed)
             Assert.Equal(a & "/Projekte/", File.ReadAllLines(bm)(0).Replace("\", "/"))
             Assert.Contains("Projekte", f.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            OnceShown(Function() OCx64.My.MyProject.Forms.Form26, Sub(x)
+                                                                       CType(x, OCx64.Form26).Button1.PerformClick()
+                                                                       x.Close()
+                                                                   End Sub)
+            Ui.CallPrivate(f, "LesezeichenHinzufügenToolStripButton_Click", f, EventArgs.Empty)
+            Assert.Equal({"Ein Lesezeichen mit diesem Namen existiert bereits."}, Ui.Seen)
         Finally
             File.Delete(bm)
         End Try
@@ -286,10 +338,12 @@ Public Class OCx64FileOpsTests
                                                                    c.Button1.PerformClick()
                                                                    c.TextBox2.Text = a & "\y.txt"
                                                                    c.Button1.PerformClick()
+                                                                   c.TextBox2.Text = a & "\z.txt"
+                                                                   c.Button1.PerformClick()
                                                                    c.Close()
                                                                End Sub)
         Ui.CallPrivate(f, "DateienvergleichenToolStripMenuItem_Click", f, EventArgs.Empty)
-        Assert.Equal({"Die Dateien sind identisch.", "Die Dateien sind unterschiedlich."}, Ui.Seen)
+        Assert.Equal({"Die Dateien sind identisch.", "Die Dateien sind unterschiedlich.", "Wählen Sie zwei vorhandene Dateien aus."}, Ui.Seen)
 
         Sel("x.txt", "y.txt")
         Dim shown = ""

@@ -134,11 +134,14 @@ Public Class OCx64ViewTests
         Ui.SetReg("Settings", "Longer_Timeout", "0")
         Dim places As String() = Nothing
         Dim shown As Drawing.Image = Nothing
+        Dim gone = ""
         OnceShown(Function() OCx64.My.MyProject.Forms.Form34, Sub(x)
                                                                    Dim w = CType(x, OCx64.Form34)
                                                                    places = w.ComboBox1.Items.Cast(Of String).ToArray()
                                                                    w.ComboBox1.SelectedIndex = 1
                                                                    shown = w.PictureBox1.Image
+                                                                   w.ComboBox1.SelectedIndex = 2 ' nothing answers there
+                                                                   gone = w.Label1.Text
                                                                    w.Close()
                                                                End Sub)
         Try
@@ -149,6 +152,7 @@ Public Class OCx64ViewTests
         End Try
         Assert.Equal({"Ort auswählen...", "Hafen", "Berg"}, places)
         Assert.Equal(4, shown.Width)
+        Assert.Equal("Die Webcam ist zurzeit nicht erreichbar.", gone)
     End Sub
 
     <Fact>
