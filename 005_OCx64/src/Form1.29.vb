@@ -47,7 +47,7 @@ Partial Public Class Form1
             End If
 
             If LesezeichenAnwendungenToolStripMenuItem.Checked Then
-                leftX = leftX + LesezeichenAnwendungenToolStripMenuItem.Width
+                leftX = leftX + leftContainer.Width
             End If
 
             Form4.Left = leftX
@@ -63,7 +63,7 @@ Partial Public Class Form1
 
             If Form2.Fenster.Text = "2" Then
                 If LesezeichenAnwendungenToolStripMenuItem.Checked Then
-                    leftX = leftX + LesezeichenAnwendungenToolStripMenuItem.Width
+                    leftX = leftX + leftContainer.Width
                 End If
 
 
@@ -78,7 +78,7 @@ Partial Public Class Form1
             Else
 
                 If LesezeichenAnwendungenToolStripMenuItem.Checked Then
-                    leftX = leftX + LesezeichenAnwendungenToolStripMenuItem.Width
+                    leftX = leftX + leftContainer.Width
                 End If
                 leftX = leftX + Dateifenster1.Width / 2 - Form4.Width / 2
             End If
