@@ -27,15 +27,19 @@ Partial Public Class Form1
         Dim now As Double = span.TotalMilliseconds
 
         ' Fenster "2" selects the second pane (Location_b, ListView2, Status2); any other value
-        ' means the first pane. A folder that no longer exists falls back to the C: root.
+        ' means the first pane. A folder that no longer exists falls back to the root of the
+        ' program's drive. A Linux path ("/home/x\") is kept with backslashes ("\home\x\"), as
+        ' the pane code joins and cuts paths at "\"; MONO_IOMAP maps them back.
         If Form2.Fenster.Text = "2" Then
             'Startadresse überprüfen
+            If InStr(Form2.Location_b.Text, "/") > 0 Then Form2.Location_b.Text = Replace(Replace(Form2.Location_b.Text, "/", "\"), "\\", "\")
             If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text) = False Then
-                Form2.Location_b.Text = "C:\"
+                Form2.Location_b.Text = Replace(IO.Path.GetPathRoot(My.Application.Info.DirectoryPath), "/", "\")
             End If
         Else
+            If InStr(Form2.Location.Text, "/") > 0 Then Form2.Location.Text = Replace(Replace(Form2.Location.Text, "/", "\"), "\\", "\")
             If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text) = False Then
-                Form2.Location.Text = "C:\"
+                Form2.Location.Text = Replace(IO.Path.GetPathRoot(My.Application.Info.DirectoryPath), "/", "\")
             End If
         End If
 
@@ -558,15 +562,15 @@ skipD11B:
 
         Dim long_free As Long = 0
         ' Drives are matched on their first two characters, e.g. "C:". A path that starts
-        ' differently matches no drive and reports 0 free.
+        ' differently matches no drive and reports 0 free; on Linux the root "/" counts.
         For Each dInfo3 As DriveInfo In DriveInfo.GetDrives()
 
             If Form2.Fenster.Text = "2" Then
-                If LCase(Strings.Left(dInfo3.ToString, 2)) = LCase(Strings.Left(Form2.Location_b.Text, 2)) Then
+                If LCase(Strings.Left(dInfo3.ToString, 2)) = LCase(Strings.Left(Form2.Location_b.Text, 2)) Or dInfo3.ToString = "/" Then
                     long_free = dInfo3.TotalFreeSpace
                 End If
             Else
-                If LCase(Strings.Left(dInfo3.ToString, 2)) = LCase(Strings.Left(Form2.Location.Text, 2)) Then
+                If LCase(Strings.Left(dInfo3.ToString, 2)) = LCase(Strings.Left(Form2.Location.Text, 2)) Or dInfo3.ToString = "/" Then
                     long_free = dInfo3.TotalFreeSpace
                 End If
             End If

@@ -302,6 +302,9 @@ Partial Public Class Form1
   ' pane location, which always ends in "\", so "sub" under "D:\data\" becomes "D:\data\sub".
   If Strings.Right(Strings.Left(ToolStripTextBox1.Text.ToString, 3), 2) = ":\" Then
    Webia = UCase(Strings.Left(Webia, 1)) & Strings.Right(Webia, Len(Webia) - 1)
+  ElseIf Strings.Left(Webia, 1) = "/" Then
+   ' A Linux path is taken whole, with the backslashes the panes use.
+   Webia = Replace(Webia, "/", "\")
   Else
    If FORM2.Fenster.Text = "2" Then
     If Strings.Left(ToolStripTextBox1.Text.ToString, 1) = "\" Then

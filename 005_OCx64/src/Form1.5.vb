@@ -600,7 +600,7 @@ Partial Public Class Form1
         '
         Me.Mover_Tb.Location = New System.Drawing.Point(0, 0)
         Me.Mover_Tb.Name = "Mover_Tb"
-        Me.Mover_Tb.Size = New System.Drawing.Size(30000, 1)
+        Me.Mover_Tb.Size = New System.Drawing.Size(16000, 1)
         Me.Mover_Tb.TabIndex = 4
         Me.Mover_Tb.TabStop = False
         '
@@ -657,7 +657,7 @@ Partial Public Class Form1
         '
         Me.Mover_Lb.Location = New System.Drawing.Point(0, 0)
         Me.Mover_Lb.Name = "Mover_Lb"
-        Me.Mover_Lb.Size = New System.Drawing.Size(1, 30000)
+        Me.Mover_Lb.Size = New System.Drawing.Size(1, 16000)
         Me.Mover_Lb.TabIndex = 6
         Me.Mover_Lb.TabStop = False
         '
@@ -723,7 +723,7 @@ Partial Public Class Form1
         '
         Me.Mover_Rb.Location = New System.Drawing.Point(1, 0)
         Me.Mover_Rb.Name = "Mover_Rb"
-        Me.Mover_Rb.Size = New System.Drawing.Size(1, 30000)
+        Me.Mover_Rb.Size = New System.Drawing.Size(1, 16000)
         Me.Mover_Rb.TabIndex = 5
         Me.Mover_Rb.TabStop = False
         '
@@ -780,7 +780,7 @@ Partial Public Class Form1
         '
         Me.Mover_Bb.Location = New System.Drawing.Point(0, 1)
         Me.Mover_Bb.Name = "Mover_Bb"
-        Me.Mover_Bb.Size = New System.Drawing.Size(30000, 1)
+        Me.Mover_Bb.Size = New System.Drawing.Size(16000, 1)
         Me.Mover_Bb.TabIndex = 5
         Me.Mover_Bb.TabStop = False
         '
