@@ -354,4 +354,30 @@ Public Class OCx64ExtTests
         f.Hide()
     End Sub
 
+    <Fact>
+    Public Sub Switches_with_glued_arguments_reach_their_jobs()
+        Ui.CloseBoxes()
+        Dim p = Path.Combine(Ui.TempDir(), "bild.png")
+        Using b As New Drawing.Bitmap(9, 5)
+            b.Save(p, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Forms.Form1.startSwitch("/peditor" & p)
+        Assert.True(Forms.Form29.Visible)
+        Assert.Equal(New Drawing.Size(9, 5), Forms.Form29.PictureBox2.Image.Size)
+        Forms.Form29.Close()
+        Ui.SetReg("Timestamp", "multiple", "")
+        Forms.Form1.startSwitch("/multiplefiles" & p)
+        Assert.Equal(p, Forms.Form49.TextBox1.Text)
+        Forms.Form49.Close()
+        ' /slideshow_fireeffect is its own job, not the slide show.
+        Forms.Form1.startSwitch("/slideshow_fireeffect")
+        Assert.True(Forms.Form57.Visible)
+        Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Temporary", "Dia_Schau_Fire_Start", ""))
+        Ui.SetReg("Temporary", "Dia_Schau_Fire_Close", "1")
+        Dim fire = Forms.Form57
+        Ui.Pump(500)
+        Assert.True(fire.IsDisposed)
+        Ui.SetReg("Temporary", "Dia_Schau_Fire_Start", "0")
+    End Sub
+
 End Class
