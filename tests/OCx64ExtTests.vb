@@ -137,6 +137,20 @@ Public Class OCx64ExtTests
         Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty)
         Assert.False(File.Exists(Path.Combine(d, "c.txt")))
         Assert.Equal({"a.txt", "b.png"}, Names(lv))
+        ' Copy: to the folder chosen in the folder dialog.
+        Dim ziel = Ui.TempDir()
+        lv.Items(0).Selected = True
+        f.FolderBrowserDialog1.SelectedPath = ziel
+        Dim ok As New Timer With {.Interval = 200}
+        AddHandler ok.Tick, Sub()
+                                For Each x In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Text = "Browse For Folder").ToList()
+                                    ok.Stop()
+                                    x.Controls.OfType(Of Button)().First(Function(o) o.Text = "OK").PerformClick()
+                                Next
+                            End Sub
+        ok.Start()
+        Ui.CallPrivate(f, "KopierenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal(New String("x"c, 10), File.ReadAllText(Path.Combine(ziel, "a.txt")))
     End Sub
 
     <Fact>
