@@ -142,6 +142,23 @@ Public Class LorriBexDialogsTests
     End Sub
 
     <Fact>
+    Public Sub Search_with_empty_bounds_and_any_colour_finds_every_photo()
+        Photos(d, "a.png", "b.jpg")
+        Open(d)
+        Wenn(Function() LorriBex.My.MyProject.Forms.Form9,
+             Sub()
+                 Dim f9 = LorriBex.My.MyProject.Forms.Form9
+                 For Each t In {f9.TextBox2, f9.TextBox3, f9.TextBox4, f9.TextBox5}
+                     t.Text = ""
+                 Next
+                 f9.ComboBox1.SelectedIndex = 0
+                 Klick(f9, "Button1_Click")
+             End Sub)
+        Ui.CallPrivate(f, "ToolStripButton5_Click", f, EventArgs.Empty)
+        Assert.Equal({"a.png", "b.jpg"}, Namen(F4.Dateien))
+    End Sub
+
+    <Fact>
     Public Sub Import_from_a_card_with_prefix_and_only_today_and_from_checked_URLs()
         Dim karte = Ui.TempDir()
         Directory.CreateDirectory(karte & "/DCIM")
@@ -269,6 +286,23 @@ Public Class LorriBexDialogsTests
         Klick(f34, "Button2_Click")
         Assert.Equal({"a.png", "alt.jpg", "b.jpg"}, Namen(F4.Dateien))
         Assert.True(f34.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub English_filter_items_are_the_texts_the_folder_reading_compares()
+        Photos(d, "a.png", "b.jpg", "c.gif")
+        Open(d)
+        F4.lang.Text = "1"
+        Try
+            Ui.CallPrivate(f, "optionFilter_MouseDown", f, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+            Dim f34 = LorriBex.My.MyProject.Forms.Form34
+            f34.CheckedListBox1.SetItemChecked(f34.CheckedListBox1.Items.IndexOf("JPEG files (*.jpg, *.jpe, *.jpeg)"), False)
+            Klick(f34, "Button1_Click")
+            Assert.Equal({"a.png", "c.gif"}, Namen(F4.Dateien))
+            Klick(f34, "Button2_Click")
+        Finally
+            F4.lang.Text = "0"
+        End Try
     End Sub
 
     <Fact>
