@@ -321,6 +321,7 @@ Public Class OCx64ExtTests
         Ui.CallPrivate(f, "Form42_KeyDown", f, New KeyEventArgs(Keys.Escape))
         Ui.Pump(1000)
         Assert.True(f.IsDisposed)
+        File.Delete(WorkDir & "~slideshow.tmp")
     End Sub
 
     <Fact>
@@ -350,6 +351,7 @@ Public Class OCx64ExtTests
             Next
             Assert.Equal("", GetSetting("Operation Center x64 Platform", "Temporary", "Dia_Schau_Fire_Close", ""))
         Finally
+            File.Delete(WorkDir & "~slideshow.tmp")
             Ui.SetReg("Settings", "Dia_Schau_Effekt", "kein")
         End Try
     End Sub
