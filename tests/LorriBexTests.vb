@@ -130,6 +130,18 @@ Public Class LorriBexTests
         ' A thumbnail and its .info per photo; the portrait one stays portrait.
         Assert.Equal(8, Directory.GetFiles(F4.Thumbnails.Text).Length)
         Assert.True(f.P3.Image.Height > f.P3.Image.Width)
+        ' The background builder makes upright thumbnails too: 640 high for a 700x900 photo.
+        Using b As New Bitmap(700, 900)
+            b.Save(Path.Combine(d, "gross.png"), Imaging.ImageFormat.Png)
+        End Using
+        f.EinlesenLokal()
+        For Each c In Directory.GetFiles(F4.Thumbnails.Text)
+            File.Delete(c)
+        Next
+        f.createThumbnailsInBackground()
+        Using t = Image.FromFile(Path.Combine(F4.Thumbnails.Text.TrimEnd("\"c), Replace(Kept(d), "\", "-") & "gross.png"))
+            Assert.Equal(New Size(498, 640), t.Size)
+        End Using
         ' A folder that is gone falls back to the example images.
         Open(d & "/fehlt")
         Assert.EndsWith("\Operation Center x64 Platform\App\x64\Example Images\", F4.Location.Text)

@@ -177,7 +177,8 @@ Partial Public Class Form3
                 Form4.Dateien.Items.Add(Form4.Location.Text & tmpFile)
                 tmpFile = Dir()
             Loop
-            ' Dir matches case-sensitively on Linux, so camera names such as IMG_0001.JPG are read there too.
+            ' Dir matches case-sensitively on Linux, so camera names such as IMG_0001.JPG are read
+            ' there too.
             If Path.DirectorySeparatorChar = "/" Then tmpFile = Dir(Form4.Location.Text & "*.JPG", FileAttribute.Normal)
             Do Until tmpFile = ""
                 Form4.Dateien.Items.Add(Form4.Location.Text & tmpFile)
