@@ -251,4 +251,33 @@ Public Class OCx64ExtSwitchesTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Color_starts_from_the_window_colour_and_keeps_the_chosen_one()
+        Dim old = {Reg("Settings", "gui_colorR"), Reg("Settings", "gui_colorG"), Reg("Settings", "gui_colorB")}
+        Ui.SetReg("Settings", "gui_colorR", "10")
+        Ui.SetReg("Settings", "gui_colorG", "20")
+        Ui.SetReg("Settings", "gui_colorB", "30")
+        Dim f = Forms.Form1
+        Dim shown As Color
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each d In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Text = "Color").ToList()
+                                   t.Stop()
+                                   shown = f.ColorDialog1.Color
+                                   f.ColorDialog1.Color = Color.FromArgb(200, 100, 50)
+                                   d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            f.startSwitch("/color")
+            Assert.Equal(Color.FromArgb(10, 20, 30).ToArgb(), shown.ToArgb())
+            Assert.Equal({"200", "100", "50"}, {Reg("Settings", "gui_colorR"), Reg("Settings", "gui_colorG"), Reg("Settings", "gui_colorB")})
+        Finally
+            Ui.SetReg("Settings", "gui_colorR", If(old(0) = "", "38", old(0)))
+            Ui.SetReg("Settings", "gui_colorG", If(old(1) = "", "38", old(1)))
+            Ui.SetReg("Settings", "gui_colorB", If(old(2) = "", "42", old(2)))
+        End Try
+    End Sub
+
 End Class
