@@ -77,6 +77,14 @@ Public Class LorriBexDialogsTests
         End Using
     End Sub
 
+    ''' <summary>A red JPEG of w x h whose EXIF says "turn 90 degrees clockwise" (orientation 6).</summary>
+    Private Shared Sub Gedreht(ordner As String, name As String, w As Integer, h As Integer)
+        Farbe(ordner, name, w, h, Color.Red)
+        Dim j = File.ReadAllBytes(Path.Combine(ordner, name))
+        Dim app1 As Byte() = {&HFF, &HE1, 0, 34, AscW("E"c), AscW("x"c), AscW("i"c), AscW("f"c), 0, 0, AscW("I"c), AscW("I"c), &H2A, 0, 8, 0, 0, 0, 1, 0, &H12, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+        File.WriteAllBytes(Path.Combine(ordner, name), j.Take(2).Concat(app1).Concat(j.Skip(2)).ToArray())
+    End Sub
+
     Private Shared Function Namen(l As ListBox) As String()
         Return l.Items.Cast(Of Object).Select(Function(x) Path.GetFileName(Replace(x.ToString, "\", "/"))).OrderBy(Function(x) x).ToArray()
     End Function
@@ -98,7 +106,8 @@ Public Class LorriBexDialogsTests
 
     <Fact>
     Public Sub View_full_size_turns_by_orientation_and_steps_to_the_next_photo()
-        Photos(d, "a.png", "hoch.png")
+        Gedreht(d, "a.jpg", 40, 30)
+        Gedreht(d, "hoch.jpg", 30, 40)
         Open(d)
         f.Auswaehlen(0)
         Dim f5 = LorriBex.My.MyProject.Forms.Form5
@@ -114,7 +123,7 @@ Public Class LorriBexDialogsTests
         Antworte("6")
         Ui.CallPrivate(f, "ViewToolStripMenuItem_Click", f, EventArgs.Empty) ' F3
         Dim ordner = Replace(d, "/", "\") & "\"
-        Assert.Equal({"{Width=30, Height=40} " & ordner & "a.png", "{Width=40, Height=30} " & ordner & "hoch.png", "{Width=40, Height=30}"}, gesehen)
+        Assert.Equal({"{Width=30, Height=40} " & ordner & "a.jpg", "{Width=40, Height=30} " & ordner & "hoch.jpg", "{Width=40, Height=30}"}, gesehen)
         Assert.False(f5.Visible)
     End Sub
 
@@ -221,7 +230,8 @@ Public Class LorriBexDialogsTests
 
     <Fact>
     Public Sub Batch_conversion_of_the_basket_turns_scales_and_changes_the_format()
-        Photos(d, "a.png", "hoch.jpg")
+        Gedreht(d, "a.jpg", 40, 30)
+        Gedreht(d, "hoch.jpg", 30, 40)
         Open(d)
         F4.Sammelkorb.Items.Add(F4.Dateien.Items(0))
         F4.Sammelkorb.Items.Add(F4.Dateien.Items(1))
@@ -237,7 +247,7 @@ Public Class LorriBexDialogsTests
              End Sub)
         Antworte("6")
         Ui.CallPrivate(f, "ToolStripButton12_Click", f, EventArgs.Empty)
-        Assert.Equal(New Size(15, 20), Groesse(aus & "/a.png.png"))
+        Assert.Equal(New Size(15, 20), Groesse(aus & "/a.jpg.png"))
         Assert.Equal(New Size(20, 15), Groesse(aus & "/hoch.jpg.png"))
         Assert.Equal("1", GetSetting(App, "Settings", "Stapelumwandung_Option", ""))
         Assert.Equal("50 %", GetSetting(App, "Settings", "Stapelumwandung_Prozent", ""))
@@ -257,7 +267,7 @@ Public Class LorriBexDialogsTests
         AddHandler f.PrintDocument1.EndPrint, nachSeite
         Wenn(Function() LorriBex.My.MyProject.Forms.Form32, Sub() Klick(LorriBex.My.MyProject.Forms.Form32, "Button1_Click"))
         Wenn(Function() Dialog("Print"), Sub() Dialog("Print").DialogResult = DialogResult.OK)
-        Antworte("1")
+        Antworte("0")
         Try
             Ui.CallPrivate(f, "ToolStripButton16_Click", f, EventArgs.Empty)
         Finally
