@@ -140,6 +140,8 @@ Partial Public Class Form1
         ' location must end with a backslash.
         Dim load_loc As String = Form2.Location.Text
         If Form2.Fenster.Text = "2" Then load_loc = Form2.Location_b.Text
+        ' Dir lists the Linux root only as "/", not as "\".
+        If load_loc = "\" Then load_loc = "/"
 
         ' ListBox1 collects folder names and ListBox2 file names; both are cleared so each call
         ' starts from the current folder only.
