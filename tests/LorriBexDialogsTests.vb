@@ -325,7 +325,7 @@ Public Class LorriBexDialogsTests
         f.SaveFileDialog1.FileName = archiv
         Wenn(Function() Dialog("In ZIP-Archiv verpacken"),
              Sub() Dialog("In ZIP-Archiv verpacken").Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
-        Ui.CallPrivate(f, "ToolStripButton15_Click", f, EventArgs.Empty)
+        Assert.Equal("/zip", Logged("OCCmpr.exe", Sub() Ui.CallPrivate(f, "ToolStripButton15_Click", f, EventArgs.Empty)))
         Assert.Equal("1", GetSetting(App, "Temporary", ".net452", ""))
         Assert.Equal(archiv, GetSetting(App, "Settings", "ZIP_Pfad", ""))
         Dim zip = FileIO.SpecialDirectories.MyDocuments & "/Operation Center x64 Platform/User/ZIP"
