@@ -260,7 +260,7 @@ Public Class Form32
                 ' "E:\DCIM\a.jpg" has its last backslash at position 8, so fname = Right(13 - 8) =
                 ' "a.jpg".
                 For j = Len(OpenFileDialog1.FileNames(i).ToString) To 1 Step -1
-                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(OpenFileDialog1.FileNames(i).ToString, j), 1) = "\" Then
+                    If Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(OpenFileDialog1.FileNames(i).ToString, j), 1) = "\" Or Microsoft.VisualBasic.Right(Microsoft.VisualBasic.Left(OpenFileDialog1.FileNames(i).ToString, j), 1) = "/" Then
                         fname = Microsoft.VisualBasic.Right(OpenFileDialog1.FileNames(i).ToString, Len(OpenFileDialog1.FileNames(i).ToString) - j)
                         GoTo 10
                     End If
