@@ -63,7 +63,7 @@ Public Class OCx64DrivesTests
         f.TextBox1.Text = "Back:up"
         Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty)
         Assert.StartsWith("Eine Laufwerksbezeichnung darf keines der folgenden Zeichen enthalten:", Ui.Seen.Single())
-        Assert.Null(Asked(log))
+        Assert.False(File.Exists(log))
         f.TextBox1.Text = "Backup"
         Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty)
         Assert.Equal("E: Backup", Asked(log))

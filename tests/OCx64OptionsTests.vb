@@ -85,6 +85,13 @@ Friend Module OCx64Test
     Public Function Field(target As Object, name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
+
+    ''' <summary>What Form1_Load would have set: the panes' folders that secPathCheck compares (else End).</summary>
+    Public Sub PanesLoaded(f1 As Object)
+        Dim f2 = OCx64.My.MyProject.Forms.Form2
+        f1.GetType().GetField("secPath0", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f1, f2.Location.Text)
+        f1.GetType().GetField("secPath1", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f1, f2.Location_b.Text)
+    End Sub
 End Module
 
 ''' <summary>OCx64: the Options dialog (Form25) as Form1 opens it.</summary>
@@ -100,6 +107,7 @@ Public Class OCx64OptionsTests
     Public Sub New()
         OCx64.My.MyProject.Forms.Form2.lang.Text = "0"
         OCx64.My.MyProject.Forms.Form2.initRes()
+        PanesLoaded(f1)
         Keep("Boot", "Language")
         Keep("Settings", "Show_Keys", "Show_Status", "Fast_read", "Show_Hidden", "View_transp", "Color_Gradient", "Preview_Limit",
              "Preview_on_2nd_Screen", "Move_Resize", "Use_PowerShell", "Use_Internal_USB", "Internal_Editor", "Longer_Timeout", "Design",
@@ -139,6 +147,7 @@ Public Class OCx64OptionsTests
     <Fact>
     Public Sub Pages_follow_the_list_and_the_language_choice_enables_Apply()
         f.initForm()
+        f.Show()
         f.ListBox1.SelectedIndex = 8
         Assert.True(f.Step6.Visible)
         Assert.False(f.Step1.Visible)
@@ -187,6 +196,7 @@ Public Class OCx64OptionsTests
         File.WriteAllBytes(dir & "photo.jpg", New Byte(1048570) {})
         File.WriteAllText(dir & "photo.jpg.info", "info")
         f.initForm()
+        f.Show()
         f.ListBox1.SelectedIndex = 6
         Assert.True(f.Step7.Visible)
         Assert.Matches("^1[.,]0 MB in 1 Element$", f.Label7.Text)
@@ -200,6 +210,7 @@ Public Class OCx64OptionsTests
     <Fact>
     Public Sub Connection_test_reports_its_result_and_the_offline_choice_is_saved()
         File.Delete(user & "User/~chkconn")
+        Ui.SetReg("Settings", "Longer_Timeout", "0")
         f.initForm()
         f.ListBox1.SelectedIndex = 4
         Ui.CallPrivate(f, "LinkLabel2_LinkClicked", f, Left)
