@@ -235,12 +235,24 @@ Public Class OCx64OptionsTests
         Assert.False(f.TextBox1.Enabled)
         f.CheckBox9.Checked = False
         Assert.True(f.LinkLabel4.Enabled)
-        f.TextBox1.Text = "/opt/editor.exe"
+        Dim exe = Path.Combine(Ui.TempDir(), "editor.exe")
+        File.WriteAllText(exe, "")
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each d As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                   t.Stop()
+                                   d.Controls.OfType(Of ComboBox).First(Function(c) Not c.Text.Contains("(*.")).Text = exe
+                                   d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Ui.CallPrivate(f, "LinkLabel4_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Assert.Equal(exe, f.TextBox1.Text)
         f.Apply()
-        Assert.Equal("/opt/editor.exe", GetSetting("Operation Center x64 Platform", "Settings", "Individual_Editor"))
+        Assert.Equal(exe, GetSetting("Operation Center x64 Platform", "Settings", "Individual_Editor"))
         f.initForm()
         Assert.False(f.CheckBox9.Checked)
-        Assert.Equal("/opt/editor.exe", f.TextBox1.Text)
+        Assert.Equal(exe, f.TextBox1.Text)
         f.CheckBox9.Checked = True
         f.Apply()
         Assert.Equal("", GetSetting("Operation Center x64 Platform", "Settings", "Individual_Editor", ""))
