@@ -233,6 +233,9 @@ Partial Public Class Form1
 
             fileName = reader.ReadLine()
         End While
+        ' Closing hands the connection back; under Mono an open listing keeps it, and the third
+        ' request then waits for ever.
+        reader.Close()
 
 
         Dim MyData As Array
@@ -331,7 +334,7 @@ Partial Public Class Form1
                     ' "1,234,567".
                     sizeC = sizeX.ToString("n0")
 
-                    Form3.Temp.Text = sizeUC.ToString
+                    Form3.Temp.Text = sizeX.ToString
 
                     ' Left-pads the byte count to 20 digits so the hidden column sorts correctly
                     ' as text, e.g. 1234 becomes "00000000000000001234".

@@ -21,8 +21,12 @@ Public Class Form6
         End If
     End Sub
 
-    Private Sub Form6_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    ''' <summary>
+    ''' The work runs each time ShowDialog shows the form; Shown comes only the first time.
+    ''' </summary>
+    Private Sub Form6_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         On Error Resume Next
+        If Me.Visible = False Then Exit Sub
         Dim fehler As Integer = 0
         Dim namen As New List(Of String)
         If modus = 1 Then
