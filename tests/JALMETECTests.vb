@@ -50,7 +50,7 @@ Public Class JALMETECTests
     Private ReadOnly res As JALMETEC.Form3
     Private ReadOnly local As String
     Private Shared ReadOnly Left As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
-    Private Shared ReadOnly Keys As String() = {"LastDirectory_FTP", "FTP_Sort", "FTP_Sort2", "Window1_List_FTP", "Window2_List_FTP"}
+    Private Shared ReadOnly Keys As String() = {"LastDirectory_FTP", "FTP_Sort", "FTP_Sort2", "Window1_List_FTP", "Window2_List_FTP", "Longer_Timeout"}
     Private ReadOnly kept As New Dictionary(Of String, String)
 
     Public Sub New(s As JALMETECFtpServer)
@@ -182,6 +182,7 @@ Public Class JALMETECTests
     <Fact>
     Public Sub Start_shows_the_login_as_a_dialog_that_lists_the_server_on_OK()
         ServerFile("x.txt", 1)
+        Ui.SetReg("Settings", "Longer_Timeout", "0") ' 9 would mean: internet access switched off
         Dim l = JALMETEC.My.MyProject.Forms.Form2
         WhenShown(l, Sub() Login())
         Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
@@ -425,5 +426,102 @@ Public Class JALMETECTests
                      End Sub)
         Ui.CallPrivate(f, "ÖffnenUndParameterÜbergebenToolStripMenuItem_Click", f, EventArgs.Empty)
         Assert.Equal("-a b", Asked(log))
+    End Sub
+    <Fact>
+    Public Sub New_empty_ZIP_and_extract_hand_off()
+        Dim template = File.ReadAllBytes(Path.Combine(JALMETEC.My.MyProject.Application.Info.DirectoryPath, "zip"))
+        Ui.CallPrivate(f, "ZIPArchivToolStripMenuItem_Click", f, EventArgs.Empty)
+        Ui.CallPrivate(f, "ZIPArchivToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal(template, File.ReadAllBytes(Path.Combine(local, "Neues ZIP-Archiv.zip")))
+        Assert.Equal(template, File.ReadAllBytes(Path.Combine(local, "Neues ZIP-Archiv (1).zip")))
+        Assert.Equal({"Neues ZIP-Archiv (1).zip"}, f.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Dim dir = JALMETEC.My.MyProject.Application.Info.DirectoryPath
+        Dim log = HostLog(dir, "OCCmpr.exe")
+        Dim t As New Timer With {.Interval = 200} ' takes the folder the dialog offers: the local one
+        AddHandler t.Tick, Sub()
+                               For Each m As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If m.Text <> "Browse For Folder" Then Continue For
+                                   t.Stop()
+                                   m.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Pick(f.ListView1, "Neues ZIP-Archiv.zip")
+            Answer("No", Sub() Ui.CallPrivate(f, "EntpackenToolStripMenuItem_Click", f, EventArgs.Empty))
+            t.Stop()
+            Assert.Equal("/unzip", Asked(log))
+            Assert.Equal({"Extrahieren"}, Ui.Seen) ' the folder is not empty: extract there anyway
+            Assert.Equal(local & "\Neues ZIP-Archiv.zip", GetSetting("Operation Center x64 Platform", "Temporary", "ZIP_Source"))
+            Assert.Equal(local & "\", GetSetting("Operation Center x64 Platform", "Temporary", "ZIP_Destination"))
+        Finally
+            HostGone(dir, "OCCmpr.exe")
+            DeleteSetting("Operation Center x64 Platform", "Temporary", "ZIP_Source")
+            DeleteSetting("Operation Center x64 Platform", "Temporary", "ZIP_Destination")
+        End Try
+    End Sub
+    Private Shared Function Setting(key As String) As String
+        Return GetSetting("Operation Center x64 Platform", "Settings", key)
+    End Function
+
+    <Fact>
+    Public Sub Sort_and_view_of_the_local_pane_are_kept_in_the_settings()
+        For Each x In {("a.txt", 300, #1/2/2024 3:00:00 PM#), ("b.dat", 100, #1/2/2024 10:00:00 AM#), ("c.txt", 200, #1/1/2024 12:00:00 PM#)}
+            File.WriteAllBytes(Path.Combine(local, x.Item1), New Byte(x.Item2 - 1) {})
+            File.SetLastWriteTime(Path.Combine(local, x.Item1), x.Item3)
+        Next
+        f.EinlesenLokal()
+        f.showNavLeft()
+        Ui.CallPrivate(f, "GrößeToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal({"..", "b.dat", "c.txt", "a.txt"}, Names(f.ListView1))
+        Assert.Equal("1", Setting("FTP_Sort"))
+        Ui.CallPrivate(f, "ZuletztGeändertToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal({"..", "c.txt", "b.dat", "a.txt"}, Names(f.ListView1)) ' 15:00 after 10:00
+        Assert.Equal("3", Setting("FTP_Sort"))
+        Ui.CallPrivate(f, "TypToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal("2", Setting("FTP_Sort"))
+        Ui.CallPrivate(f, "ListView1_ColumnClick", f, New ColumnClickEventArgs(1))
+        Assert.Equal({"..", "b.dat", "c.txt", "a.txt"}, Names(f.ListView1))
+        Assert.Equal("1", Setting("FTP_Sort"))
+        Ui.CallPrivate(f, "ListView1_ColumnClick", f, New ColumnClickEventArgs(0))
+        Assert.Equal({"..", "a.txt", "b.dat", "c.txt"}, Names(f.ListView1))
+        Assert.Equal("0", Setting("FTP_Sort"))
+        Ui.CallPrivate(f, "ListView1_ColumnClick", f, New ColumnClickEventArgs(0))
+        Assert.Equal("5", Setting("FTP_Sort"))
+        Ui.CallPrivate(f, "ToolStripButton18_MouseDown", f, Left)
+        Assert.Equal(View.List, f.ListView1.View)
+        Assert.Equal("0", Setting("Window1_List_FTP"))
+        Ui.CallPrivate(f, "ToolStripButton19_MouseDown", f, Left)
+        Assert.Equal(View.Details, f.ListView1.View)
+        Assert.Equal("1", Setting("Window1_List_FTP"))
+    End Sub
+
+    <Fact>
+    Public Sub Sort_and_view_of_the_server_pane_are_kept_in_the_settings()
+        ServerFile("a.txt", 300)
+        ServerFile("b.dat", 100)
+        ServerFile("c.txt", 200)
+        Login()
+        f.showNavRight()
+        Ui.CallPrivate(f, "GrößeToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.Equal({"b.dat", "c.txt", "a.txt"}, Names(f.ListView2))
+        Assert.Equal("1", Setting("FTP_Sort2"))
+        Ui.CallPrivate(f, "ListView2_ColumnClick", f, New ColumnClickEventArgs(2))
+        Assert.Equal("2", Setting("FTP_Sort2"))
+        Ui.CallPrivate(f, "ListView2_ColumnClick", f, New ColumnClickEventArgs(1))
+        Assert.Equal({"b.dat", "c.txt", "a.txt"}, Names(f.ListView2))
+        Assert.Equal("1", Setting("FTP_Sort2"))
+        Ui.CallPrivate(f, "ListView2_ColumnClick", f, New ColumnClickEventArgs(0))
+        Assert.Equal({"a.txt", "b.dat", "c.txt"}, Names(f.ListView2))
+        Assert.Equal("0", Setting("FTP_Sort2"))
+        Ui.CallPrivate(f, "ListView2_ColumnClick", f, New ColumnClickEventArgs(0))
+        Assert.Equal({"c.txt", "b.dat", "a.txt"}, Names(f.ListView2))
+        Assert.Equal("5", Setting("FTP_Sort2"))
+        Ui.CallPrivate(f, "ToolStripButton18_MouseDown", f, Left)
+        Assert.Equal(View.List, f.ListView2.View)
+        Assert.Equal("0", Setting("Window2_List_FTP"))
+        Ui.CallPrivate(f, "ToolStripButton19_MouseDown", f, Left)
+        Assert.Equal(View.Details, f.ListView2.View)
+        Assert.Equal("1", Setting("Window2_List_FTP"))
     End Sub
 End Class
