@@ -191,7 +191,7 @@ Partial Public Class Form1
             ' Left(…,2) keeps the drive letter and colon, so "D:\Musik\Alt\" becomes "D:\".
             Form3.locationServer.Text = Microsoft.VisualBasic.Left(Form3.locationServer.Text, 2) & "\"
         Else
-            ' Keeps the root of the local path: "C:\Daten\" becomes "C:\" (and "/home/" "/").
+            ' Keeps the root of the local path: "C:\Daten\" becomes "C:\", and on Linux "/home/" becomes "/".
             Form3.locationLocal.Text = IO.Path.GetPathRoot(Form3.locationLocal.Text)
         End If
 
