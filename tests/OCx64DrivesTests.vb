@@ -13,6 +13,7 @@ Public Class OCx64DrivesTests
         Keep("Settings", "Day", "No_Buy_Window_Today", "Welcome_Window", "Wait_Updating", "Feedback_Reminder", "Performance_Index")
         Keep("Boot", "$$$")
         Ui.CloseBoxes()
+        Ui.Pump(100) ' an earlier test's Form1.Ende (Application.Exit) would end the next MsgBox at once
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -114,6 +114,7 @@ Public Class OCx64OptionsTests
              "Monthly_Updates", "Sound", "Sound_Ext", "Sound_DragDrop", "Show_Year", "Show_Batt_Status", "Individual_Editor",
              "Individual_Fotoverwaltung", "Individual_FTP", "No_TnCache", "Font_Size", "Preview_Width", "Show_Menu_always", "Window_maximized")
         Ui.CloseBoxes()
+        Ui.Pump(100) ' an earlier test's Form1.Ende (Application.Exit) would end the next MsgBox at once
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
