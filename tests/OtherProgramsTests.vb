@@ -99,7 +99,7 @@ Public Class OtherProgramsTests
     Public Sub Preview_of_docx_and_odt_in_OCx64_shows_their_text()
         Dim docx = Packed("t.docx", "word/document.xml",
             "<w:document xmlns:w=""http://schemas.openxmlformats.org/wordprocessingml/2006/main""><w:body>" &
-            "<w:p><w:r><w:t>Hallo</w:t></w:r><w:r><w:tab/><w:t xml:space=""preserve"">Welt </w:t></w:r></w:p>" &
+            "<w:p><w:pPr><w:tabs><w:tab w:val=""left"" w:pos=""720""/></w:tabs></w:pPr><w:r><w:t>Hallo</w:t></w:r><w:r><w:tab/><w:t xml:space=""preserve"">Welt </w:t></w:r></w:p>" &
             "<w:p><w:r><w:t>Zeile 2</w:t></w:r></w:p></w:body></w:document>")
         Dim odt = Packed("t.odt", "content.xml",
             "<office:document-content xmlns:office=""urn:oasis:names:tc:opendocument:xmlns:office:1.0"" xmlns:text=""urn:oasis:names:tc:opendocument:xmlns:text:1.0"">" &

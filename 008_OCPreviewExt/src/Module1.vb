@@ -38,7 +38,8 @@ Public Module Module1
                     If r.NodeType = XmlNodeType.Element Then
                         If ns = W And name = "t" And Not r.IsEmptyElement Then inText = True
                         If (ns = T And (name = "p" Or name = "h")) And Not r.IsEmptyElement Then absatz += 1
-                        If (ns = W And name = "tab") Or (ns = T And name = "tab") Then sb.Append(vbTab)
+                        ' A Word tab stop (w:tabs/w:tab) carries w:pos; a tab in the text does not.
+                        If (ns = W And name = "tab" And r.GetAttribute("pos", W) Is Nothing) Or (ns = T And name = "tab") Then sb.Append(vbTab)
                         If (ns = W And (name = "br" Or name = "cr")) Or (ns = T And name = "line-break") Then sb.AppendLine()
                         If ns = T And name = "s" Then sb.Append(" "c, CInt(If(r.GetAttribute("c", T), "1")))
                         If ns = W And name = "p" And r.IsEmptyElement Then sb.AppendLine()
