@@ -50,7 +50,7 @@ Public Class JALMETECTests
     Private ReadOnly res As JALMETEC.Form3
     Private ReadOnly local As String
     Private Shared ReadOnly Left As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
-    Private Shared ReadOnly Keys As String() = {"LastDirectory_FTP", "FTP_Sort", "FTP_Sort2", "Window1_List_FTP", "Window2_List_FTP", "Longer_Timeout"}
+    Private Shared ReadOnly Keys As String() = {"LastDirectory_FTP", "FTP_Sort", "FTP_Sort2", "Window1_List_FTP", "Window2_List_FTP", "Longer_Timeout", "Internal_Editor"}
     Private ReadOnly kept As New Dictionary(Of String, String)
 
     Public Sub New(s As JALMETECFtpServer)
@@ -402,6 +402,7 @@ Public Class JALMETECTests
         Assert.Equal("bild.png - Betrachten", title)
         Dim dir = JALMETEC.My.MyProject.Application.Info.DirectoryPath
         Dim log = HostLog(dir, "OCEdit.exe")
+        Ui.SetReg("Settings", "Internal_Editor", "1") ' else the file goes to its associated program
         Try
             Pick(f.ListView1, "text.txt")
             Ui.CallPrivate(f, "BetrachtenToolStripMenuItem_Click", f, EventArgs.Empty)
