@@ -19,6 +19,7 @@ Public Class OCx64Tests
             keep(k) = GetSetting("Operation Center x64 Platform", "Settings", k, Chr(0))
         Next
         File.WriteAllText(Path.Combine(a, "eins.txt"), "12345")
+        File.SetLastWriteTime(Path.Combine(a, "eins.txt"), New DateTime(2020, 1, 1, 15, 30, 0))
         File.WriteAllText(Path.Combine(a, "zwei.csv"), "1;2")
         Directory.CreateDirectory(Path.Combine(a, "Ordner"))
         File.WriteAllText(Path.Combine(a, "Descriptions.oc"), "eins.txt" & vbCrLf & "Die erste Datei" & vbCrLf)
@@ -35,6 +36,10 @@ Public Class OCx64Tests
         f.Timer6.Enabled = False ' welcome, licence and trial checks
         Ui.Pump(400)
         f.Timer8.Enabled = False ' polls Temporary\Quit_all, which other test runs may set
+        ' Other programs' runs share the registry and may have changed LastDirectory meanwhile.
+        ' Each pane is read right after its folder is set, as secPathCheck requires.
+        r.Fenster.Text = "2" : r.Location_b.Text = b & "/" : f.EinlesenLokal()
+        r.Fenster.Text = "1" : r.Location.Text = a & "/" : f.EinlesenLokal()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -65,7 +70,7 @@ Public Class OCx64Tests
         Dim eins = Item(f.ListView1, "eins.txt")
         Assert.Equal("5", eins.SubItems(1).Text)
         Assert.Equal("Textdatei", eins.SubItems(2).Text)
-        Assert.Equal(File.GetLastWriteTime(Path.Combine(a, "eins.txt")).ToString("yyyyMMddHHmmss"), eins.SubItems(6).Text)
+        Assert.Equal("20200101153000", eins.SubItems(6).Text) ' the sort key of the date column, 24-hour clock
         Assert.Equal("Die erste Datei", eins.SubItems(4).Text)
         Assert.Matches("^4 Objekte, darunter 1 Ordner und 3 Dateien \(.*\), [0-9.,]+ [KMG]B frei\.$", f.Status1.Text)
         Assert.Equal({".."}, Pane(f.ListView2))
@@ -204,8 +209,9 @@ Public Class OCx64Tests
         Item(f.ListView1, "zwei.csv").Selected = True
         Ui.CallPrivate(f, "ToolStripButton36_Click", f, EventArgs.Empty) ' same type
         Assert.Equal({"zwei.csv"}, f.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
-        Ui.CallPrivate(f, "ToolStripButton37_Click", f, EventArgs.Empty) ' same date: all made today
-        Assert.Contains("eins.txt", f.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Ui.CallPrivate(f, "ToolStripButton37_Click", f, EventArgs.Empty) ' same date: made today, not eins.txt
+        Assert.Contains("Descriptions.oc", f.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.DoesNotContain("eins.txt", f.ListView1.SelectedItems.Cast(Of ListViewItem).Select(Function(i) i.Text))
 
         File.Copy(Path.Combine(a, "eins.txt"), Path.Combine(b, "eins.txt"))
         For Each d In {a, b}
@@ -273,7 +279,9 @@ Public Class OCx64Tests
     <Fact>
     Public Sub Self_diagnosis_finds_a_changed_program_file()
         Ui.SetReg("Settings", "Longer_Timeout", "9")
-        Dim zip = Path.Combine(My.Application.Info.DirectoryPath, "zip")
+        Dim zip = Path.Combine(My.Application.Info.DirectoryPath, "OCx64.och") ' the last of the 22 files
+        Dim had = File.Exists(zip)
+        If Not had Then File.WriteAllText(zip, "Hilfe")
         Dim orig = File.ReadAllBytes(zip)
         f.updateSelftestValues() ' as an installed update stores them
         Ui.CallPrivate(f, "SelbstdiagnoseToolStripMenuItem_Click", f, EventArgs.Empty)
@@ -282,7 +290,7 @@ Public Class OCx64Tests
             File.WriteAllBytes(zip, orig.Concat({CByte(1)}).ToArray())
             Ui.CallPrivate(f, "SelbstdiagnoseToolStripMenuItem_Click", f, EventArgs.Empty)
         Finally
-            File.WriteAllBytes(zip, orig)
+            If had Then File.WriteAllBytes(zip, orig) Else File.Delete(zip)
         End Try
         Assert.Equal({"Es wurden Fehler festgestellt. Um mögliche Fehlfunktionen zu vermeiden, sollten Sie Operation Center umgehend neu installieren."}, Ui.Seen)
     End Sub
@@ -302,6 +310,9 @@ Public Class OCx64Tests
         Assert.True(f.MenuStrip1.Visible)
         Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Settings", "Show_Menu_always"))
         w.Close()
+
+        OCx64.My.MyProject.Forms.Form9.initForm()
+        Assert.Equal(f.Icon.Width, OCx64.My.MyProject.Forms.Form9.PictureBox1.Image.Width) ' the program icon in the About box
 
         Ui.SetReg("Settings", "Batt_Left", "40")
         Ui.SetReg("Settings", "Batt_Top", "50")
