@@ -17,6 +17,7 @@ Public Class OCx64DrivesTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        f1.Dispose() ' the next test gets a fresh Form1 (the trial window's limits stay with this one)
         Restore()
     End Sub
 

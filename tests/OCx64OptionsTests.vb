@@ -112,13 +112,15 @@ Public Class OCx64OptionsTests
         Keep("Settings", "Show_Keys", "Show_Status", "Fast_read", "Show_Hidden", "View_transp", "Color_Gradient", "Preview_Limit",
              "Preview_on_2nd_Screen", "Move_Resize", "Use_PowerShell", "Use_Internal_USB", "Internal_Editor", "Longer_Timeout", "Design",
              "Monthly_Updates", "Sound", "Sound_Ext", "Sound_DragDrop", "Show_Year", "Show_Batt_Status", "Individual_Editor",
-             "Individual_Fotoverwaltung", "Individual_FTP", "No_TnCache", "Font_Size", "Preview_Width", "Show_Menu_always", "Window_maximized")
+             "Individual_Fotoverwaltung", "Individual_FTP", "No_TnCache", "Font_Size", "Preview_Width", "Show_Menu_always", "Window_maximized",
+             "Window_left", "Window_top", "Window_width", "Window_height")
         Ui.CloseBoxes()
         Ui.Pump(100) ' an earlier test's Form1.Ende (Application.Exit) would end the next MsgBox at once
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If f.Visible Then f.Close()
+        f1.Dispose() ' the next test gets a fresh Form1
         Restore()
     End Sub
 
