@@ -49,33 +49,14 @@ Friend Module LorriT
         F3.ListView1.Items(i).Selected = True
     End Sub
 
-    Function Field(name As String) As Object
+    Function Form3Field(name As String) As Object
         Return GetType(LorriBex.Form3).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F3)
     End Function
 
     ''' <summary>The tooltip of a tile: its file name first.</summary>
     Function Tip(p As PictureBox) As String
-        Return CType(Field("toolTip1"), ToolTip).GetToolTip(p)
+        Return CType(Form3Field("toolTip1"), ToolTip).GetToolTip(p)
     End Function
-
-    ''' <summary>Runs act and answers its message boxes with Yes.</summary>
-    Sub AnswerYes(act As Action)
-        Dim closer = TryCast(GetType(Ui).GetField("_closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        If closer IsNot Nothing Then closer.Stop()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each b In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").SelectMany(Function(x) x.Controls.OfType(Of Button)).ToList()
-                                   If b.Text.Replace("&", "") = "Yes" Then b.PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Stop()
-            If closer IsNot Nothing Then closer.Start()
-        End Try
-    End Sub
 
     Function Click(b As MouseButtons) As MouseEventArgs
         Return New MouseEventArgs(b, 1, 1, 1, 0)
@@ -195,11 +176,11 @@ Public Class LorriBexTests
             Photos(d, "p" & Format(i, "00") & ".png")
         Next
         Open(d)
-        Dim page As Integer = Field("ImagesVisibleUntil")
+        Dim page As Integer = Form3Field("ImagesVisibleUntil")
         Assert.InRange(page, 1, 38)
         f.onePageDown()
         Ui.Pump(700)
-        Dim start As Integer = Field("ImagesStart")
+        Dim start As Integer = Form3Field("ImagesStart")
         Assert.True(start > 0)
         Assert.StartsWith(Path.GetFileName(F4.Dateien.Items(start).ToString), Tip(f.P0))
         Dim unit = F4.p_copy.Width

@@ -28,6 +28,26 @@ Public Module Ui
         Next
     End Sub
 
+    ''' <summary>Runs act and answers its Yes/No boxes with Yes (other boxes are closed); CloseBoxes pauses meanwhile.</summary>
+    Public Sub AnswerYes(act As Action)
+        If closer IsNot Nothing Then closer.Stop()
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name <> "MessageBoxForm" Then Continue For
+                                   Dim yes = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                   If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Stop()
+            If closer IsNot Nothing Then closer.Start()
+        End Try
+    End Sub
+
     ''' <summary>Lets timers and events run for the given time.</summary>
     Public Sub Pump(ms As Integer)
         Dim till = Now.AddMilliseconds(ms)
