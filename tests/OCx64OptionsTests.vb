@@ -61,27 +61,6 @@ Friend Module OCx64Test
         t.Start()
     End Sub
 
-    ''' <summary>Answers the next Yes/No boxes with Yes (the test's CloseBoxes timer is paused meanwhile).</summary>
-    Public Sub AnswerYes(act As Action)
-        Dim closer = TryCast(GetType(Ui).GetField("_closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        If closer IsNot Nothing Then closer.Stop()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name <> "MessageBoxForm" Then Continue For
-                                   Dim yes = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                   If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Stop()
-            If closer IsNot Nothing Then closer.Start()
-        End Try
-    End Sub
-
     Public Function Field(target As Object, name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
@@ -145,6 +124,29 @@ Public Class OCx64OptionsTests
         Assert.Equal("0", GetSetting("Operation Center x64 Platform", "Settings", "Sound"))
         Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Settings", "Show_Hidden"))
         Assert.Equal(1, CInt(Field(f1, "showBattStatus")))
+    End Sub
+
+    <Fact>
+    Public Sub Theme_change_restarts_through_OCx64Ext()
+        If Environment.GetEnvironmentVariable("OCX64_RESTART_RUN") = "1" Then ' the run started below: Apply ends it
+            f.initForm()
+            f.ComboBox1.Text = If(f.ComboBox1.Text = "Blau", "Zyan", "Blau")
+            f.Apply()
+            Return
+        End If
+        Keep("Temporary", "Start_Uninst")
+        Dim dir = Ui.TempDir()
+        For Each x In Directory.GetFiles(My.Application.Info.DirectoryPath)
+            File.Copy(x, Path.Combine(dir, Path.GetFileName(x)))
+        Next
+        Dim log = HostLog("OCx64Ext.exe", dir)
+        Dim run As New ProcessStartInfo("dotnet", "test """ & Path.Combine(dir, "Tests.dll") & """ --filter FullyQualifiedName~Theme_change_restarts") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        run.EnvironmentVariables("OCX64_RESTART_RUN") = "1"
+        Dim p = Process.Start(run)
+        p.StandardOutput.ReadToEnd()
+        p.WaitForExit(180000)
+        Assert.Equal("/restart", Asked(log))
+        Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Temporary", "Start_Uninst"))
     End Sub
 
     <Fact>
