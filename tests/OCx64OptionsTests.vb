@@ -40,7 +40,7 @@ Friend Module OCx64Test
     ''' <summary>What the logged host was asked, once it ran; Nothing if it did not run.</summary>
     Public Function Asked(log As String) As String
         For i = 1 To 50
-            If File.Exists(log) Then Return File.ReadAllText(log).Trim()
+            If File.Exists(log) AndAlso New FileInfo(log).Length > 0 Then Return File.ReadAllText(log).Trim()
             Ui.Pump(100)
         Next
         Return Nothing
@@ -140,9 +140,10 @@ Public Class OCx64OptionsTests
             File.Copy(x, Path.Combine(dir, Path.GetFileName(x)))
         Next
         Dim log = HostLog("OCx64Ext.exe", dir)
-        Dim run As New ProcessStartInfo("dotnet", "test """ & Path.Combine(dir, "Tests.dll") & """ --filter FullyQualifiedName~Theme_change_restarts") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim run As New ProcessStartInfo("dotnet", "test """ & Path.Combine(dir, "Tests.dll") & """ --filter FullyQualifiedName~Theme_change_restarts") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         run.EnvironmentVariables("OCX64_RESTART_RUN") = "1"
         Dim p = Process.Start(run)
+        p.StandardError.ReadToEndAsync()
         p.StandardOutput.ReadToEnd()
         p.WaitForExit(180000)
         Assert.Equal("/restart", Asked(log))
