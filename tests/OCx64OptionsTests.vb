@@ -267,6 +267,11 @@ Public Class OCx64OptionsTests
     <Fact>
     Public Sub Restore_defaults_autostart_and_settings_folder_hand_on_and_touch_preset_applies()
         Dim dir = My.Application.Info.DirectoryPath
+        Dim progs = {"OCFix.exe", "OCSZ.exe"}.Select(Function(n) Path.Combine(dir, n)).ToArray()
+        Dim built = progs.Where(Function(p) File.Exists(p)).ToArray() ' the suite's own, when the test project references them
+        For Each p In built
+            File.Move(p, p & ".keep")
+        Next
         Dim fix = HostLog("OCFix.exe", dir)
         Dim sz = HostLog("OCSZ.exe", dir)
         Dim explorer = HostLog("explorer.exe")
@@ -284,8 +289,12 @@ Public Class OCx64OptionsTests
             Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Settings", "Show_Menu_always"))
             Assert.True(f1.MenüleisteNichtAusblendenToolStripMenuItem.Checked)
         Finally
-            File.Delete(Path.Combine(dir, "OCFix.exe"))
-            File.Delete(Path.Combine(dir, "OCSZ.exe"))
+            For Each p In progs
+                File.Delete(p)
+            Next
+            For Each p In built
+                File.Move(p & ".keep", p)
+            Next
         End Try
     End Sub
 End Class
