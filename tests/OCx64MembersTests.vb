@@ -10,81 +10,34 @@ Public Class OCx64MembersTests
     Private Shared ReadOnly top As String = Ui.TempDir()
     Private ReadOnly a As String = Directory.CreateDirectory(Path.Combine(top, "a" & Guid.NewGuid().ToString("N").Substring(0, 6))).FullName
     Private ReadOnly b As String = Directory.CreateDirectory(Path.Combine(top, "b" & Guid.NewGuid().ToString("N").Substring(0, 6))).FullName
-    Private ReadOnly keep As New Dictionary(Of String, String)
     Private ReadOnly timers As New List(Of Timer)
     Private ReadOnly f As OCx64.Form1
     Private ReadOnly r As OCx64.Form2
     Private Shared ReadOnly Lmb As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
 
     Public Sub New()
-        For Each k In {"LastDirectory", "LastDirectory0", "2nd", "Sort2", "Dateifenster_übereinander", "Dateifenster_Breite", "Full_Screen", "Window_maximized", "Show_Batt", "Window_left", "Window_top", "Window_width", "Window_height"}
-            keep(k) = GetSetting("Operation Center x64 Platform", "Settings", k, Chr(0))
-        Next
         File.WriteAllText(Path.Combine(a, "eins.txt"), "12345")
         File.WriteAllText(Path.Combine(a, "zwei.txt"), "1")
         Directory.CreateDirectory(Path.Combine(a, "Ordner"))
-        Ui.SetReg("Settings", "LastDirectory", a & "/")
-        Ui.SetReg("Settings", "LastDirectory0", b & "/")
-        Ui.SetReg("Settings", "2nd", "1")
-        Ui.CloseBoxes()
+        f = OCx64Start.Start(a, b)
         r = OCx64.My.MyProject.Forms.Form2
-        r.initRes()
-        f = OCx64.My.MyProject.Forms.Form1
-        f.loadDesign()
-        f.LoadPlugins()
-        f.Show()
-        f.Timer6.Enabled = False ' welcome, licence and trial checks
-        Ui.Pump(400)
-        f.Timer8.Enabled = False ' polls Temporary\Quit_all, which other test runs may set
-        ' Other programs' runs share the registry and may have changed LastDirectory meanwhile.
-        ' Each pane is read right after its folder is set, as secPathCheck requires.
-        r.Fenster.Text = "2" : r.Location_b.Text = b & "/" : f.EinlesenLokal()
-        r.Fenster.Text = "1" : r.Location.Text = a & "/" : f.EinlesenLokal()
         f.ListView1.Handle.ToString() : f.ListView2.Handle.ToString() ' Mono keeps a selection only then
-        r.Fenster.Text = "1"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each t In timers : t.Stop() : Next
-        If Not f.IsDisposed Then f.Close()
-        For Each k In keep
-            If k.Value <> Chr(0) Then Ui.SetReg("Settings", k.Key, k.Value) Else If GetSetting("Operation Center x64 Platform", "Settings", k.Key) <> "" Then DeleteSetting("Operation Center x64 Platform", "Settings", k.Key)
-        Next
-        Ui.SetReg("Temporary", "Quit_all", "0")
+        OCx64Start.Quit(f)
     End Sub
-
-    Private Function Pane(lv As ListView) As String()
-        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
-    End Function
 
     Private Sub Sel(lv As ListView, ParamArray names() As String)
         For Each i As ListViewItem In lv.Items : i.Selected = names.Contains(i.Text) : Next
     End Sub
-
-    Private Function Linux(p As String) As String
-        Return p.Replace("/", "\") & "\"
-    End Function
 
     ''' <summary>Runs act on the program's form once the job has shown it (modally).</summary>
     Private Sub WhenShown(frm As Func(Of Form), act As Action(Of Form))
         Dim t As New Timer With {.Interval = 10}
         AddHandler t.Tick, Sub()
                                If frm().Visible Then t.Stop() : act(frm())
-                           End Sub
-        timers.Add(t)
-        t.Start()
-    End Sub
-
-    ''' <summary>Answers the next message box with Yes (before Ui's closer closes it).</summary>
-    Private Sub AnswerYes()
-        Dim t As New Timer With {.Interval = 10}
-        AddHandler t.Tick, Sub()
-                               For Each m As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If m.GetType().Name = "MessageBoxForm" Then
-                                       t.Stop()
-                                       m.DialogResult = DialogResult.Yes
-                                   End If
-                               Next
                            End Sub
         timers.Add(t)
         t.Start()
@@ -184,8 +137,7 @@ Public Class OCx64MembersTests
         Dim link = Path.Combine(top, Path.GetFileName(a) & ".link")
         Diagnostics.Process.Start("ln", """" & Path.Combine(a, "Ordner", "innen", "geheim.txt") & """ """ & link & """").WaitForExit()
         Sel(f.ListView1, "eins.txt", "Ordner")
-        AnswerYes()
-        Ui.CallPrivate(f, "SicherLöschenToolStripMenuItem_Click", f, EventArgs.Empty)
+        Ui.AnswerYes(Sub() Ui.CallPrivate(f, "SicherLöschenToolStripMenuItem_Click", f, EventArgs.Empty))
         Assert.False(File.Exists(Path.Combine(a, "eins.txt")))
         Assert.False(Directory.Exists(Path.Combine(a, "Ordner")))
         Assert.Equal({"..", "zwei.txt"}, Pane(f.ListView1))

@@ -1,35 +1,24 @@
 ''' <summary>
-''' OCx64, the two-pane file manager: started as Form30 starts it once its checks have passed
-''' (Form2.initRes, Form1.loadDesign, LoadPlugins, Show); Timer6's welcome, licence and trial
-''' checks stay off, so the tests begin behind them.
+''' Shared by the OCx64 main-window tests: starts the program as Form30 does once its checks have
+''' passed (Form2.initRes, Form1.loadDesign, LoadPlugins, Show), with Timer6's welcome, licence
+''' and trial checks off, so the tests begin behind them; and quits it again.
 ''' </summary>
-<Collection("UI")>
-Public Class OCx64Tests
-    Implements IDisposable
+Friend Module OCx64Start
+    Private ReadOnly saved As New Dictionary(Of String, String)
+    Private ReadOnly keys As String() = {"LastDirectory", "LastDirectory0", "Layout", "2nd", "Font_Size", "Design", "Sort", "Sort2", "Window1_List", "Show_Menu_always", "Window_left", "Window_top", "Window_width", "Window_height", "Window_maximized", "Full_Screen", "Longer_Timeout", "Show_Batt", "Batt_Left", "Batt_Top", "Multi_Rename", "Multi_Rename_Option", "Dateifenster_übereinander", "Dateifenster_Breite"}
 
-    Private Shared ReadOnly top As String = Ui.TempDir() ' the panes' parent stays small
-    Private ReadOnly a As String = Directory.CreateDirectory(Path.Combine(top, "a" & Guid.NewGuid().ToString("N").Substring(0, 6))).FullName
-    Private ReadOnly b As String = Directory.CreateDirectory(Path.Combine(top, "b" & Guid.NewGuid().ToString("N").Substring(0, 6))).FullName
-    Private ReadOnly keep As New Dictionary(Of String, String)
-    Private ReadOnly f As OCx64.Form1
-    Private ReadOnly r As OCx64.Form2
-
-    Public Sub New()
-        For Each k In {"LastDirectory", "LastDirectory0", "Layout", "2nd", "Font_Size", "Design", "Sort", "Sort2", "Window1_List", "Show_Menu_always", "Window_left", "Window_top", "Window_width", "Window_height", "Window_maximized", "Full_Screen", "Longer_Timeout", "Show_Batt", "Batt_Left", "Batt_Top", "Multi_Rename", "Multi_Rename_Option"}
-            keep(k) = GetSetting("Operation Center x64 Platform", "Settings", k, Chr(0))
+    Function Start(a As String, b As String) As OCx64.Form1
+        saved.Clear()
+        For Each k In keys
+            saved(k) = GetSetting("Operation Center x64 Platform", "Settings", k, Chr(0))
         Next
-        File.WriteAllText(Path.Combine(a, "eins.txt"), "12345")
-        File.SetLastWriteTime(Path.Combine(a, "eins.txt"), New DateTime(2020, 1, 1, 15, 30, 0))
-        File.WriteAllText(Path.Combine(a, "zwei.csv"), "1;2")
-        Directory.CreateDirectory(Path.Combine(a, "Ordner"))
-        File.WriteAllText(Path.Combine(a, "Descriptions.oc"), "eins.txt" & vbCrLf & "Die erste Datei" & vbCrLf)
         Ui.SetReg("Settings", "LastDirectory", a & "/")
         Ui.SetReg("Settings", "LastDirectory0", b & "/")
         Ui.SetReg("Settings", "2nd", "1")
         Ui.CloseBoxes()
-        r = OCx64.My.MyProject.Forms.Form2
+        Dim r = OCx64.My.MyProject.Forms.Form2
         r.initRes()
-        f = OCx64.My.MyProject.Forms.Form1
+        Dim f = OCx64.My.MyProject.Forms.Form1
         f.loadDesign()
         f.LoadPlugins()
         f.Show()
@@ -40,26 +29,61 @@ Public Class OCx64Tests
         ' Each pane is read right after its folder is set, as secPathCheck requires.
         r.Fenster.Text = "2" : r.Location_b.Text = b & "/" : f.EinlesenLokal()
         r.Fenster.Text = "1" : r.Location.Text = a & "/" : f.EinlesenLokal()
-    End Sub
+        Return f
+    End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Sub Quit(f As OCx64.Form1)
         If Not f.IsDisposed Then f.Close()
-        For Each k In keep
+        ' Quitting (Ende) ends with Application.Exit, whose quit message would end the next
+        ' dialog of a later test at once: a short dialog of the test takes it.
+        Using sink As New Form With {.ShowInTaskbar = False, .Opacity = 0}
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub() sink.Close()
+            t.Start() : sink.ShowDialog() : t.Stop()
+        End Using
+        For Each k In saved
             If k.Value <> Chr(0) Then Ui.SetReg("Settings", k.Key, k.Value) Else If GetSetting("Operation Center x64 Platform", "Settings", k.Key) <> "" Then DeleteSetting("Operation Center x64 Platform", "Settings", k.Key)
         Next
         Ui.SetReg("Temporary", "Quit_all", "0")
     End Sub
 
-    Private Function Pane(lv As ListView) As String()
+    ''' <summary>The pane form of a Linux folder: backslashes, ending in one.</summary>
+    Function Linux(p As String) As String
+        Return p.Replace("/", "\") & "\"
+    End Function
+
+    Function Pane(lv As ListView) As String()
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
+End Module
+
+''' <summary>OCx64, the two-pane file manager: the main window's jobs, behind the start checks.</summary>
+<Collection("UI")>
+Public Class OCx64Tests
+    Implements IDisposable
+
+    Private Shared ReadOnly top As String = Ui.TempDir() ' the panes' parent stays small
+    Private ReadOnly a As String = Directory.CreateDirectory(Path.Combine(top, "a" & Guid.NewGuid().ToString("N").Substring(0, 6))).FullName
+    Private ReadOnly b As String = Directory.CreateDirectory(Path.Combine(top, "b" & Guid.NewGuid().ToString("N").Substring(0, 6))).FullName
+    Private ReadOnly f As OCx64.Form1
+    Private ReadOnly r As OCx64.Form2
+
+    Public Sub New()
+        File.WriteAllText(Path.Combine(a, "eins.txt"), "12345")
+        File.SetLastWriteTime(Path.Combine(a, "eins.txt"), New DateTime(2020, 1, 1, 15, 30, 0))
+        File.WriteAllText(Path.Combine(a, "zwei.csv"), "1;2")
+        Directory.CreateDirectory(Path.Combine(a, "Ordner"))
+        File.WriteAllText(Path.Combine(a, "Descriptions.oc"), "eins.txt" & vbCrLf & "Die erste Datei" & vbCrLf)
+        f = OCx64Start.Start(a, b)
+        r = OCx64.My.MyProject.Forms.Form2
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        OCx64Start.Quit(f)
+    End Sub
 
     Private Function Item(lv As ListView, name As String) As ListViewItem
         Return lv.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
-    End Function
-
-    Private Function Linux(p As String) As String
-        Return p.Replace("/", "\") & "\"
     End Function
 
     <Fact>
