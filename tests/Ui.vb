@@ -12,6 +12,7 @@ Public Module Ui
     ''' <summary>Closes every MsgBox from now on. Clears Seen.</summary>
     Public Sub CloseBoxes()
         Seen.Clear()
+        Pump(100) ' after a form's Application.Exit, Mono lets the next MsgBox return unshown until messages ran
         If closer Is Nothing Then
             closer = New Timer With {.Interval = 100}
             closer.Start()

@@ -33,7 +33,7 @@ Public Class Form16
         End If
 
         ' Closing this dialog ends the whole application. Done does the same.
-        Application.Exit()
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit() 'Mono raises FormClosing again from Exit
 
     End Sub
 

@@ -20,7 +20,7 @@ Public Class Form37
             recordingNow = 0
         End If
         ' Closing this dialog ends the whole application.
-        Application.Exit()
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit() 'Mono raises FormClosing again from Exit
     End Sub
     Private Sub Form37_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next

@@ -21,7 +21,7 @@ Public Class Form40
         On Error Resume Next
         Timer1.Enabled = False
         DeleteSetting("Operation Center x64 Platform", "Timestamp", "website")
-        Application.Exit()
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit() 'Mono raises FormClosing again from Exit
     End Sub
     Private Sub Form40_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next

@@ -92,7 +92,7 @@ Public Class Form48
 		' With both keys removed, the next initForm finds empty text and exits.
 		DeleteSetting("Operation Center x64 Platform", "Timestamp", "helpext")
 		DeleteSetting("Operation Center x64 Platform", "Temporary", "HelpExt")
-		Application.Exit()
+		If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit() 'Mono raises FormClosing again from Exit
 	End Sub
 #End Region
 

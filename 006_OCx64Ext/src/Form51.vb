@@ -551,7 +551,7 @@ Public Class Form51
         DeleteSetting("Operation Center x64 Platform", "Timestamp", "multiple")
         ' Closing this window ends the whole application, including when Escape is pressed in the
         ' list.
-        Application.Exit()
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit() 'Mono raises FormClosing again from Exit
     End Sub
 
     Private Sub Form51_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
