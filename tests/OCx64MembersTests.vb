@@ -255,7 +255,7 @@ Public Class OCx64MembersTests
     End Function
 
     <Fact>
-    Public Sub Print_page_draws_the_selected_file_over_as_many_pages_as_it_needs()
+    Public Sub Print_page_draws_the_selected_file_over_as_many_pages_as_it_needs_and_the_task_link_prints()
         File.WriteAllText(Path.Combine(a, "lang.txt"), String.Join(vbCrLf, Enumerable.Range(1, 40).Select(Function(i) "Zeile " & i)))
         f.EinlesenLokal()
         Sel(f.ListView1, "lang.txt")
@@ -284,5 +284,10 @@ Public Class OCx64MembersTests
         Ui.CallPrivate(f, "PrintDocument1_PrintPage", f.PrintDocument1, e3)
         Assert.False(e3.HasMorePages)
         Assert.Equal(Drawing.Color.FromArgb(255, 0, 0, 0).ToArgb(), p3.GetPixel(60, 60).ToArgb()) ' fitted: 120 px high from (10, 10)
+
+        ' The task panel's German link reaches Drucken, which refuses while the trial has expired.
+        f.DateiinhaltToolStripMenuItem.Enabled = False
+        f.taskselExec("Diese Datei drucken")
+        Assert.Equal({"Die Testphase ist abgelaufen. Wir würden uns freuen, Sie als Nutzer der Vollversion begrüßen zu dürfen!"}, Ui.Seen)
     End Sub
 End Class
