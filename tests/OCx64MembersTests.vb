@@ -290,4 +290,24 @@ Public Class OCx64MembersTests
         f.taskselExec("Diese Datei drucken")
         Assert.Equal({"Die Testphase ist abgelaufen. Wir würden uns freuen, Sie als Nutzer der Vollversion begrüßen zu dürfen!"}, Ui.Seen)
     End Sub
+
+    <Fact>
+    Public Sub Plug_ins_show_their_own_menu_separators_only()
+        Dim dir = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "Operation Center x64 Platform", "Plug-Ins")
+        Dim pl = Path.Combine(dir, "t" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".ocpl")
+        Try
+            Directory.CreateDirectory(dir)
+            File.WriteAllLines(pl, {"#Operation Center Plug-In/Platform x64", "Test", "Test-Plug-In", "/bin/true", "menue_file=true", "menue_context=true", ""})
+            f.LoadPlugins()
+            Assert.True(f.PluginD1ToolStripMenuItem.Available)
+            Assert.True(f.ToolStripMenuItem17.Available) ' above the file menu's plug-ins
+            Assert.True(f.ToolStripMenuItem23.Available) ' above the context menu's plug-ins
+        Finally
+            File.Delete(pl)
+        End Try
+        f.LoadPlugins()
+        Assert.False(f.ToolStripMenuItem17.Available)
+        Assert.False(f.ToolStripMenuItem23.Available)
+        Assert.True(f.ToolStripMenuItem12.Available) ' the context menu's own separator stays
+    End Sub
 End Class
