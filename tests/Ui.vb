@@ -1,4 +1,5 @@
 Imports System.Reflection
+<Assembly: OnePartAtATime>
 
 ''' <summary>
 ''' Test helper: pumps the message loop, and closes the modal boxes (MsgBox, dialogs) that a job
@@ -74,3 +75,21 @@ Public Module Ui
         SaveSetting("Operation Center x64 Platform", section, key, value)
     End Sub
 End Module
+
+''' <summary>
+''' All parts' tests share one process, where each program normally has its own. Before each test,
+''' the open windows of the other programs are disposed, so that their closing questions or their
+''' Application.Exit do not reach the part under test. A test class is named after its part.
+''' </summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public Class OnePartAtATimeAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub Before(methodUnderTest As MethodInfo)
+        Dim cls = methodUnderTest.DeclaringType.Name
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Dim part = f.GetType().Assembly.GetName().Name
+            If Not cls.StartsWith(part) OrElse (part = "OCx64" AndAlso cls.StartsWith("OCx64Ext")) Then f.Dispose()
+        Next
+    End Sub
+End Class
