@@ -151,7 +151,7 @@ Public Class LorriBexTests
         f.listboxAction()
         Assert.Equal(Kept(d), F4.Location.Text)
         Ui.CallPrivate(f, "Form3_KeyDown", f, New KeyEventArgs(Keys.Back))
-        Assert.Equal("\tmp\", F4.Location.Text)
+        Assert.Equal(Kept(Path.GetDirectoryName(d)), F4.Location.Text)
         Pick(f.ListView1.Items.Count - 3)
         f.listboxAction()
         Assert.Equal("\", F4.Location.Text)
@@ -160,9 +160,12 @@ Public Class LorriBexTests
         Dim t = LorriBex.My.MyProject.Forms.Form31
         Ui.CallPrivate(f, "ToolStripButton32_Click", f, EventArgs.Empty)
         Try
-            Dim tmp = t.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "tmp")
-            tmp.Expand()
-            t.TreeView1.SelectedNode = tmp.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = Path.GetFileName(d))
+            Dim node = t.TreeView1.Nodes(0)
+            For Each name In d.Split("/"c).Where(Function(x) x <> "")
+                node = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
+                node.Expand()
+            Next
+            t.TreeView1.SelectedNode = node
             Ui.CallPrivate(t, "Button1_Click", t, EventArgs.Empty)
             Assert.Equal(Kept(d), F4.Location.Text)
         Finally

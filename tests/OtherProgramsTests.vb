@@ -181,7 +181,7 @@ Public Class OtherProgramsTests
     Public Sub Resetall_clears_settings_and_licence_then_starts_OCx64_again()
         Dim home = Ui.TempDir()
         Seed(home, "Settings", "Font_Size", "12", "Layout", "3", "Day", "30", "Performance_Index", "5", "Block_v9.0", "1")
-        Seed(home, "Boot", "$$$", "6400000008020400000000000105a_00000000ccccc813000000000007800", "fingerprint", "1819009123", "Version", "9.0")
+        Seed(home, "Boot", "$$$", "(a licence code)", "fingerprint", "1819009123", "Version", "9.0")
         Assert.True(Fix("/resetall", home))
         Dim s = Values(home, "Settings"), b = Values(home, "Boot")
         Assert.Equal({"Block_v9.0", "Day", "Performance_Index"}, s.Keys.OrderBy(Function(k) k, StringComparer.Ordinal))
@@ -196,10 +196,10 @@ Public Class OtherProgramsTests
     Public Sub Reset_clears_the_settings_and_leaves_the_licence()
         Dim home = Ui.TempDir()
         Seed(home, "Settings", "Font_Size", "12", "Day", "30")
-        Seed(home, "Boot", "$$$", "6400000008020400000000000105a_00000000ccccc813000000000007800", "fingerprint", "1819009123")
+        Seed(home, "Boot", "$$$", "(a licence code)", "fingerprint", "1819009123")
         Assert.True(Fix("/reset", home))
         Assert.Equal({"Day"}, Values(home, "Settings").Keys)
-        Assert.Equal("6400000008020400000000000105a_00000000ccccc813000000000007800", Values(home, "Boot")("$$$"))
+        Assert.Equal("(a licence code)", Values(home, "Boot")("$$$"))
         Assert.Equal("1819009123", Values(home, "Boot")("fingerprint"))
     End Sub
 
