@@ -16,30 +16,38 @@ Public Class Form12
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        renameSelected(Me, Form36.ListView1, TextBox1, TextBox2)
+    End Sub
+
+    ''' <summary>
+    ''' Renames the file of the list's selected row (folder in column 1) from oldName to newName;
+    ''' the row follows. Form52 does the same for the duplicate list in Form51.
+    ''' </summary>
+    Public Shared Sub renameSelected(ByVal dlg As Form, ByVal list As ListView, ByVal oldName As TextBox, ByVal newName As TextBox)
         On Error Resume Next
-        If TextBox2.Text = "" Or TextBox2.Text = TextBox1.Text Then
-            Me.Close()
+        If newName.Text = "" Or newName.Text = oldName.Text Then
+            dlg.Close()
             Exit Sub
         End If
-        Dim pfad As String = Form36.ListView1.SelectedItems(0).SubItems(1).Text
-        If My.Computer.FileSystem.FileExists(pfad & TextBox2.Text) Then
+        Dim pfad As String = list.SelectedItems(0).SubItems(1).Text
+        If My.Computer.FileSystem.FileExists(pfad & newName.Text) Then
             If Form1.lang.Text = "1" Then
-                MsgBox("A file with this name already exists.", MsgBoxStyle.Information, Me.Text)
+                MsgBox("A file with this name already exists.", MsgBoxStyle.Information, dlg.Text)
             Else
-                MsgBox("Es existiert bereits eine Datei mit diesem Namen.", MsgBoxStyle.Information, Me.Text)
+                MsgBox("Es existiert bereits eine Datei mit diesem Namen.", MsgBoxStyle.Information, dlg.Text)
             End If
             Exit Sub
         End If
-        System.IO.File.Move(pfad & TextBox1.Text, pfad & TextBox2.Text)
+        System.IO.File.Move(pfad & oldName.Text, pfad & newName.Text)
         ' As with delete and copy, success is judged by whether the new file exists.
-        If My.Computer.FileSystem.FileExists(pfad & TextBox2.Text) Then
-            Form36.ListView1.SelectedItems(0).Text = TextBox2.Text
-            Me.Close()
+        If My.Computer.FileSystem.FileExists(pfad & newName.Text) Then
+            list.SelectedItems(0).Text = newName.Text
+            dlg.Close()
         Else
             If Form1.lang.Text = "1" Then
-                MsgBox("The file could not be renamed.", MsgBoxStyle.Critical, Me.Text)
+                MsgBox("The file could not be renamed.", MsgBoxStyle.Critical, dlg.Text)
             Else
-                MsgBox("Die Datei konnte nicht umbenannt werden.", MsgBoxStyle.Critical, Me.Text)
+                MsgBox("Die Datei konnte nicht umbenannt werden.", MsgBoxStyle.Critical, dlg.Text)
             End If
         End If
     End Sub

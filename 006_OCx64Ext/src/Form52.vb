@@ -16,32 +16,7 @@ Public Class Form52
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        On Error Resume Next
-        If TextBox2.Text = "" Or TextBox2.Text = TextBox1.Text Then
-            Me.Close()
-            Exit Sub
-        End If
-        Dim pfad As String = Form51.ListView1.SelectedItems(0).SubItems(1).Text
-        If My.Computer.FileSystem.FileExists(pfad & TextBox2.Text) Then
-            If Form1.lang.Text = "1" Then
-                MsgBox("A file with this name already exists.", MsgBoxStyle.Information, Me.Text)
-            Else
-                MsgBox("Es existiert bereits eine Datei mit diesem Namen.", MsgBoxStyle.Information, Me.Text)
-            End If
-            Exit Sub
-        End If
-        System.IO.File.Move(pfad & TextBox1.Text, pfad & TextBox2.Text)
-        ' As with delete and copy, success is judged by whether the new file exists.
-        If My.Computer.FileSystem.FileExists(pfad & TextBox2.Text) Then
-            Form51.ListView1.SelectedItems(0).Text = TextBox2.Text
-            Me.Close()
-        Else
-            If Form1.lang.Text = "1" Then
-                MsgBox("The file could not be renamed.", MsgBoxStyle.Critical, Me.Text)
-            Else
-                MsgBox("Die Datei konnte nicht umbenannt werden.", MsgBoxStyle.Critical, Me.Text)
-            End If
-        End If
+        Form12.renameSelected(Me, Form51.ListView1, TextBox1, TextBox2)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
