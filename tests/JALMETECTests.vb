@@ -128,28 +128,6 @@ Public Class JALMETECTests
         t.Start()
     End Sub
 
-
-    ''' <summary>Clicks the button with this text in each MsgBox that act opens.</summary>
-    Private Shared Sub Answer(button As String, act As Action)
-        Dim closer = TryCast(GetType(Ui).GetField("_closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        closer.Stop()
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each m As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If m.GetType().Name <> "MessageBoxForm" Then Continue For
-                                   Ui.Seen.Add(m.Text)
-                                   m.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Stop()
-            closer.Start()
-        End Try
-    End Sub
-
     ''' <summary>A script with this name in folder that logs its arguments; a file already there is kept aside.</summary>
     Private Shared Function HostLog(folder As String, name As String) As String
         Dim exe = Path.Combine(folder, name)
@@ -313,9 +291,9 @@ Public Class JALMETECTests
         f.EinlesenLokal()
         Ui.CallPrivate(f, "ListView1_MouseDown", f, Left)
         Pick(f.ListView1, "del.txt", "dd")
-        Answer("No", Sub() Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty))
+        Ui.Answer("No", Sub() Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty))
         Assert.True(File.Exists(Path.Combine(local, "del.txt")))
-        Answer("Yes", Sub() Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty))
+        Ui.Answer("Yes", Sub() Ui.CallPrivate(f, "LöschenToolStripMenuItem_Click", f, EventArgs.Empty))
         Assert.Empty(Directory.GetFileSystemEntries(local))
         Assert.Empty(f.ListView1.Items.Cast(Of ListViewItem).Where(Function(i) i.Text <> ".."))
         ServerFile("a/b/c.txt", 1)
@@ -325,7 +303,7 @@ Public Class JALMETECTests
         Login()
         Ui.CallPrivate(f, "ListView2_MouseDown", f, Left)
         Pick(f.ListView2, "a", "x.txt")
-        Answer("Yes", Sub() Ui.CallPrivate(f, "buttonDelete_MouseDown", f, Left))
+        Ui.Answer("Yes", Sub() Ui.CallPrivate(f, "buttonDelete_MouseDown", f, Left))
         Assert.Equal({Path.Combine(srv.Root, "y.txt")}, Directory.GetFileSystemEntries(srv.Root))
         Assert.Equal({"y.txt"}, Names(f.ListView2))
         Assert.Equal({"Löschen", "Löschen", "Löschen"}, Ui.Seen)
@@ -449,7 +427,7 @@ Public Class JALMETECTests
         t.Start()
         Try
             Pick(f.ListView1, "Neues ZIP-Archiv.zip")
-            Answer("No", Sub() Ui.CallPrivate(f, "EntpackenToolStripMenuItem_Click", f, EventArgs.Empty))
+            Ui.Answer("No", Sub() Ui.CallPrivate(f, "EntpackenToolStripMenuItem_Click", f, EventArgs.Empty))
             t.Stop()
             Assert.Equal("/unzip", Asked(log))
             Assert.Equal({"Extrahieren"}, Ui.Seen) ' the folder is not empty: extract there anyway

@@ -50,7 +50,7 @@ Friend Module LorriT
     End Sub
 
     Function Form3Field(name As String) As Object
-        Return GetType(LorriBex.Form3).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F3)
+        Return GetField(F3, name)
     End Function
 
     ''' <summary>The tooltip of a tile: its file name first.</summary>

@@ -15,14 +15,6 @@ Friend Module OCEditUi
         Return f
     End Function
 
-    Function GetField(f As Object, name As String) As Object
-        Return f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-    End Function
-
-    Sub SetField(f As Object, name As String, value As Object)
-        f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, value)
-    End Sub
-
     ''' <summary>
     ''' Runs act and answers the modal boxes and file dialogs it opens, in turn: "button" or
     ''' "button|text" (the text goes into the file name or input field first; an empty button

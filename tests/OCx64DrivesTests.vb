@@ -114,14 +114,14 @@ Public Class OCx64DrivesTests
         Ui.CallPrivate(f1, "Timer6_Tick", f1, EventArgs.Empty)
         Assert.Equal({True}, shown)
         Assert.Equal(DateAndTime.DateString, GetSetting("Operation Center x64 Platform", "Settings", "No_Buy_Window_Today"))
-        Assert.Equal(1, CInt(Field(f1, "wasShown")))
-        Assert.Equal(1, CInt(Field(f1, "openBuyPage")))
+        Assert.Equal(1, CInt(GetField(f1, "wasShown")))
+        Assert.Equal(1, CInt(GetField(f1, "openBuyPage")))
         Assert.False(f1.DateiinhaltToolStripMenuItem.Enabled)
         WhenShown(f, Sub() Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty))
         f.ShowDialog()
         Assert.Equal("https://www.shop.example/operationcenter/x64/kaufen.php", Asked(log))
-        Assert.Equal(0, CInt(Field(f1, "openBuyPage")))
-        Assert.Equal(0, CInt(Field(f1, "order")))
+        Assert.Equal(0, CInt(GetField(f1, "openBuyPage")))
+        Assert.Equal(0, CInt(GetField(f1, "order")))
     End Sub
 
     <Fact>

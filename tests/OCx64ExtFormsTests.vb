@@ -62,7 +62,7 @@ Public Class OCx64ExtFormsTests
         Forms.Form36 = Nothing
         Dim s = Forms.Form36
         s.Show()
-        OCx64ExtTests.SetField(s, "selPath", d & "\")
+        SetField(s, "selPath", d & "\")
         s.TextBox1.Text = "alt"
         Ui.CallPrivate(s, "Button2_Click", s, EventArgs.Empty)
         s.ListView1.Items(0).Selected = True

@@ -24,10 +24,6 @@ Public Class OCx64ExtTests
         t.Start()
     End Sub
 
-    Friend Shared Sub SetField(target As Object, name As String, value As Object)
-        target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(target, value)
-    End Sub
-
     ''' <summary>Serves a folder over HTTP on 127.0.0.1; url gets its address.</summary>
     Friend Shared Function Serve(folder As String, ByRef url As String) As Process
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)

@@ -61,15 +61,11 @@ Friend Module OCx64Test
         t.Start()
     End Sub
 
-    Public Function Field(target As Object, name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
-    End Function
-
     ''' <summary>What Form1_Load would have set: the panes' folders that secPathCheck compares (else End).</summary>
     Public Sub PanesLoaded(f1 As Object)
         Dim f2 = OCx64.My.MyProject.Forms.Form2
-        f1.GetType().GetField("secPath0", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f1, f2.Location.Text)
-        f1.GetType().GetField("secPath1", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f1, f2.Location_b.Text)
+        SetField(f1, "secPath0", f2.Location.Text)
+        SetField(f1, "secPath1", f2.Location_b.Text)
     End Sub
 End Module
 
@@ -123,7 +119,7 @@ Public Class OCx64OptionsTests
         Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Settings", "Show_Batt_Status"))
         Assert.Equal("0", GetSetting("Operation Center x64 Platform", "Settings", "Sound"))
         Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Settings", "Show_Hidden"))
-        Assert.Equal(1, CInt(Field(f1, "showBattStatus")))
+        Assert.Equal(1, CInt(GetField(f1, "showBattStatus")))
     End Sub
 
     <Fact>

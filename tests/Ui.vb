@@ -32,13 +32,22 @@ Public Module Ui
 
     ''' <summary>Runs act and answers its Yes/No boxes with Yes (other boxes are closed); CloseBoxes pauses meanwhile.</summary>
     Public Sub AnswerYes(act As Action)
+        Answer("Yes", act)
+    End Sub
+
+    ''' <summary>
+    ''' Runs act and clicks the button with this text in each MsgBox it opens (a box without one is
+    ''' closed); each box's caption lands in Seen. CloseBoxes pauses meanwhile.
+    ''' </summary>
+    Public Sub Answer(button As String, act As Action)
         If closer IsNot Nothing Then closer.Stop()
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.GetType().Name <> "MessageBoxForm" Then Continue For
-                                   Dim yes = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
-                                   If yes IsNot Nothing Then yes.PerformClick() Else f.Close()
+                                   Seen.Add(f.Text)
+                                   Dim b = f.Controls.OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
+                                   If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                Next
                            End Sub
         t.Start()
@@ -57,6 +66,16 @@ Public Module Ui
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
+    End Sub
+
+    ''' <summary>Reads a Private field of a form of the programs.</summary>
+    Public Function GetField(f As Object, name As String) As Object
+        Return f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    ''' <summary>Sets a Private field of a form of the programs.</summary>
+    Public Sub SetField(f As Object, name As String, value As Object)
+        f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, value)
     End Sub
 
     ''' <summary>A new empty folder under the temp folder.</summary>
