@@ -70,7 +70,7 @@ Public Class Form12
                 ' reacts until then.
                 DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
                 SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", Form4.Sammelkorb_work.Items.Item(i).ToString)
-                Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /chkorientation", vbHide)
+                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe" & " /chkorientation", vbHide)
                 Do While GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999
 
                 Loop

@@ -219,7 +219,7 @@ Partial Public Class Form3
         ' value left from an earlier image.
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", LorriBex.Form4.Dateien.Items(ImageSelected).ToString)
-        Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /chkorientation", AppWinStyle.Hide)
+        Shell(My.Application.Info.DirectoryPath & "\" & "OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
 rescanloop:
         ' The default 99999 means the helper has not written its result yet, so the key is read
         ' again until it appears.

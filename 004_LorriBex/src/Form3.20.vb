@@ -43,7 +43,7 @@ Partial Public Class Form3
             End If
 
             '1. Orientierung der Bilder suchen'
-            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /chkorientation", AppWinStyle.Hide)
+            Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
 
             ' This spins until Check_Orientation_res holds a value other than 99999, the default
             ' returned while the key is missing.

@@ -59,7 +59,7 @@ Public Class Form5
         Dim pfad As String = Form4.Dateien.Items(pos - 1).ToString
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", pfad)
-        Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /chkorientation", AppWinStyle.Hide)
+        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
         Do While GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999
         Loop
         Dim rotateresult As String = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)

@@ -68,7 +68,7 @@ Partial Public Class Form36
         ' setting has been changed. Otherwise Explorer opens the file with its associated program.
         If CDbl(GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1)) = 1 Then
             If typeBild = 1 Then
-                Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /peditor" & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /peditor" & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             Else
                 Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             End If

@@ -370,7 +370,7 @@ Public Class Form40
             End If
             Timer1.Enabled = False
             DeleteSetting("Operation Center x64 Platform", "Timestamp", "website")
-            Shell(IO.Path.Combine(My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /website", AppWinStyle.NormalFocus)
+            Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /website", AppWinStyle.NormalFocus)
             Application.Exit()
             Exit Sub
         End If
