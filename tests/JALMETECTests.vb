@@ -162,9 +162,13 @@ Public Class JALMETECTests
         ServerFile("x.txt", 1)
         Ui.SetReg("Settings", "Longer_Timeout", "0") ' 9 would mean: internet access switched off
         Dim l = JALMETEC.My.MyProject.Forms.Form2
+        ' Form1 on screen, as the dialog finds it, without Form1_Load and its trial check.
+        RemoveHandler f.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), f, "Form1_Load"), EventHandler)
+        f.Show()
         WhenShown(l, Sub() Login())
         Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
         Assert.False(l.Visible)
+        Assert.True(f.Enabled) ' else Form1 stays grey and takes no click
         Assert.Equal({"x.txt"}, Names(f.ListView2))
         Assert.Equal(local & "\", res.locationLocal.Text)
     End Sub
