@@ -148,10 +148,10 @@ Public Class OCEditTests
     Public Sub Save_and_save_as_text_and_rtf()
         Dim txt = TempFile("a.txt", "alt")
         Dim f = Editor(txt)
-        f.RichTextBox1.Text = "neu"
+        f.RichTextBox1.Text = "Grüße aus Köln"
         Assert.Equal(1, GetField(f, "changed"))
         Ui.CallPrivate(f, "SpeichernToolStripMenuItem1_Click", f, EventArgs.Empty)
-        Assert.Equal("neu", File.ReadAllText(txt).TrimEnd())
+        Assert.Equal("Grüße aus Köln", File.ReadAllText(txt).TrimEnd())
         Assert.Equal(0, GetField(f, "changed"))
 
         Dim rtf = Path.Combine(Path.GetDirectoryName(txt), "b.rtf")
@@ -163,13 +163,15 @@ Public Class OCEditTests
         ' Rich text saved as .txt loses its formatting after the question.
         Dim txt2 = Path.Combine(Path.GetDirectoryName(txt), "c.txt")
         Answering(Sub() f.speichernUnter(), "|" & txt2, "Yes")
-        Assert.Equal("neu", File.ReadAllText(txt2).TrimEnd())
+        Assert.Equal("Grüße aus Köln", File.ReadAllText(txt2).TrimEnd())
         Assert.Equal(0, GetField(f, "isRichtext"))
 
         ' A cancelled save as leaves the document unsaved.
         f.RichTextBox1.AppendText("x")
         Answering(Sub() f.speichernUnter(), "Cancel")
         Assert.Equal(1, GetField(f, "changed"))
+        ' What was saved opens again as it was, umlauts and ß kept.
+        Assert.Equal("Grüße aus Köln", Editor(txt2).RichTextBox1.Text)
     End Sub
 
     <Fact>
@@ -226,6 +228,14 @@ Public Class OCEditTests
     Public Sub Find_count_replace_and_go_to()
         Ui.CloseBoxes()
         Dim f = Editor(TempFile("a.txt", "Apfel Birne apfel" & vbLf & "Ende"))
+        ' Opening the panel focuses its field; a click into the text then leaves the focus there.
+        f.Suchen()
+        Ui.Pump(50)
+        Assert.True(f.TextBox1.Focused)
+        f.RichTextBox1.Focus()
+        Ui.CallPrivate(f, "RichTextBox1_MouseDown", f.RichTextBox1, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Ui.Pump(50)
+        Assert.True(f.RichTextBox1.Focused)
         f.RichTextBox1.Select(0, 0)
         f.TextBox1.Text = "apfel"
         Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty)
@@ -358,12 +368,13 @@ Public Class OCEditTests
     <Fact>
     Public Sub Print_hands_the_file_to_OCx64Ext()
         Dim user = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "Operation Center x64 Platform", "User")
-        Directory.CreateDirectory(user)
+        ' On a fresh home the folder is missing (only OCx64 makes it): printing makes it.
+        If Directory.Exists(user) Then Directory.Delete(user, True)
         Dim restore = Setting("Temporary", "md5_param", "0")
         Try
-            Dim f = Editor(TempFile("a.txt", "zu drucken"))
+            Dim f = Editor(TempFile("a.txt", "Grüße drucken"))
             Ui.CallPrivate(f, "DruckenToolStripMenuItem1_Click", f, EventArgs.Empty)
-            Assert.Equal("zu drucken", File.ReadAllText(Path.Combine(user, "~print.txt")).TrimEnd())
+            Assert.Equal("Grüße drucken", File.ReadAllText(Path.Combine(user, "~print.txt")).TrimEnd())
             Assert.Equal("3", GetSetting("Operation Center x64 Platform", "Temporary", "md5_param"))
         Finally
             restore()

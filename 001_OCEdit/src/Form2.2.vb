@@ -496,7 +496,7 @@ Partial Public Class Form2
                     End If
                 End If
                 VB.Err.Clear()
-                RichTextBox1.SaveFile(SaveFileDialog1.FileName, RichTextBoxStreamType.PlainText)
+                IO.File.WriteAllText(SaveFileDialog1.FileName, RichTextBox1.Text, System.Text.Encoding.Default)
                 If VB.Err.Number > 0 Then
                     stat = 1
                 End If

@@ -163,7 +163,7 @@ Partial Public Class Form2
                 RichTextBox1.SaveFile(dateiName, RichTextBoxStreamType.RichText)
             Else
 
-                RichTextBox1.SaveFile(dateiName, RichTextBoxStreamType.PlainText)
+                IO.File.WriteAllText(dateiName, RichTextBox1.Text, System.Text.Encoding.Default)
             End If
 
             If Err.Number > 0 Then

@@ -269,6 +269,7 @@ Partial Public Class Form2
         Call hideMenus()
         Dim tempdir As String
         tempdir = FileIO.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\"
+        My.Computer.FileSystem.CreateDirectory(tempdir)
         Me.Cursor = Cursors.WaitCursor
         ' The temporary print file keeps formatting only once the text is marked as rich text;
         ' otherwise it is saved as plain text. It has a fixed name, so each print overwrites the
@@ -276,7 +277,7 @@ Partial Public Class Form2
         If isRichtext = 1 Then
             RichTextBox1.SaveFile(tempdir & "~print" & ".rtf", RichTextBoxStreamType.RichText)
         Else
-            RichTextBox1.SaveFile(tempdir & "~print" & ".txt", RichTextBoxStreamType.PlainText)
+            IO.File.WriteAllText(tempdir & "~print" & ".txt", RichTextBox1.Text, System.Text.Encoding.Default)
         End If
         ' The parameter must be in the registry before the helper starts, because the helper is
         ' launched without waiting for it.

@@ -228,7 +228,7 @@ Partial Public Class Form2
 
     ''' <summary>
     ''' One-shot after Alt, Esc, a click or an opened panel: lays the window out again, shows the
-    ''' menu bar while Alt is held, and gives the focus to the open panel's field or to the editor.
+    ''' menu bar while Alt is held, and gives the focus back to the editor while no panel is open.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         On Error Resume Next
@@ -236,7 +236,7 @@ Partial Public Class Form2
         Resizing()
         If (Control.ModifierKeys And Keys.Alt) = Keys.Alt Then MenuStrip1.Visible = True
         If Panel2.Visible Then
-            TabControl1_SelectedIndexChanged(Me, e)
+            ' The panel's opener has focused its field, and a click into the text keeps the focus there.
         ElseIf isCSV = 1 Then
             DataGridView1.Focus()
         Else
