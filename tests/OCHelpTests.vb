@@ -74,8 +74,18 @@ Public Class OCHelpTests
 
     <Fact>
     Public Sub Link_ranges_of_topic_00_lie_on_their_text()
+        Dim log = Path.Combine(Ui.TempDir(), "stubs.log")
+        Environment.SetEnvironmentVariable("OC_STUB_LOG", log)
         f.Hilfethema("00")
-        Assert.Equal("Operation Center Website >", Shown().Substring(1114, 26))
+        ' A click before the first or after the last character of the link, as the viewer here counts them.
+        Dim link = f.RichTextBox1.Text.IndexOf("Operation Center Website >")
+        For Each pos In {link, link + 26}
+            f.RichTextBox1.SelectionStart = pos
+            Ui.CallPrivate(f, "RichTextBox1_MouseDown", f, Left)
+        Next
+        Ui.Pump(1500)
+        Environment.SetEnvironmentVariable("OC_STUB_LOG", Nothing)
+        Assert.Equal({"explorer.exe http://goto.oc-links.example/092.html", "explorer.exe http://goto.oc-links.example/092.html"}, File.ReadAllLines(log))
         f.Hilfethema("59EN")
         Assert.Equal("See German version (59) >", Shown().Substring(363, 25))
         f.RichTextBox1.SelectionStart = 540
@@ -113,13 +123,35 @@ Public Class OCHelpTests
     End Sub
 
     <Fact>
-    Public Sub FAQ_offline_notice_and_failed_download()
+    Public Sub FAQ_offline_notice_failed_and_done_download()
         Ui.SetReg("Settings", "Longer_Timeout", "9")
         f.Hilfethema("N1")
         Assert.Contains("Internet-Zugriff ist zurzeit deaktiviert", Shown())
         Ui.SetReg("Settings", "Longer_Timeout", "0")
-        Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
-        Assert.Equal({"Das ausgewählte Hilfethema konnte nicht gefunden werden."}, Ui.Seen)
+        ' As on a fresh home, without the download folder.
+        Dim user = Path.Combine(FileIO.SpecialDirectories.MyDocuments, "Operation Center x64 Platform", "User")
+        Dim aside = Directory.Exists(user)
+        If aside Then Directory.Move(user, user & "~")
+        ' The code's address reaches this machine through a proxy on a free port: first nothing answers there, then a server.
+        Dim d = Ui.TempDir(), kept = Net.WebRequest.DefaultWebProxy, l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0), server As Process = Nothing
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Dim faq = Directory.CreateDirectory(Path.Combine(d, "http:", "www.oc-downloads.example", "data")).FullName
+        File.WriteAllText(Path.Combine(faq, "OCx64_FAQ.rtf"), "{\rtf1 Frage: Was ist OCx64?\par Antwort: Ein Dateimanager.\par}")
+        Try
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", port)
+            Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Assert.Equal({"Das ausgewählte Hilfethema konnte nicht gefunden werden."}, Ui.Seen)
+            server = Process.Start(New ProcessStartInfo("python3", "-u -m http.server " & port & " --bind 127.0.0.1 --directory " & d) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            server.StandardOutput.ReadLine() ' "Serving HTTP on ..."
+            Ui.CallPrivate(f, "LinkLabel2_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Assert.Contains("Frage: Was ist OCx64?" & vbLf & "Antwort: Ein Dateimanager.", Shown())
+        Finally
+            Net.WebRequest.DefaultWebProxy = kept
+            server?.Kill()
+            If aside Then Directory.Delete(user, True) : Directory.Move(user & "~", user)
+        End Try
     End Sub
 
     <Fact>

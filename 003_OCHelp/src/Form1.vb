@@ -65,6 +65,7 @@ Public Class Form1
                 If (GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0) = 1) Then timeoutt = 10000
                 If (GetSetting("Operation Center x64 Platform", "Settings", "Longer_Timeout", 0) = 2) Then timeoutt = 20000
                 ' Both documents overwrite the same ~help.tmp. Form1_FormClosing deletes it again.
+                My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User")
                 If (id = "N1") Then My.Computer.Network.DownloadFile("http://www.oc-downloads.example/data/OCx64_FAQ.rtf", _
                                                                My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\~help.tmp", _
                                                                "", "", False, timeoutt, True)
