@@ -174,6 +174,20 @@ Public Class LorriBexTests
     End Sub
 
     <Fact>
+    Public Sub Refresh_reads_the_folder_again_and_its_sound_is_beside_the_program()
+        Photos(d, "a.png")
+        Open(d)
+        Photos(d, "b.png")
+        Ui.CallPrivate(f, "ToolStripButton9_Click", f, EventArgs.Empty)
+        Assert.StartsWith("Dieser Ordner enthält 2 Fotos", f.Label1.Text)
+        ' Every read but the first plays Read.wav. Mono loads it on a pool thread, where a missing
+        ' file ends the program; the test host's legacy exception policy hides that, so load it here.
+        Dim sound As Media.SoundPlayer = GetField(LorriBex.My.MyProject.Computer.Audio, "m_Player")
+        Assert.EndsWith("Read.wav", sound.SoundLocation)
+        sound.Load()
+    End Sub
+
+    <Fact>
     Public Sub Pages_down_and_zooms_the_tiles()
         For i = 1 To 40
             Photos(d, "p" & Format(i, "00") & ".png")
