@@ -73,24 +73,21 @@ Public Class OCHelpTests
     End Sub
 
     <Fact>
-    Public Sub Link_ranges_of_topic_00_lie_on_their_text()
-        Dim log = Path.Combine(Ui.TempDir(), "stubs.log")
+    Public Sub Link_ranges_lie_on_their_text()
+        Dim log = Path.Combine(Ui.TempDir(), "stubs.log"), site = "explorer.exe http://goto.oc-links.example/"
         Environment.SetEnvironmentVariable("OC_STUB_LOG", log)
-        f.Hilfethema("00")
-        ' A click before the first or after the last character of the link, as the viewer here counts them.
-        Dim link = f.RichTextBox1.Text.IndexOf("Operation Center Website >")
-        For Each pos In {link, link + 26}
-            f.RichTextBox1.SelectionStart = pos
-            Ui.CallPrivate(f, "RichTextBox1_MouseDown", f, Left)
+        ' A click on the first character of each link and just after its last, as the viewer here counts them.
+        For Each l In {("00", "Operation Center Website >"), ("00EN", "Operation Center Website"), ("59EN", "See German version (59) >"), ("59EN", "Read the German version here >")}
+            For Each pos In {0, l.Item2.Length}
+                f.Hilfethema(l.Item1)
+                f.RichTextBox1.SelectionStart = f.RichTextBox1.Text.IndexOf(l.Item2) + pos
+                Ui.CallPrivate(f, "RichTextBox1_MouseDown", f, Left)
+                If l.Item1 = "59EN" Then Assert.StartsWith(vbLf & "Endbenutzer-Lizenzvertrag", Shown())
+            Next
         Next
         Ui.Pump(1500)
         Environment.SetEnvironmentVariable("OC_STUB_LOG", Nothing)
-        Assert.Equal({"explorer.exe http://goto.oc-links.example/092.html", "explorer.exe http://goto.oc-links.example/092.html"}, File.ReadAllLines(log))
-        f.Hilfethema("59EN")
-        Assert.Equal("See German version (59) >", Shown().Substring(363, 25))
-        f.RichTextBox1.SelectionStart = 540
-        Ui.CallPrivate(f, "RichTextBox1_MouseDown", f, Left)
-        Assert.StartsWith(vbLf & "Endbenutzer-Lizenzvertrag", Shown())
+        Assert.Equal({site & "092.html", site & "092.html", site & "093.html", site & "093.html"}, File.ReadAllLines(log))
     End Sub
 
     <Fact>
