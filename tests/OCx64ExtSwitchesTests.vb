@@ -12,9 +12,10 @@ Public Class OCx64ExtSwitchesTests
 
     <Fact>
     Public Sub Chkorientation_answers_with_the_EXIF_orientation_or_0()
-        Dim p = Path.Combine(Ui.TempDir(), "bild.jpg")
+        Dim p = Path.Combine(Ui.TempDir(), "bild.jpg"), mm = p & ".mm.jpg"
         OCx64ExtTests.TurnedJpeg(p)
-        For Each c In {New With {.file = p, .res = "6"}, New With {.file = p & ".fehlt", .res = "0"}}
+        OCx64ExtTests.TurnedJpeg(mm, False)
+        For Each c In {New With {.file = p, .res = "6"}, New With {.file = mm, .res = "6"}, New With {.file = p & ".fehlt", .res = "0"}}
             Ui.SetReg("Temporary", "Check_Orientation_of", c.file)
             Ui.SetReg("Temporary", "Check_Orientation_res", "")
             Shell(Path.Combine(OCx64Ext.My.Application.Info.DirectoryPath, "OCx64Ext.exe") & " /chkorientation", AppWinStyle.Hide)
@@ -173,6 +174,9 @@ Public Class OCx64ExtSwitchesTests
             Assert.Equal("Mit freundlichen Grüßen", f.TextBox1.Text)
             Ui.CallPrivate(f, "Button4_Click", f, EventArgs.Empty)
             Assert.Equal("Mit freundlichen Grüßen", Clipboard.GetText())
+            ' Under X the clipboard lives as long as the program that filled it: the window stays.
+            Assert.True(f.Visible)
+            f.Close()
         Finally
             File.Delete(OCx64ExtTests.WorkDir & "Textbausteine\" & name & ".txt")
         End Try
@@ -211,6 +215,10 @@ Public Class OCx64ExtSwitchesTests
         f.scanFolder(d)
         Assert.Equal({"gross", "(Dateien)", "klein"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
         Assert.Equal("50,0 %", f.ListView1.Items(0).SubItems(2).Text.Replace(".", ","))
+        ' On Linux OCx64's panes begin with "\" ("\home\user\"), and the drive is the root.
+        Forms.Form1.startSwitch("/speicherbelegung\")
+        Assert.Equal("/", Forms.Form63.Label1.Text)
+        Forms.Form63.Close()
     End Sub
 
     <Fact>
@@ -229,13 +237,9 @@ Public Class OCx64ExtSwitchesTests
     <Fact>
     Public Sub Drive_tools_call_the_Windows_programs_with_the_drive()
         Ui.CloseBoxes()
-        Dim bin = Ui.TempDir(), log = Path.Combine(bin, "log")
-        For Each prog In {"cleanmgr.exe", "chkdsk.exe", "winfr.exe"}
-            File.WriteAllText(Path.Combine(bin, prog), "#!/bin/sh" & vbLf & "echo " & prog & " ""$@"" >> '" & log & "'" & vbLf)
-            Process.Start("chmod", "+x """ & Path.Combine(bin, prog) & """").WaitForExit()
-        Next
-        Dim old = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & old)
+        ' The stand-ins in stubs/ (on PATH) write what they were asked into OC_STUB_LOG.
+        Dim log = Path.Combine(Ui.TempDir(), "log")
+        Environment.SetEnvironmentVariable("OC_STUB_LOG", log)
         Try
             Forms.Form1.startSwitch("/bereinigenD")
             Forms.Form1.startSwitch("/checkdriveD")
@@ -244,10 +248,10 @@ Public Class OCx64ExtSwitchesTests
                 If File.Exists(log) AndAlso File.ReadAllLines(log).Length = 3 Then Exit For
                 Ui.Pump(100)
             Next
-            Assert.Equal({"chkdsk.exe D:", "cleanmgr.exe /d D", "winfr.exe"}, File.ReadAllLines(log).OrderBy(Function(l) l))
+            Assert.Equal({"chkdsk.exe D:", "cleanmgr.exe /d D", "winfr.exe "}, File.ReadAllLines(log).OrderBy(Function(l) l))
             Assert.Empty(Ui.Seen)
         Finally
-            Environment.SetEnvironmentVariable("PATH", old)
+            Environment.SetEnvironmentVariable("OC_STUB_LOG", Nothing)
         End Try
     End Sub
 

@@ -208,14 +208,14 @@ Public Class OCx64ExtTests
             f.Show()
             f.TextBox1.Text = url
             Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
-            Dim found = f.CheckedListBox1.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray()
-            Assert.Contains(url & "b.html", found)
-            ' The disallowed page is passed over, not read again and again: each page counts once.
-            Assert.Equal({url, url & "privat/x.html", url & "a.html", url & "b.html"}, Forms.Form41.listDone.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            ' The disallowed page is neither read nor listed.
+            Assert.Equal({url & "a.html", url & "b.html"}, f.CheckedListBox1.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            Assert.Equal({url, url & "a.html", url & "b.html"}, Forms.Form41.listDone.Items.Cast(Of Object).Select(Function(o) o.ToString))
             f.TextBox2.Text = dst & "\"
             Ui.CallPrivate(f, "LinkLabel4_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
             Assert.Equal("<html>B</html>", File.ReadAllText(Path.Combine(dst, "b.html")))
             Assert.True(File.Exists(Path.Combine(dst, "a.html")))
+            Assert.False(Directory.Exists(Path.Combine(dst, "privat")))
         Finally
             server.Kill()
         End Try
@@ -241,8 +241,8 @@ Public Class OCx64ExtTests
         Ui.SetReg("Temporary", ".net452", "")
         Dim p = Run("/dotnet452")
         Try
-            ' Mono has no .NET Framework setup key, so the answer is 0 ("missing").
-            Assert.Equal("0", WaitReg("Temporary", ".net452", 20000))
+            ' Mono has no .NET Framework setup key: the running run-time (4.5.2 or later) answers 1.
+            Assert.Equal("1", WaitReg("Temporary", ".net452", 20000))
         Finally
             If Not p.HasExited Then p.Kill()
         End Try
@@ -282,8 +282,8 @@ Public Class OCx64ExtTests
         Ui.SetReg("Timestamp", "multiple", "")
     End Sub
 
-    ''' <summary>A 6x4 JPEG, grey, whose EXIF says "turn 90 degrees clockwise" (orientation 6).</summary>
-    Friend Shared Sub TurnedJpeg(file As String)
+    ''' <summary>A 6x4 JPEG, grey, whose EXIF (Intel byte order, else Motorola) says "turn 90 degrees clockwise" (orientation 6).</summary>
+    Friend Shared Sub TurnedJpeg(file As String, Optional intel As Boolean = True)
         Using b As New Drawing.Bitmap(6, 4), ms As New MemoryStream
             Using g = Drawing.Graphics.FromImage(b)
                 g.Clear(Drawing.Color.FromArgb(100, 100, 100))
@@ -291,6 +291,7 @@ Public Class OCx64ExtTests
             b.Save(ms, Drawing.Imaging.ImageFormat.Jpeg)
             Dim j = ms.ToArray()
             Dim app1 As Byte() = {&HFF, &HE1, 0, 34, AscW("E"c), AscW("x"c), AscW("i"c), AscW("f"c), 0, 0, AscW("I"c), AscW("I"c), &H2A, 0, 8, 0, 0, 0, 1, 0, &H12, 1, 3, 0, 1, 0, 0, 0, 6, 0, 0, 0, 0, 0, 0, 0}
+            If Not intel Then app1 = {&HFF, &HE1, 0, 34, AscW("E"c), AscW("x"c), AscW("i"c), AscW("f"c), 0, 0, AscW("M"c), AscW("M"c), 0, &H2A, 0, 0, 0, 8, 0, 1, 1, &H12, 0, 3, 0, 0, 0, 1, 0, 6, 0, 0, 0, 0, 0, 0}
             IO.File.WriteAllBytes(file, j.Take(2).Concat(app1).Concat(j.Skip(2)).ToArray())
         End Using
     End Sub

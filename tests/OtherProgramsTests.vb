@@ -115,13 +115,6 @@ Public Class OtherProgramsTests
         f1.ListView1.Handle.ToString() : f1.ListView2.Handle.ToString()
         f2.Fenster.Text = "2" : f1.EinlesenLokal()
         f2.Fenster.Text = "1" : f1.EinlesenLokal()
-        ' OCx64Ext /dotnet452 looks for .NET 4.5.2 in the machine's registry, where Mono keeps none:
-        ' it is entered there as on a Windows machine with .NET 4.8.
-        Dim ndp = "SOFTWARE\Microsoft"
-        Dim neu = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ndp) Is Nothing
-        Using k = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(ndp & "\NET Framework Setup\NDP\v4\Full")
-            k.SetValue("Release", 528040)
-        End Using
         Dim zeige = Function(name As String)
                         For Each it As ListViewItem In f1.ListView1.Items
                             it.Selected = it.Text = name
@@ -130,12 +123,7 @@ Public Class OtherProgramsTests
                         f1.Quickview(Path.Combine(d, name), 0)
                         Return f1.RichTextBox1.Text
                     End Function
-        Dim texte As String()
-        Try
-            texte = {zeige("t.docx"), zeige("t.odt"), zeige("kaputt.docx")}
-        Finally
-            If neu Then Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree(ndp)
-        End Try
+        Dim texte = {zeige("t.docx"), zeige("t.odt"), zeige("kaputt.docx")}
         Assert.Equal("Hallo" & vbTab & "Welt " & vbLf & "Zeile 2", texte(0).Replace(vbCr, ""))
         Assert.Equal("Titel" & vbLf & "a   b fett", texte(1).Replace(vbCr, ""))
         Assert.Equal("", texte(2))

@@ -97,6 +97,8 @@ Public Class Form1
             showJob(Form62)
         ElseIf Strings.Left(s, 17) = "/speicherbelegung" Then
             Form63.Label1.Text = Mid(Trim(c), 18, 1) & ":\"
+            ' On Linux the panes' folders begin with "\" ("\home\user\"): the drive is the root.
+            If Mid(Trim(c), 18, 1) = "\" And IO.Path.DirectorySeparatorChar = "/" Then Form63.Label1.Text = "/"
             showJob(Form63)
         ElseIf s = "/feedback" Then
             showJob(Form64)

@@ -753,8 +753,8 @@ Public Class Form40
                                 End If
 
                                 For i = 0 To Form41.listBlocked.Items.Count - 1
-                                    If Strings.LCase(Strings.Left(vorerstErfolg, Len(Form41.listBlocked.Items(i).ToString))) = Strings.LCase(Form41.listBlocked.Items(i).ToString) Then
-                                        thisDomain = ""
+                                    If Strings.LCase(Strings.Left(vorerstErfolg, Len(thisDomain) - 1 + Len(Form41.listBlocked.Items(i).ToString))) = Strings.LCase(Strings.Left(thisDomain, Len(thisDomain) - 1) + Form41.listBlocked.Items(i).ToString) Then
+                                        vorerstErfolg = ""
                                     End If
                                 Next
                                 ' Only addresses under the start root are kept, compared

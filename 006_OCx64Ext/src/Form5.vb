@@ -3,7 +3,7 @@ Imports Microsoft.Win32
 Public Class Form5
     Public Sub getInstalledNetVersion()
         ' If the key is absent, key is Nothing and GetValue throws; execution continues with
-        ' objRelease Nothing, so the runtime counts as missing.
+        ' objRelease Nothing.
         On Error Resume Next
         Dim NET_EXISTS As Integer
         Dim key As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\NET Framework Setup\NDP\v4\Full\", False)
@@ -11,7 +11,9 @@ Public Class Form5
 
         NET_EXISTS = 1
         If objRelease = 0 Or objRelease = Nothing Then
-
+            ' Without the setup key (e.g. on Mono) the running runtime tells: 4.0.30319.34000 and
+            ' above is 4.5.2 or later.
+            If Environment.Version >= New Version(4, 0, 30319, 34000) Then NET_EXISTS = 0
         Else
             ' Release 379893 is the lowest value for .NET 4.5.2.
             If (objRelease) >= 379893 Then

@@ -68,7 +68,7 @@ Public Class Form61
         On Error Resume Next
         If TextBox1.Text = "" Then Exit Sub
         Clipboard.SetText(TextBox1.Text)
-        Me.Close()
+        ' The window stays open (as /ascii's): under X the clipboard's content ends with the program that set it.
     End Sub
 
 End Class
