@@ -98,13 +98,17 @@ End Module
 ''' <summary>
 ''' All parts' tests share one process, where each program normally has its own. Before each test,
 ''' the open windows of the other programs are disposed, so that their closing questions or their
-''' Application.Exit do not reach the part under test. A test class is named after its part.
+''' Application.Exit do not reach the part under test, and PATH is set back to what the run began
+''' with (a test may put a logging host first on it). A test class is named after its part.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly)>
 Public Class OnePartAtATimeAttribute
     Inherits Xunit.Sdk.BeforeAfterTestAttribute
 
+    Private Shared ReadOnly path0 As String = Environment.GetEnvironmentVariable("PATH")
+
     Public Overrides Sub Before(methodUnderTest As MethodInfo)
+        Environment.SetEnvironmentVariable("PATH", path0)
         Dim cls = methodUnderTest.DeclaringType.Name
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             Dim part = f.GetType().Assembly.GetName().Name
