@@ -175,8 +175,10 @@ Public Class OCx64ExtTests
         Dim server = Serve(src, url)
         Try
             Ui.SetReg("Timestamp", "download", "")
+            Ui.SetReg("Temporary", "Download_Pfad", "")
             Dim f = Forms.Form16
             f.Show()
+            Assert.Equal(FileIO.SpecialDirectories.MyDocuments & "\Downloads\", f.TextBox2.Text) ' the default target, a full path
             f.TextBox1.Text = url & "eins.txt" & vbCrLf & url & "fehlt.txt"
             f.TextBox2.Text = dst & "\"
             Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
@@ -193,7 +195,7 @@ Public Class OCx64ExtTests
     Public Sub Website_crawls_with_robots_txt_and_downloads_the_pages()
         Ui.CloseBoxes()
         Dim site = Ui.TempDir(), dst = Ui.TempDir()
-        Directory.CreateDirectory(WorkDir)
+        If Directory.Exists(WorkDir) Then Directory.Delete(WorkDir, True) ' as on a fresh home
         Directory.CreateDirectory(Path.Combine(site, "privat"))
         File.WriteAllText(Path.Combine(site, "robots.txt"), "User-agent: *" & vbLf & "Disallow: /privat/" & vbLf)
         File.WriteAllText(Path.Combine(site, "index.html"), "<html><a href=""privat/x.html"">x</a> <a href=""a.html"">a</a></html>")
@@ -204,8 +206,10 @@ Public Class OCx64ExtTests
         Dim server = Serve(site, url)
         Try
             Ui.SetReg("Timestamp", "website", "")
+            Ui.SetReg("Settings", "Website_Pfad", "")
+            Forms.Form1.startSwitch("/website")
             Dim f = Forms.Form40
-            f.Show()
+            Assert.Equal(FileIO.SpecialDirectories.MyDocuments & "\Downloads\", f.TextBox2.Text) ' the default target, a full path
             f.TextBox1.Text = url
             Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
             ' The disallowed page is neither read nor listed.

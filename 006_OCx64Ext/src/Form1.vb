@@ -23,6 +23,8 @@ Public Class Form1
     ''' </summary>
     Sub startSwitch(ByVal c As String)
         On Error Resume Next
+        ' OCx64 makes the user folder at its start; a job started on its own may be the first to need it.
+        My.Computer.FileSystem.CreateDirectory(WorkDir)
         Dim s As String = LCase(Trim(c))
         If Strings.Left(s, 7) = "/search" Then
             showJob(Form36)

@@ -69,6 +69,8 @@ Public Class Form16
             End If
         Next
         tempExt = tempExt + "Downloads\"
+        ' On Linux the documents folder is the home and holds no "\": Downloads lies inside it.
+        If tempExt = "Downloads\" Then tempExt = ext + tempExt
 
         TextBox2.Text = GetSetting("Operation Center x64 Platform", "Temporary", "Download_Pfad", tempExt)
         ' A saved folder that no longer exists falls back to the derived Downloads folder.

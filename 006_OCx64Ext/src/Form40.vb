@@ -57,6 +57,8 @@ Public Class Form40
             End If
         Next
         DownloadsPfad2 = DownloadsPfad2 & "Downloads\"
+        ' On Linux the documents folder is the home and holds no "\": Downloads lies inside it.
+        If DownloadsPfad2 = "Downloads\" Then DownloadsPfad2 = DownloadsPfad1 & DownloadsPfad2
         ' The saved target folder is used only while it still exists.
         TextBox2.Text = GetSetting("Operation Center x64 Platform", "Settings", "Website_Pfad", DownloadsPfad2)
         If Directory.Exists(TextBox2.Text) = False Then TextBox2.Text = DownloadsPfad2
