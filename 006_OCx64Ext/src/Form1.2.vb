@@ -23,7 +23,8 @@ Partial Public Class Form1
         ' Read from the file itself: Mono's run-time keeps no EXIF data for pictures read from a stream.
         Dim img As Image = Image.FromFile(GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", "").Replace("\", IO.Path.DirectorySeparatorChar))
         ' Mono keeps the SHORT in the file's byte order ("MM" gives 0, 6): the value is the byte that is not 0.
-        o = img.GetPropertyItem(&H112).Value(0) Or img.GetPropertyItem(&H112).Value(1)
+        Dim v As Byte() = img.GetPropertyItem(&H112).Value
+        o = v(0) Or v(1)
         img.Dispose()
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", o)
     End Sub
