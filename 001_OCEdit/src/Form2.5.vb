@@ -41,7 +41,9 @@ Partial Public Class Form2
             orientation = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
             Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
             Form3.TempField.Image = Nothing
-            Form3.TempField.Image = Image.FromStream(fs)
+            Using geladen As Image = Image.FromStream(fs)
+                Form3.TempField.Image = New Bitmap(geladen)
+            End Using
             fs.Close()
             Dim weiter As Integer = 1
             If orientation = 3 Then
