@@ -26,7 +26,7 @@ Partial Public Class Form3
             ' were given by an earlier call.
             If bi > ImagesVisibleUntil Then Exit For
             ' Stops once bi runs past the entries that remain in Dateien after ImagesStart.
-            If bi > Form4.Dateien.Items.Count - ImagesStart Then Exit For
+            If bi >= Form4.Dateien.Items.Count - ImagesStart Then Exit For
 
             ' Set to 1 when this tile's file is found in the basket, and left at 0 otherwise,
             ' including when the basket is empty.
