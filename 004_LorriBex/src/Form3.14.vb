@@ -76,13 +76,14 @@ Partial Public Class Form3
     If e.Button = Windows.Forms.MouseButtons.Middle Then onePageDown()
   End Sub
   ''' <summary>
-  ''' P26 has no middle-button test, so a middle release over this thumbnail neither pages down nor
-  ''' calls anything. Its left and right branches match the other handlers.
+  ''' P26 has a middle-button test, so a middle release over this thumbnail pages down like the
+  ''' others. Its left and right branches match the other handlers.
   ''' </summary>
   Private Sub P26_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P26.MouseUp
     On Error Resume Next
     If e.Button = Windows.Forms.MouseButtons.Left Then Auswaehlen(26)
     If e.Button = Windows.Forms.MouseButtons.Right Then Markieren(26)
+    If e.Button = Windows.Forms.MouseButtons.Middle Then onePageDown()
   End Sub
   Private Sub P27_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles P27.MouseUp
     On Error Resume Next
