@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
+Imports System.Diagnostics
 
 Partial Public Class Form3
     Inherits System.Windows.Forms.Form
@@ -43,20 +44,27 @@ Partial Public Class Form3
             End If
 
             '1. Orientierung der Bilder suchen'
-            Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
+            Dim helperId As Integer = 0
+            Dim helperStart As Date = Now
+            helperId = Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide)
 
             ' This spins until Check_Orientation_res holds a value other than 99999, the default
-            ' returned while the key is missing.
+            ' returned while the key is missing, or until helperExited says the helper has ended.
             Do
                 If GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999 Then
                     '  Do nothing
                 Else
                     Exit Do
                 End If
+                If helperExited(helperId, helperStart) Then Exit Do
             Loop
             a = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
 
             Dim fs As FileStream
+            ' Only this sheet's picture of the cell before is released: before the first cell,
+            ' tempField may still hold the picture of a tile.
+            If i2 > 0 Then Form4.tempField.Image.Dispose()
+            Form4.tempField.Image = Form4.Clear.Image.Clone
             ' Prüfe ob aus Sammelkorb oder Explorerview
             If Form4.Sammelkorb_work.Items.Count > 1 Then
                 fs = New FileStream(CStr(Form4.Sammelkorb_work.Items(thumbnailPrintBeginning + i2).ToString), FileMode.Open, FileAccess.Read)
@@ -64,10 +72,17 @@ Partial Public Class Form3
                 fs = New FileStream(CStr(Form4.Dateien.Items(thumbnailPrintBeginning + i2).ToString), FileMode.Open, FileAccess.Read)
             End If
 
-            Form4.tempField.Image = System.Drawing.Image.FromStream(fs)
+            Dim loaded As System.Drawing.Image = Nothing
+            loaded = System.Drawing.Image.FromStream(fs)
+            If loaded IsNot Nothing Then
+                Form4.tempField.Image.Dispose()
+                Form4.tempField.Image = New Bitmap(loaded)
+                loaded.Dispose()
+            End If
             ' Stream schließen um die Datei freizugeben
             fs.Close()
 
+            If Form4.Thumbnails.Image IsNot Nothing Then Form4.Thumbnails.Image.Dispose()
             Dim direction As Integer = 1
             Dim apTopLeft, apTopRight, apBottomLeft As Point
             If a = 3 Then
@@ -126,10 +141,12 @@ Partial Public Class Form3
             ' Wenn das Ende der PreviewArray erreicht ist mit Form4.Clear.Image füllen
             If Form4.Sammelkorb_work.Items.Count > 1 Then
                 If thumbnailPrintBeginning + i2 > Form4.Sammelkorb_work.Items.Count - 1 Then
+                    Form4.Thumbnails.Image.Dispose()
                     Form4.Thumbnails.Image = Form4.Clear.Image.Clone
                 End If
             Else
                 If thumbnailPrintBeginning + i2 > Form4.Dateien.Items.Count - 1 Then
+                    Form4.Thumbnails.Image.Dispose()
                     Form4.Thumbnails.Image = Form4.Clear.Image.Clone
                 End If
             End If
@@ -157,6 +174,7 @@ Partial Public Class Form3
             Using g1 As Graphics = Graphics.FromImage(finalPic)
                 g1.DrawImage(newImage2, destinationArr1)
             End Using
+            newImage2.Dispose()
 
             xAxis = xAxis + 600
             ' The sheet is 5×5 cells of 600 px on a 3000×3000 bitmap. At x = 3000 the row wraps
@@ -192,7 +210,24 @@ Partial Public Class Form3
         Dim shiftTop As Integer = (PageSetupDialog1.PageSettings.Bounds.Height / 2) - Fix(ap3 / 2)
 
         e.Graphics.DrawImage(finalPic, shiftRight, shiftTop, shiftLeft, ap3)
+        finalPic.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' True once the helper with this process id has ended. When Shell could not start it (id 0),
+    ''' true once 5 seconds have passed since the start, as long as the wallpaper waits for the
+    ''' same answer.
+    ''' </summary>
+    Friend Function helperExited(ByVal id As Integer, ByVal since As Date) As Boolean
+        If id = 0 Then Return Now > since.AddSeconds(5)
+        Try
+            Using p As Process = Process.GetProcessById(id)
+                Return p.HasExited
+            End Using
+        Catch
+            Return True
+        End Try
+    End Function
 
     Private Sub ViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewToolStripMenuItem.Click
         On Error Resume Next
