@@ -1,6 +1,9 @@
 Partial Public Class Form3
     Inherits System.Windows.Forms.Form
 
+    ' The scaled filter icon created by loadDesign, kept so the next call can release it.
+    Private scaledFilterIcon As Image
+
     Public Sub loadDesign()
         ' Any failing line is skipped and the next one still runs. A stored value that is not a
         ' number, or is outside 0-255, leaves only that control with its previous colour.
@@ -106,6 +109,8 @@ Partial Public Class Form3
             ' Example: a height of 30 gives 30*0.53=15.9, which becomes 15; with a ratio of 2 the
             ' width is 31.8, which becomes 31, giving a 31x15 icon.
             ToolStripButton32.Image = New Bitmap(ToolStripButton32.Image, CInt(Fix(orgSize * 0.53 * ratio)), CInt((Fix(orgSize * 0.53))))
+            If scaledFilterIcon IsNot Nothing AndAlso scaledFilterIcon IsNot ToolStripButton32.Image Then scaledFilterIcon.Dispose()
+            scaledFilterIcon = If(ToolStripButton32.Image Is Form4.icon2_inv.Image, Nothing, ToolStripButton32.Image)
 
         End If
     End Sub
