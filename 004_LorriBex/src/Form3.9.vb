@@ -460,8 +460,8 @@ Partial Public Class Form3
             ' not held up while the sound plays. The helper must sit in the same folder as the
             ' running executable. This method has no error handler, so an error raised by Shell
             ' reaches the caller.
-            If p = 1 Then Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /msge", AppWinStyle.Hide)
-            If p = 0 Then Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /msgf", AppWinStyle.Hide)
+            If p = 1 Then Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /msge", AppWinStyle.Hide)
+            If p = 0 Then Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /msgf", AppWinStyle.Hide)
             Exit Sub
         End If
 
