@@ -26,6 +26,7 @@ Partial Public Class Form1
                 If rememberSelected1 = ListView2.SelectedItems.Count Then
 
                 Else
+                    rememberSelected1 = ListView2.SelectedItems.Count
                     GoTo 5
                 End If
                 rememberSelected1 = ListView2.SelectedItems.Count
@@ -35,6 +36,7 @@ Partial Public Class Form1
                 If rememberSelected0 = ListView1.SelectedItems.Count Then
 
                 Else
+                    rememberSelected0 = ListView1.SelectedItems.Count
                     GoTo 5
                 End If
                 rememberSelected0 = ListView1.SelectedItems.Count
@@ -508,7 +510,7 @@ orientationRead:
                 ' Form2.TempField holds the decoded source. Every branch below either draws from
                 ' it into a new bitmap or shows a clone.
                 Form2.TempField.Image = Nothing
-                Form2.TempField.Image = System.Drawing.Image.FromStream(fs)
+                Form2.TempField.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(New System.IO.BinaryReader(fs).ReadBytes(CInt(fs.Length))))
                 fs.Close()
                 Dim RotatePic As Integer = 1
                 ' DrawImage maps the source's upper-left, upper-right and lower-left corners to
@@ -651,7 +653,9 @@ orientationRead:
                 End If
                 Dim k2 As Integer = 0
                 Dim temporaryText As String = ""
+                Err.Clear()
                 FileOpen(1, dn, OpenMode.Input)
+                If Err.Number <> 0 Then GoTo csvOpenFailed
                 Do Until EOF(1)
                     k2 = 0
                     Dim temporaryLine As String
@@ -745,6 +749,7 @@ orientationRead:
                     Vorschau.Visible = True
                     qTaskSel0.Visible = True
                 End If
+csvOpenFailed:
             End If
         End If
         ' CSV IN DIE VORSCHAU EINFUEGEN /ENDE
@@ -998,7 +1003,7 @@ previewReady:
         End If
 
         ' OTHER TASKS, IF ARCHIVE OR OTHER FILE
-        If prevDigit = 0 Or prevDigit = 4 Then
+        If prevDigit = 0 Or prevDigit = 4 Or prevDigit = 7 Or prevDigit = 8 Then
             ' From here the links follow prevDigit, the type taken from the extension, so an
             ' oversize file gets the links of its type. Copy and move appear only while
             ' ZweitesDateifensterToolStripMenuItem1 is checked.
@@ -1024,7 +1029,7 @@ previewReady:
                     taskSel3.Text = ""
                     taskSel4.Text = ""
                 Else
-                    taskSel0.Text = "Abbild als Laufwerk öffnen"
+                    taskSel0.Text = ""
                     taskSel1.Text = ""
                     taskSel2.Text = ""
                     taskSel3.Text = ""
