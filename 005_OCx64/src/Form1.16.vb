@@ -16,11 +16,12 @@ Partial Public Class Form1
         Dim NewIsFilefolder As Integer = 0
         Dim OldIsFilefolder As Integer = 0
         If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & labelEditOld) Then OldIsFilefolder = 1
-        If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & e.Label.ToString) Then NewIsFilefolder = 1
-        If My.Computer.FileSystem.FileExists(Form2.Location.Text & e.Label.ToString) Then NewIsFilefolder = 1
+        Dim caseOnly As Boolean = String.Equals(labelEditOld, e.Label.ToString, StringComparison.OrdinalIgnoreCase)
+        If Not caseOnly AndAlso My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & e.Label.ToString) Then NewIsFilefolder = 1
+        If Not caseOnly AndAlso My.Computer.FileSystem.FileExists(Form2.Location.Text & e.Label.ToString) Then NewIsFilefolder = 1
 
-        ' Rename runs only when no file or folder with the new name exists; otherwise the old item
-        ' stays and the message below reports the failure.
+        ' Rename runs only when no other file or folder with the new name exists; otherwise the old
+        ' item stays and the message below reports the failure.
         If NewIsFilefolder = 0 Then
             ' The item passes through the fixed name ___RENAME___TEMP; if the second step leaves
             ' it there, the next line moves it back to its old name.
@@ -29,10 +30,10 @@ Partial Public Class Form1
             If My.Computer.FileSystem.FileExists(Form2.Location.Text & "___RENAME___TEMP") Or My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & "___RENAME___TEMP") Then Rename(Form2.Location.Text & "___RENAME___TEMP", Form2.Location.Text & labelEditOld)
         End If
 
-        ' Under On Error Resume Next a failed Rename raises nothing, so success is judged only by
-        ' whether the old path is gone.
+        ' Under On Error Resume Next a failed Rename raises nothing, so success is judged by
+        ' whether the old path is gone, or for a change of letter case only, by its spelling on disk.
         If OldIsFilefolder = 1 Then
-            If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & labelEditOld) Then
+            If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & labelEditOld) AndAlso (Not caseOnly OrElse oldNameOnDisk(Form2.Location.Text, labelEditOld)) Then
                 e.CancelEdit = True
                 If Form2.lang.Text = "1" Then
                     MsgBox("The folder could not be renamed.", vbCritical, "Rename")
@@ -41,7 +42,7 @@ Partial Public Class Form1
                 End If
             End If
         Else
-            If My.Computer.FileSystem.FileExists(Form2.Location.Text & labelEditOld) Then
+            If My.Computer.FileSystem.FileExists(Form2.Location.Text & labelEditOld) AndAlso (Not caseOnly OrElse oldNameOnDisk(Form2.Location.Text, labelEditOld)) Then
                 e.CancelEdit = True
                 If Form2.lang.Text = "1" Then
                     MsgBox("The file could not be renamed.", vbCritical, "Rename")
@@ -51,6 +52,11 @@ Partial Public Class Form1
             End If
         End If
     End Sub
+    Private Function oldNameOnDisk(ByVal folder As String, ByVal name As String) As Boolean
+        On Error Resume Next
+        Dim entries() As String = Directory.GetFileSystemEntries(folder, name)
+        Return entries.Length > 0 AndAlso String.Equals(Path.GetFileName(entries(0)), name, StringComparison.Ordinal)
+    End Function
     Private Sub ListView1_BeforeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView1.BeforeLabelEdit
         On Error Resume Next
         ' GotFocus restarts Timer11 when focus arrives from the other pane; while it runs, label
@@ -117,9 +123,8 @@ Partial Public Class Form1
         End If
         ' Widths applied during startup are not saved back.
         If startUpCompleted = 0 Then Exit Sub
-        ' A change to column 4 or later saves nothing by itself; column 4 is stored only when one
-        ' of columns 0 to 3 changes.
-        If e.ColumnIndex >= 4 Then Exit Sub
+        ' A change to column 5 or later saves nothing.
+        If e.ColumnIndex >= 5 Then Exit Sub
         SaveSetting("Operation Center x64 Platform", "Settings", "Window1_Col0", ListView1.Columns(0).Width)
         SaveSetting("Operation Center x64 Platform", "Settings", "Window1_Col1", ListView1.Columns(1).Width)
         SaveSetting("Operation Center x64 Platform", "Settings", "Window1_Col2", ListView1.Columns(2).Width)
