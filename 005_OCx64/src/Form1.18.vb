@@ -98,6 +98,7 @@ Partial Public Class Form1
             EinlesenLokal()
             noRefreshSoundNow = 0
         End If
+        noRefreshSoundNow = 0
         Form2.Fenster.Text = "1"
         ListView1.Focus()
     End Sub
@@ -113,7 +114,7 @@ Partial Public Class Form1
 
             ' The parent entry ".." is deselected first so it is never copied or deleted. The
             ' second loop still skips it.
-            For i = 0 To ListView2.SelectedItems.Count - 1
+            For i = ListView2.SelectedItems.Count - 1 To 0 Step -1
                 If ListView2.SelectedItems.Item(i).Text = ".." Then
                     ListView2.SelectedItems.Item(i).Selected = False
                 End If
@@ -133,7 +134,7 @@ Partial Public Class Form1
         Else
             Dim i As Integer
 
-            For i = 0 To ListView1.SelectedItems.Count - 1
+            For i = ListView1.SelectedItems.Count - 1 To 0 Step -1
                 If ListView1.SelectedItems.Item(i).Text = ".." Then
                     ListView1.SelectedItems.Item(i).Selected = False
                 End If
@@ -158,7 +159,7 @@ Partial Public Class Form1
         If Form2.Fenster.Text = "2" Then
             Dim i As Integer
 
-            For i = 0 To ListView2.SelectedItems.Count - 1
+            For i = ListView2.SelectedItems.Count - 1 To 0 Step -1
                 If ListView2.SelectedItems.Item(i).Text = ".." Then
                     ListView2.SelectedItems.Item(i).Selected = False
                 End If
@@ -166,7 +167,7 @@ Partial Public Class Form1
         Else
             Dim i As Integer
 
-            For i = 0 To ListView1.SelectedItems.Count - 1
+            For i = ListView1.SelectedItems.Count - 1 To 0 Step -1
                 If ListView1.SelectedItems.Item(i).Text = ".." Then
                     ListView1.SelectedItems.Item(i).Selected = False
                 End If
