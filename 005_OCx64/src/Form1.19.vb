@@ -19,7 +19,7 @@ Partial Public Class Form1
         ' settings.
         If startUpCompleted = 0 Then Exit Sub
 
-        If e.ColumnIndex < 4 Then
+        If e.ColumnIndex <= 4 Then
             SaveSetting("Operation Center x64 Platform", "Settings", "Window2_Col0", ListView2.Columns(0).Width)
             SaveSetting("Operation Center x64 Platform", "Settings", "Window2_Col1", ListView2.Columns(1).Width)
             SaveSetting("Operation Center x64 Platform", "Settings", "Window2_Col2", ListView2.Columns(2).Width)
