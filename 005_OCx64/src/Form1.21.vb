@@ -49,7 +49,7 @@ Partial Public Class Form1
                     Vorschau.Height = rightContainer.Height - Panel11.Height
                 End If
             Else
-                If rightContainer.Width / 0.8 < Form2.previewMinHeight.Height Then
+                If rightContainer.Width / 0.72 < Form2.previewMinHeight.Height Then
                     Vorschau.Height = Form2.previewMinHeight.Height
                 Else
                     Vorschau.Height = rightContainer.Width / 0.72
@@ -419,8 +419,8 @@ Partial Public Class Form1
             Else
                 Exit Sub
             End If
+            NavCDrv1cl()
         End If
-        NavCDrv1cl()
     End Sub
 
     Public Sub NavCDrv1cl()
