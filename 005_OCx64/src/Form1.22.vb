@@ -218,10 +218,14 @@ Partial Public Class Form1
 
             ' Everything already in the ZIP folder is deleted before each pack and the folder is
             ' recreated empty.
+            Err.Clear()
             If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\") Then
                 My.Computer.FileSystem.DeleteDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\", FileIO.DeleteDirectoryOption.DeleteAllContents)
             End If
             MkDir(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\")
+            If Err.Number <> 0 Then
+                Exit Sub
+            End If
 
             Form5.PictureBox1.Image = Form2.copySym.Image
             If Form2.lang.Text = "1" Then
