@@ -427,6 +427,8 @@ Partial Public Class Form1
         'FileContent
         If Me.RichTextBox1.Visible Then
             end_of_file1 = Me.RichTextBox1.SelectionStart
+            ' With no selection the search begins at the caret itself.
+            If Me.RichTextBox1.SelectionLength = 0 Then end_of_file1 = end_of_file1 - 1
             end_of_file2 = 0
             If Me.CheckBox1.Checked Then
                 ' InStr is 1-based and SelectionStart is 0-based. Starting at SelectionStart + 2
