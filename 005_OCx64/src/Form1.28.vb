@@ -152,7 +152,7 @@ Partial Public Class Form1
             Dim res As String = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
             Dim fs As New System.IO.FileStream(tmpImg, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Form2.TempField.Image = Nothing
-            Form2.TempField.Image = Image.FromStream(fs)
+            Form2.TempField.Image = Image.FromStream(New System.IO.MemoryStream(New System.IO.BinaryReader(fs).ReadBytes(CInt(fs.Length))))
             fs.Close()
 
             Dim goOn As Integer = 1
@@ -173,6 +173,7 @@ Partial Public Class Form1
                 End Using
 
                 finImg = New Bitmap(Destination, Destination.Width, Destination.Height)
+                Destination.Dispose()
                 goOn = 0
             End If
             ' Upper-left goes to (H,0) and lower-left to (0,0), so the image turns 90 degrees
@@ -191,6 +192,7 @@ Partial Public Class Form1
                 End Using
 
                 finImg = New Bitmap(Destination, Destination.Width, Destination.Height)
+                Destination.Dispose()
                 goOn = 0
             End If
             ' Upper-left goes to (0,W) and upper-right to (0,0), so the image turns 90 degrees
@@ -209,6 +211,7 @@ Partial Public Class Form1
                 End Using
 
                 finImg = New Bitmap(Destination, Destination.Width, Destination.Height)
+                Destination.Dispose()
                 goOn = 0
             End If
 
@@ -219,10 +222,16 @@ Partial Public Class Form1
 
             ' Clears all file attributes so a read-only wallpaper file can be deleted and
             ' rewritten. Under On Error Resume Next, a missing file does not stop the save.
+            If finImg Is Nothing Then
+                Me.Cursor = Cursors.Arrow
+                Exit Sub
+            End If
             System.IO.File.SetAttributes(Form2.WorkDir.Text + "Operation Center Wallpaper.png", 0)
             My.Computer.FileSystem.DeleteFile(Form2.WorkDir.Text + "Operation Center Wallpaper.png")
             finImg.Save(Form2.WorkDir.Text + "Operation Center Wallpaper.png", System.Drawing.Imaging.ImageFormat.Png)
+            finImg.Dispose()
             ' Resets the shared preview to the blank image once the wallpaper is saved.
+            Form2.TempField.Image.Dispose()
             Form2.TempField.Image = Form2.Clear.Image.Clone
             Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /wallpaper", 1)
             Me.Cursor = Cursors.Arrow
