@@ -161,9 +161,9 @@ Partial Public Class Form1
         If GetSetting("Operation Center x64 Platform", "Settings", "Layout", 2) = 1 Then Else rst = 1
         SaveSetting("Operation Center x64 Platform", "Settings", "Layout", "1")
         SaveSetting("Operation Center x64 Platform", "Settings", "Preview_Width", 0.28)
-        SaveSetting("Operation Center x64 Platform", "Settings", "Dateifenster_übereinander", "0")
         SaveSetting("Operation Center x64 Platform", "Settings", "2nd", "1")
         If GetSetting("Operation Center x64 Platform", "Settings", "Dateifenster_übereinander", 0) = 1 Then DateifensterÜbereinanderToolStripMenuItem_Click(Me, e)
+        SaveSetting("Operation Center x64 Platform", "Settings", "Dateifenster_übereinander", "0")
         If rst = 1 Then restartApp() : Exit Sub
         resizing(2)
         ' This is reached only when layout 1 was already active, because otherwise the program
@@ -192,6 +192,7 @@ Partial Public Class Form1
         rightContainer.Width = Fix(My.Computer.Screen.Bounds.Width * 0.28)
         Line2.Visible = True
         ZweitesDateifensterToolStripMenuItem1.Checked = True
+        AufgabenVorschauToolStripMenuItem.Checked = True
         SaveSetting("Operation Center x64 Platform", "Settings", "Dateifenster_Breite", 0.5)
         Panel3.BringToFront()
         MainMenu.BringToFront()
