@@ -34,10 +34,11 @@ Partial Public Class Form1
                 Dim r As Int32, l, o As Double, u As Int32
                 r = My.Computer.Screen.WorkingArea.Left + My.Computer.Screen.WorkingArea.Width
                 u = My.Computer.Screen.WorkingArea.Top + My.Computer.Screen.WorkingArea.Height
-                ' Saved left and top are added onto the working-area origin. Default example: area
-                ' at 0 with width 1920 gives r = 1920 and a left of 0 + 1920 * 0.005 = 9.6.
-                l = My.Computer.Screen.WorkingArea.Left + GetSetting("Operation Center x64 Platform", "Settings", "Window_left", My.Computer.Screen.WorkingArea.Left + (r * 0.005))
-                o = My.Computer.Screen.WorkingArea.Top + GetSetting("Operation Center x64 Platform", "Settings", "Window_top", My.Computer.Screen.WorkingArea.Top + (u * 0.005))
+                ' Saved left and top are absolute; the defaults are offset from the working-area
+                ' origin. Default example: area at 0 with width 1920 gives r = 1920 and a left of
+                ' 0 + 1920 * 0.005 = 9.6.
+                l = GetSetting("Operation Center x64 Platform", "Settings", "Window_left", My.Computer.Screen.WorkingArea.Left + (r * 0.005))
+                o = GetSetting("Operation Center x64 Platform", "Settings", "Window_top", My.Computer.Screen.WorkingArea.Top + (u * 0.005))
                 ' The default width leaves 1% of the right edge free. Example: 1920 - 1920 * 0.01
                 ' = 1900.8, and the height default works the same way with u.
                 width = GetSetting("Operation Center x64 Platform", "Settings", "Window_width", My.Computer.Screen.WorkingArea.Width - (r * 0.01))
