@@ -334,7 +334,7 @@ PCheckFeedback:
         PrintLine(1, "@del """ & Form2.WorkDir.Text & "~runcmd.bat""")
         FileClose(1)
 
-        Shell(Form2.WorkDir.Text & "~runcmd.bat", AppWinStyle.NormalFocus)
+        Shell("""" & Form2.WorkDir.Text & "~runcmd.bat""", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
 
     End Sub
@@ -395,8 +395,8 @@ PCheckFeedback:
             Else
                 Exit Sub
             End If
+            NavCDrv17cl()
         End If
-        NavCDrv17cl()
     End Sub
 
 End Class
