@@ -52,8 +52,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv18cl()
+End If
 End Sub
 Sub NavCDrv18cl()
 On Error Resume Next
@@ -84,8 +84,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv19cl()
+End If
 End Sub
 Sub NavCDrv19cl()
 On Error Resume Next
@@ -116,8 +116,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv20cl()
+End If
 End Sub
 Sub NavCDrv20cl()
 On Error Resume Next
@@ -148,8 +148,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv21cl()
+End If
 End Sub
 Sub NavCDrv21cl()
 On Error Resume Next
@@ -180,8 +180,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv22cl()
+End If
 End Sub
 Sub NavCDrv22cl()
 On Error Resume Next
@@ -212,8 +212,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv23cl()
+End If
 End Sub
 Sub NavCDrv23cl()
 On Error Resume Next
@@ -244,8 +244,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv24cl()
+End If
 End Sub
 Sub NavCDrv24cl()
 On Error Resume Next
@@ -276,8 +276,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv25cl()
+End If
 End Sub
 Sub NavCDrv25cl()
 On Error Resume Next
@@ -308,8 +308,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv26cl()
+End If
 End Sub
 Sub NavCDrv26cl()
 On Error Resume Next
@@ -340,8 +340,8 @@ If e.Button = MouseButtons.Left Then
 Else
 Exit Sub
 End If
-End If
 NavCDrv27cl()
+End If
 End Sub
 Sub NavCDrv27cl()
 On Error Resume Next
