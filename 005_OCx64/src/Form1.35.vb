@@ -7,8 +7,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub DateiinhaltToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateiinhaltToolStripMenuItem.Click
-        ' Any failing statement is skipped and the next one runs. A failed load or copy does not
-        ' stop the helper from being started.
+        ' Any failing statement is skipped and the next one runs. A failed load does not stop the
+        ' helper from being started; a failed copy does.
         On Error Resume Next
         checkHideMenu()
 
@@ -145,9 +145,19 @@ Partial Public Class Form1
             ' Non-RTF files are copied as ~print.txt and RTF files as ~print.rtf into WorkDir. The
             ' helper is then started with md5_param 3. Shell returns without waiting for the
             ' helper.
+            Err.Clear()
             FileCopy(printfile, Form2.WorkDir.Text & "~print.txt")
         Else
+            Err.Clear()
             FileCopy(printfile, Form2.WorkDir.Text & "~print.rtf")
+        End If
+        If Err.Number <> 0 Then
+            If Form2.lang.Text = "1" Then
+                MsgBox("The selected file could not be prepared for printing.", MsgBoxStyle.Exclamation, "Print")
+            Else
+                MsgBox("Die ausgewählte Datei konnte nicht für den Druck vorbereitet werden.", MsgBoxStyle.Exclamation, "Drucken")
+            End If
+            Exit Sub
         End If
         SaveSetting("Operation Center x64 Platform", "Temporary", "md5_param", 3)
         Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe" & " /md5", AppWinStyle.NormalFocus)
