@@ -171,8 +171,8 @@ Partial Public Class Form1
 			' GetSetting returns a string that is converted implicitly. The defaults leave a 0.5%
 			' margin. With a 1920x1040 working area at 0,0, that gives left 9.6, top 5.2, width
 			' 1900.8 and height 1029.6.
-			formerLeft = My.Computer.Screen.WorkingArea.Left + GetSetting("Operation Center x64 Platform", "Settings", "Window_left", CStr(My.Computer.Screen.WorkingArea.Left + screenWidth * 0.005))
-			formerTop = My.Computer.Screen.WorkingArea.Top + GetSetting("Operation Center x64 Platform", "Settings", "Window_top", CStr(My.Computer.Screen.WorkingArea.Top + screenHeight * 0.005))
+			formerLeft = GetSetting("Operation Center x64 Platform", "Settings", "Window_left", CStr(My.Computer.Screen.WorkingArea.Left + screenWidth * 0.005))
+			formerTop = GetSetting("Operation Center x64 Platform", "Settings", "Window_top", CStr(My.Computer.Screen.WorkingArea.Top + screenHeight * 0.005))
 			formerWidth = GetSetting("Operation Center x64 Platform", "Settings", "Window_width", CStr(My.Computer.Screen.WorkingArea.Width - screenWidth * 0.01))
 			formerHeight = GetSetting("Operation Center x64 Platform", "Settings", "Window_height", CStr(My.Computer.Screen.WorkingArea.Height - screenHeight * 0.01))
 			Me.Left = formerLeft
@@ -359,7 +359,7 @@ Partial Public Class Form1
 	Private Sub TextBox2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox2.KeyDown
 		' Down moves from the filter box to the first list entry. Up on that entry goes back to
 		' the box.
-		If e.KeyCode = Keys.Down Then ListView4.EnsureVisible(0) : ListView4.Items(0).Selected = True : ListView4.Focus()
+		If e.KeyCode = Keys.Down AndAlso ListView4.Items.Count > 0 Then ListView4.EnsureVisible(0) : ListView4.Items(0).Selected = True : ListView4.Focus()
 
 	End Sub
 
@@ -378,6 +378,7 @@ Partial Public Class Form1
 		Timer15.Interval = 500
 		ListView4.Items.Clear()
 		FileOpen(1, Form2.WorkDir.Text & "~apps.tmp", OpenMode.Input)
+		If Err.Number <> 0 Then Exit Sub
 		Dim Pfad As String
 		Dim Name As String
 		Do While Not (EOF(1))
