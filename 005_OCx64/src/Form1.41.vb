@@ -461,7 +461,7 @@ Partial Public Class Form1
                 End If
             Next
             ' Only reached when the scan found no dot, because every hit jumps over this line.
-            If wasIst = "" Or wasIst = "." Then Exit Sub
+            If wasIst = "" Or wasIst = "." Then Cursor = Cursors.Arrow : Exit Sub
 10:
             For Count2 = 0 To ListView2.Items.Count - 1
                 ' Matching is case-insensitive on both sides, so ".pdf" selects "Scan.PDF". Items
@@ -482,7 +482,7 @@ Partial Public Class Form1
                     GoTo 20
                 End If
             Next
-            If wasIst = "" Or wasIst = "." Then Exit Sub
+            If wasIst = "" Or wasIst = "." Then Cursor = Cursors.Arrow : Exit Sub
 20:
             For Count4 = 0 To ListView1.Items.Count - 1
                 ' Case-insensitive suffix match of the same length as wasIst, adding to the
