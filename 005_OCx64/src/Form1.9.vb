@@ -183,23 +183,23 @@ Partial Public Class Form1
         ' 1.05 come out lighter than backCol3 and strips scaled by 0.95 come out darker.
         ' Dunkelgrau (48, 48, 53) gives 50, 50, 55 and 45, 45, 50. Which strip gets which factor
         ' is set line by line, so keep each strip's factor when editing. A channel of 244 or more
-        ' scales to 256 or above and FromArgb throws. On Error Resume Next then skips that line,
-        ' and the strip keeps its earlier colour. The Weiß palette (252) reaches this on every
+        ' would scale to 256 or above, so each scaled channel is capped at 255 before FromArgb.
+        ' The Weiß palette (252) reaches this cap on every
         ' 1.05 line.
-        Mover_Tb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.05), Fix(Form2.backCol3.BackColor.G * 1.05), Fix(Form2.backCol3.BackColor.B * 1.05))
-        Mover_Lb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.05), Fix(Form2.backCol3.BackColor.G * 1.05), Fix(Form2.backCol3.BackColor.B * 1.05))
+        Mover_Tb.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
+        Mover_Lb.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
         Mover_Rb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))
         Mover_Bb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))
 
-        Mover_TRb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.05), Fix(Form2.backCol3.BackColor.G * 1.05), Fix(Form2.backCol3.BackColor.B * 1.05))
+        Mover_TRb.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
         Mover_BRb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))
-        Mover_TLb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.05), Fix(Form2.backCol3.BackColor.G * 1.05), Fix(Form2.backCol3.BackColor.B * 1.05))
+        Mover_TLb.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
         Mover_BLb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))
 
         Mover_TR2b.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))
         Mover_BR2b.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))
-        Mover_TL2b.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.05), Fix(Form2.backCol3.BackColor.G * 1.05), Fix(Form2.backCol3.BackColor.B * 1.05))
-        Mover_BL2b.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.05), Fix(Form2.backCol3.BackColor.G * 1.05), Fix(Form2.backCol3.BackColor.B * 1.05))
+        Mover_TL2b.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
+        Mover_BL2b.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
 
         If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Hellgrau" Or GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Sandstein" Then
             If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Hellgrau" Then
@@ -219,10 +219,9 @@ Partial Public Class Form1
         ' The text colour is backCol3 scaled by 1.1 and drawn on backCol3, which
         ' Jahreszahl.BackColor receives below. Dunkelgrau (48, 48, 53) gives 52, 52, 58. Black
         ' scaled stays black and would match its background, so Schwarz is replaced on the next
-        ' line. A channel of 233 or more exceeds 255 and throws. Hellblau's 234 is one such
-        ' channel and gets its own colour two lines down. Weiß's 252 also throws, and then the
-        ' previous fore colour stays.
-        Jahreszahl.ForeColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 1.1), Fix(Form2.backCol3.BackColor.G * 1.1), Fix(Form2.backCol3.BackColor.B * 1.1))
+        ' line. A channel of 233 or more would exceed 255 and is capped at 255. Hellblau's 234 is
+        ' one such channel and gets its own colour two lines down. Weiß's 252 is capped as well.
+        Jahreszahl.ForeColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.1)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.1)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.1)))
         If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Schwarz" Then Jahreszahl.ForeColor = Color.FromArgb(32, 32, 32)
         If GetSetting("Operation Center x64 Platform", "Settings", "Design", "Dunkelgrau") = "Hellblau" Then Jahreszahl.ForeColor = Color.FromArgb(199, 229, 252)
 
