@@ -92,7 +92,8 @@ Public Class Form32
                     Str2 = "View"
                 End If
                 Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-                Form47.PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+                Dim ms As New MemoryStream(New BinaryReader(fs).ReadBytes(CInt(fs.Length)))
+                Form47.PictureBox1.Image = System.Drawing.Image.FromStream(ms)
                 fs.Close()
                 Form47.initForm()
                 ' The attribute flags let Dir also match hidden, system and read-only files; it
@@ -297,14 +298,13 @@ Public Class Form32
                             Else
                                 retVal = MsgBox("Sollen alle weiteren Dateien überschrieben werden?", vbQuestion + vbYesNoCancel, "Datei existiert bereits")
                             End If
-                            If retVal = MsgBoxResult.No Then GoTo 15
                             If retVal = MsgBoxResult.Cancel Then
                                 a = 1
                                 GoTo 20
                             End If
                             ' -99 marks "overwrite all": later existing files are copied over with
                             ' no prompt and no attribute reset.
-                            y = -99
+                            If retVal = MsgBoxResult.Yes Then y = -99
                         End If
                         ' Attributes are reset to normal before CopyFile replaces the existing
                         ' file.
@@ -312,7 +312,16 @@ Public Class Form32
                     End If
                 End If
                 ' Overwrite is True because any existing target has already been confirmed above.
+                Err.Clear()
                 My.Computer.FileSystem.CopyFile(OpenFileDialog1.FileNames(i).ToString, destFolder & fname, True)
+                If Err.Number <> 0 Then
+                    Err.Clear()
+                    If Form2.lang.Text = "1" Then
+                        MsgBox("The file """ & fname & """ could not be downloaded.", vbCritical, Text)
+                    Else
+                        MsgBox("Die Datei """ & fname & """ konnte nicht heruntergeladen werden.", vbCritical, Text)
+                    End If
+                End If
 15:
             Next
             ' Setting 2 shows this notice only once until initForm resets noMultiSelect to 0.
