@@ -60,14 +60,19 @@ Public Class Form33
         If SystemInformation.PowerStatus.BatteryLifePercent < 0.16 Then flag = 2
         If SystemInformation.PowerStatus.PowerLineStatus = PowerLineStatus.Online Then flag = 0
         Using g As Graphics = Graphics.FromImage(bmp)
-            If flag = 2 Then g.FillRectangle(New SolidBrush(Color.FromArgb(255, 0, 0)), 6, 440 - l, 270, l)
-            If flag = 1 Then g.FillRectangle(New SolidBrush(Color.FromArgb(255, 232, 0)), 6, 440 - l, 270, l)
-            If flag = 0 Then g.FillRectangle(New SolidBrush(Color.FromArgb(0, 255, 0)), 6, 440 - l, 270, l)
+            Dim fillColor As Color = Color.FromArgb(0, 255, 0)
+            If flag = 2 Then fillColor = Color.FromArgb(255, 0, 0)
+            If flag = 1 Then fillColor = Color.FromArgb(255, 232, 0)
+            Using br As New SolidBrush(fillColor)
+                g.FillRectangle(br, 6, 440 - l, 270, l)
+            End Using
             ' The battery outline is drawn after the fill so its frame sits on top of the coloured
             ' bar.
             g.DrawImage(Batt.Image, 0, 0, bmp.Width, bmp.Height)  'copy my image over my bitmap
         End Using
+        Dim oldBmp As Image = Leinwand.BackgroundImage
         Leinwand.BackgroundImage = bmp
+        If oldBmp IsNot Nothing Then oldBmp.Dispose()
         If Label1.Text = s Then Exit Sub
         Label1.Text = s
     End Sub
