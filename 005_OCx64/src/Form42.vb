@@ -55,6 +55,15 @@ Public Class Form42
             If Form2.Fenster.Text = "2" Then
                 If RadioButton1.Checked = True Then
 
+                    If TextBox1.Text = "" Then
+                        If Form2.lang.Text = "1" Then
+                            MsgBox("You must fill the field ""New file name"" before you can continue.", vbOKOnly + vbInformation, Me.Text)
+                        Else
+                            MsgBox("Sie müssen das Feld ""Neuer Dateiname"" ausfüllen, bevor Sie fortfahren können.", vbOKOnly + vbInformation, Me.Text)
+                        End If
+                        Exit Sub
+                    End If
+
                     For k = 0 To (Form1.ListView2.SelectedItems.Count - 1)
                         ' This first pass gives every selected file a "___" prefix before any
                         ' final name is set. Without it, a new name such as "Base (2).jpg" could
@@ -290,7 +299,13 @@ Public Class Form42
         ' The timer is disabled first so it fires only once. Focus is set after the dialog has
         ' been shown.
         Timer1.Enabled = False
-        RadioButton1.Focus()
+        If RadioButton2.Checked = True Then
+            RadioButton2.Focus()
+        ElseIf RadioButton3.Checked = True Then
+            RadioButton3.Focus()
+        Else
+            RadioButton1.Focus()
+        End If
     End Sub
 
     Private Sub Form42_Load(sender As Object, e As EventArgs) Handles Me.Load
