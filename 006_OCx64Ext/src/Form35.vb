@@ -172,7 +172,11 @@ Public Class Form35
         Else
             ' The undo snapshot is taken only at the start of a stroke. MouseMove sets isMoving
             ' before calling in, so a whole drag is undone as one step.
-            If isMoving = 0 Then PictureBox2.Image = PictureBox1.Image.Clone
+            If isMoving = 0 Then
+                Dim oldSnapshot As Image = PictureBox2.Image
+                PictureBox2.Image = PictureBox1.Image.Clone
+                If oldSnapshot IsNot Nothing Then oldSnapshot.Dispose()
+            End If
             Dim bmp1 As Bitmap = New Bitmap(Matrix_20x20.Image)
             Dim bmp2 As Bitmap = New Bitmap(Matrix_30x30.Image)
             Dim bmp3 As Bitmap = New Bitmap(Matrix_40x40.Image)
@@ -213,6 +217,8 @@ Public Class Form35
                     ' The target is the clicked point and the source is the Shift+click point.
                     ' Both are offset by the same amount, so the source area is copied with the
                     ' same layout.
+                    If e.X + shiftX < 0 Or e.Y + shiftY < 0 Or e.X + shiftX >= bmp4.Width Or e.Y + shiftY >= bmp4.Height Then Continue For
+                    If baseX + shiftX < 0 Or baseY + shiftY < 0 Or baseX + shiftX >= bmp4.Width Or baseY + shiftY >= bmp4.Height Then Continue For
                     colB = bmp4.GetPixel(e.X + shiftX, e.Y + shiftY)
                     colA = bmp4.GetPixel(baseX + shiftX, baseY + shiftY)
                     newColor = (colB.R * brightness_m) + (colA.R * brightness)
@@ -221,12 +227,19 @@ Public Class Form35
                     bmp4.SetPixel(e.X + shiftX, e.Y + shiftY, Color.FromArgb(newColor, newcolor1, newcolor2))
                 Next
             Next
+            bmp1.Dispose()
+            bmp2.Dispose()
+            bmp3.Dispose()
             changes = 1
             ' Steps rises on every call, including each mouse move during a drag.
             steps = steps + 1
             Button6.Enabled = True
             Me.AcceptButton = Button6
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = bmp4
+            ' The image shown before the first stamp may be shared with the caller, so only
+            ' images produced here are released.
+            If steps > 1 And oldImage IsNot Nothing Then oldImage.Dispose()
             ' Refresh and DoEvents repaint the image while a drag is still in progress.
             Me.Refresh()
             My.Application.DoEvents()
