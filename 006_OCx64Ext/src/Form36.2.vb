@@ -29,7 +29,8 @@ Partial Public Class Form36
             ' The full path is subitem 1 followed by the name with no separator, so subitem 1 must
             ' end in "\". The same holds wherever the two are joined.
             Dim fs As New FileStream(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, FileMode.Open, FileAccess.Read)
-            Form2.PictureBox1.Image = Image.FromStream(fs)
+            Dim br As New BinaryReader(fs)
+            Form2.PictureBox1.Image = Image.FromStream(New MemoryStream(br.ReadBytes(CInt(fs.Length))))
             fs.Close()
             Form2.initForm()
             ' Passing the System, Hidden and ReadOnly flags lets Dir still find such files, so the
