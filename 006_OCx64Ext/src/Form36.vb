@@ -267,7 +267,7 @@ Partial Public Class Form36
         DriveWatcher = ""
 
         Dim sl As String
-        Dim sLaufwerk As String
+        Dim sLaufwerk As String = Microsoft.VisualBasic.Left(CurDir(), 1)
         Dim i
         Dim aktuellesLaufwerk As Integer = 0
 
@@ -279,8 +279,8 @@ Partial Public Class Form36
             If Len(My.Computer.FileSystem.Drives.Item(i).VolumeLabel) > 0 Then
                 ' Only drives with a volume label get a suffix, e.g. "D: [Data]".
                 sl = sl & " [" & My.Computer.FileSystem.Drives.Item(i).VolumeLabel & "]"
-                If LCase(Microsoft.VisualBasic.Left(sl, 2)) = LCase(sLaufwerk) & ":" Then aktuellesLaufwerk = i
             End If
+            If LCase(Microsoft.VisualBasic.Left(sl, 2)) = LCase(sLaufwerk) & ":" Then aktuellesLaufwerk = i
 
             ' Rebuilt from empty on every call as the plain concatenation of all combo entries.
             DriveWatcher &= sl
