@@ -50,7 +50,10 @@ save:
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 lastDN = SaveFileDialog1.FileName
                 ' The path is quoted so that a file name with spaces reaches MCI as one argument.
-                mciSendString("save capture """ & lastDN & """", Nothing, Nothing, Nothing)
+                If mciSendString("save capture """ & lastDN & """", Nothing, Nothing, Nothing) <> 0 Then
+                    If Form1.lang.Text = "1" Then MsgBox("The recording could not be saved.", MsgBoxStyle.Exclamation, Me.Text) Else MsgBox("Die Aufnahme konnte nicht gespeichert werden.", MsgBoxStyle.Exclamation, Me.Text)
+                    GoTo save
+                End If
                 mciSendString("close capture", Nothing, Nothing, Nothing)
                 resizing()
                 ' The label is cleared because LinkLabel1 is shown in the same area.
@@ -151,7 +154,16 @@ save:
         Else
             Exit Sub
         End If
+        Timer2.Enabled = False
         My.Computer.Audio.Stop()
+        If Form1.lang.Text = "1" Then
+            Text = "Audio Recording"
+            LinkLabel1.Text = "Playback recording"
+        Else
+            Text = "Audioaufnahme"
+            LinkLabel1.Text = "Aufnahme anhören"
+        End If
+        resizing()
         LinkLabel1.Visible = False
         LinkLabel2.Visible = False
         LinkLabel3.Visible = True
