@@ -78,10 +78,15 @@ checkOrientationResult:
 
         Dim o As String = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
 
-        Dim fs As New IO.FileStream(tempFile, IO.FileMode.Open, IO.FileAccess.Read)
+        Err.Clear()
+        Dim fs As New IO.MemoryStream(IO.File.ReadAllBytes(tempFile))
 
+        Dim oldTemp As Image = Form43.TempField.Image
         Form43.TempField.Image = Image.FromStream(fs)
-        fs.Close()
+        If oldTemp IsNot Nothing Then oldTemp.Dispose()
+        Dim oldCanvas As Image = Leinwand.Image
+        ' A picture that cannot be read leaves the canvas empty instead of showing the previous one.
+        If Err.Number <> 0 Then Form43.TempField.Image = Nothing : Leinwand.Image = Nothing
 
         Dim preRotateImage As Integer = 1
         Dim points() As Point, newimage As Bitmap
@@ -150,6 +155,7 @@ checkOrientationResult:
         End If
 
         Leinwand.Refresh()
+        If oldCanvas IsNot Nothing AndAlso oldCanvas IsNot Form43.Clear.Image AndAlso oldCanvas IsNot Leinwand.Image Then oldCanvas.Dispose()
 
         If CDbl(GetSetting("Operation Center x64 Platform", "Settings", "Dia_Schau_Infos", 0)) = 1 Then
 
@@ -435,7 +441,10 @@ noDescr:
         Timer3.Enabled = False
         Leinwand.Image = Form43.Clear.Image
         ' The pointer is shown again before returning to Form1, so it is not left hidden.
-        Cursor.Show()
+        If showMouse = 0 Then
+            showMouse = 1
+            Cursor.Show()
+        End If
         Form1.Show()
         Me.Close()
 
