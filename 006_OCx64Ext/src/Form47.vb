@@ -46,8 +46,8 @@ Public Class Form47
 		' over under Resume Next.
 		Err.Clear()
 		' Only flag 2 is passed, which broadcasts the change to other windows.
-		SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, Wallpaper, SPIF_SENDCHANGE)
-		If Err.Number > 0 Then
+		Dim Result As Long = SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, Wallpaper, SPIF_SENDCHANGE)
+		If Err.Number > 0 OrElse Result = 0 Then
 			If Form1.lang.Text = "1" Then
 				MsgBox("An error occured.", MsgBoxStyle.Critical + MsgBoxStyle.ApplicationModal, _
 						"As Desktop Wallpaper")
