@@ -136,7 +136,7 @@ Public Class Form48
 		End If
 		If e.KeyCode = Keys.F1 Then
 			Me.Cursor = Cursors.WaitCursor
-			Shell(My.Application.Info.DirectoryPath + "\ochelp.exe")
+			Shell(My.Application.Info.DirectoryPath + "\ochelp.exe", AppWinStyle.NormalFocus)
 			Me.Cursor = Cursors.Arrow
 		End If
 	End Sub
@@ -169,11 +169,11 @@ Public Class Form48
 	Private Sub ImmerImVordergrundToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 	Handles ImmerImVordergrundToolStripMenuItem.Click
 		On Error Resume Next
-		' The toggle reads the stored setting, not Checked. Turning it off deletes the key.
+		' The toggle reads the stored setting, not Checked. Turning it off stores 0.
 		If GetSetting("Operation Center x64 Platform", "Settings", "HelpExt_always_on_top", CStr(0)) = 1 Then
 			Me.TopMost = False
 			Me.ImmerImVordergrundToolStripMenuItem.Checked = False
-			DeleteSetting("Operation Center x64 Platform", "Settings", "HelpExt_always_on_top")
+			SaveSetting("Operation Center x64 Platform", "Settings", "HelpExt_always_on_top", CStr(0))
 		Else
 			Me.TopMost = True
 			Me.ImmerImVordergrundToolStripMenuItem.Checked = True
