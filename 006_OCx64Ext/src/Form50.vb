@@ -62,6 +62,7 @@ Public Class Form50
         Timer1.Enabled = False
         Timer2.Enabled = True
         fileOpSecurity()
+        If My.Computer.FileSystem.FileExists(WorkDir & "~fileop0.tmp") Or My.Computer.FileSystem.FileExists(WorkDir & "~fileop.tmp") Then Exit Sub
         Application.DoEvents()
         If abbruch = 1 Then
             GoTo 20
@@ -177,7 +178,9 @@ Public Class Form50
         Do While Not EOF(9)
             cfn = LineInput(9)
             sfn = cfn.Split("|")
+            fi = Nothing
             fi = My.Computer.FileSystem.GetFileInfo(sfn(1).ToString & sfn(0).ToString)
+            If fi Is Nothing OrElse Not fi.Exists Then Continue Do
             If fi.Extension = "" Then
                 If Form1.lang.Text = "1" Then
                     allFiles = "File"
