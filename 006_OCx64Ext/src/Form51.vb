@@ -419,9 +419,8 @@ Public Class Form51
         If LCase(Strings.Right(ListView1.SelectedItems(0).Text, 4)) = ".rle" Then pic = True
 
         If pic = True Then
-            Dim fs As New System.IO.FileStream(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim fs As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text))
             Form2.PictureBox1.Image = Image.FromStream(fs)
-            fs.Close()
 
             Form2.initForm()
             ' Dir is given the read-only, hidden and system flags so that it still returns the
