@@ -98,13 +98,25 @@ Public Class Form56
         image_rot = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
 
         Dim source As Bitmap
+        Dim oldTemp As Image = Form43.TempField.Image
+        Err.Clear()
         If GetSetting("Operation Center x64 Platform", "Settings", "Dia_Schau_Effekt", "kein") = "fire" Or GetSetting("Operation Center x64 Platform", "Settings", "Dia_Schau_Effekt", "kein") = "Feuer" Then
-            source = Image.FromFile(bfile)
+            Using img As Image = Image.FromFile(bfile)
+                source = New Bitmap(img)
+            End Using
         Else
             fs = New System.IO.FileStream(bfile, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-            Form43.TempField.Image = System.Drawing.Image.FromStream(fs)
+            Using img As Image = System.Drawing.Image.FromStream(fs)
+                Form43.TempField.Image = New Bitmap(img)
+            End Using
             fs.Close()
 
+        End If
+        If Err.Number <> 0 Then
+            SetLeinwand(Nothing)
+            bildPos = bildPos + 1
+            If Timer2.Interval > 1 Then Timer2.Enabled = True
+            Exit Sub
         End If
 
         ' effect
@@ -123,6 +135,7 @@ Public Class Form56
             Form43.TempField.Image = source
 
         End If
+        If oldTemp IsNot Nothing AndAlso oldTemp IsNot Form43.TempField.Image Then oldTemp.Dispose()
 
         ' i stays 1 only if no rotation drew into Leinwand. In that case the unrotated picture is
         ' copied.
@@ -138,7 +151,7 @@ Public Class Form56
             Using g As Graphics = Graphics.FromImage(bmp2)
                 g.DrawImage(Form43.TempField.Image, rotat)
             End Using
-            Leinwand.Image = bmp2
+            SetLeinwand(bmp2)
             i = 0
         End If
 
@@ -153,7 +166,7 @@ Public Class Form56
             Using g As Graphics = Graphics.FromImage(bmp2)
                 g.DrawImage(Form43.TempField.Image, rotat)
             End Using
-            Leinwand.Image = bmp2
+            SetLeinwand(bmp2)
             i = 0
         End If
 
@@ -168,11 +181,11 @@ Public Class Form56
             Using g As Graphics = Graphics.FromImage(bmp2)
                 g.DrawImage(Form43.TempField.Image, rotat)
             End Using
-            Leinwand.Image = bmp2
+            SetLeinwand(bmp2)
             i = 0
         End If
 
-        If i = 1 Then Leinwand.Image = CType(Form43.TempField.Image.Clone, Image)
+        If i = 1 Then SetLeinwand(CType(Form43.TempField.Image.Clone, Image))
 
 
         bildPos = bildPos + 1
@@ -199,6 +212,11 @@ Public Class Form56
         Timer2.Enabled = False
         ' This flag tells the effect process to close.
         SaveSetting("Operation Center x64 Platform", "Temporary", "Dia_Schau_Fire_Close", 1)
+        Timer5.Enabled = False
+        If showMouse = 0 Then
+            showMouse = 1
+            Cursor.Show()
+        End If
         Me.Close()
     End Sub
 
@@ -323,6 +341,12 @@ Public Class Form56
 
         NextImage()
 
+    End Sub
+
+    Private Sub SetLeinwand(ByVal img As Image)
+        Dim old As Image = Leinwand.Image
+        Leinwand.Image = img
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
 
