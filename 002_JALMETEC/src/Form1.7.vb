@@ -67,7 +67,9 @@ Partial Public Class Form1
             ' The file is opened for reading only, so files the user cannot write can still be
             ' previewed.
             stream = New FileStream(fn, FileMode.Open, FileAccess.Read)
-            Form5.PictureBox1.Image = Image.FromStream(stream)
+            Using geladen As Image = Image.FromStream(stream)
+                Form5.PictureBox1.Image = New Bitmap(geladen)
+            End Using
             stream.Close()
             Form5.initForm()
             ' Dir returns only the file name, so "C:\Bilder\a.png" gives the title "a.png -
