@@ -54,9 +54,8 @@ Partial Public Class Form1
         printImg = Nothing
         printPos = 0
         If p = "4" Then
-            Dim fs As New IO.FileStream(GetSetting("Operation Center x64 Platform", "Temporary", "printimg", ""), IO.FileMode.Open, IO.FileAccess.Read)
+            Dim fs As New IO.MemoryStream(IO.File.ReadAllBytes(GetSetting("Operation Center x64 Platform", "Temporary", "printimg", "")))
             printImg = Image.FromStream(fs)
-            fs.Close()
         Else
             Dim txt As String = WorkDir & "~print.txt"
             Dim rtf As String = WorkDir & "~print.rtf"
