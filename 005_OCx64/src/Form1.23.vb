@@ -94,7 +94,7 @@ Partial Public Class Form1
   PrintLine(1, "@pause")
   PrintLine(1, "@del """ & Form2.WorkDir.Text & "~rundir.bat""")
   FileClose(1)
-  Call Shell(Form2.WorkDir.Text & "~rundir.bat", vbNormalFocus)
+  Call Shell("""" & Form2.WorkDir.Text & "~rundir.bat""", vbNormalFocus)
   Exit Sub
  End If
  If ToolStripTextBox1.Text.ToString = "\" Then
@@ -397,8 +397,8 @@ Partial Public Class Form1
   Else
    Return
   End If
+  Call NavCDrv4cl()
  End If
- Call NavCDrv4cl()
  End Sub
  Public Sub NavCDrv4cl()
  On Error Resume Next

@@ -11,17 +11,17 @@ Partial Public Class Form1
     Private Sub NavCDrv2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NavCDrv2.MouseDown
         On Error Resume Next
         ' In mouse mode only the left button may choose a drive. When navOpenedByKey is anything
-        ' other than 0, this check is skipped and any button goes on to NavCDrv2cl.
+        ' other than 0, the press does nothing and Click chooses the drive.
         If navOpenedByKey = 0 Then
             Select Case e.Button
                 Case Windows.Forms.MouseButtons.Left
                 Case Else
                     Exit Sub
             End Select
+            ' On Error Resume Next in the routine below means a failing step does not stop the later
+            ' ones, so the container is hidden even if the reload fails.
+            NavCDrv2cl()
         End If
-        ' On Error Resume Next in the routine below means a failing step does not stop the later
-        ' ones, so the container is hidden even if the reload fails.
-        NavCDrv2cl()
     End Sub
 
     ''' <summary>
@@ -74,8 +74,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv3cl()
         End If
-        NavCDrv3cl()
     End Sub
 
     Sub NavCDrv3cl()
@@ -108,8 +108,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv5cl()
         End If
-        NavCDrv5cl()
     End Sub
 
     Sub NavCDrv5cl()
@@ -142,8 +142,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv6cl()
         End If
-        NavCDrv6cl()
     End Sub
 
     Sub NavCDrv6cl()
@@ -176,8 +176,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv7cl()
         End If
-        NavCDrv7cl()
     End Sub
 
     Sub NavCDrv7cl()
@@ -210,8 +210,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv8cl()
         End If
-        NavCDrv8cl()
     End Sub
 
     Sub NavCDrv8cl()
@@ -244,8 +244,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv9cl()
         End If
-        NavCDrv9cl()
     End Sub
 
     Sub NavCDrv9cl()
@@ -278,8 +278,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv10cl()
         End If
-        NavCDrv10cl()
     End Sub
 
     Sub NavCDrv10cl()
@@ -312,8 +312,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv11cl()
         End If
-        NavCDrv11cl()
     End Sub
 
     Sub NavCDrv11cl()
@@ -346,8 +346,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv12cl()
         End If
-        NavCDrv12cl()
     End Sub
 
     Sub NavCDrv12cl()
@@ -380,8 +380,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv13cl()
         End If
-        NavCDrv13cl()
     End Sub
 
     Sub NavCDrv13cl()
@@ -414,8 +414,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv14cl()
         End If
-        NavCDrv14cl()
     End Sub
 
     Sub NavCDrv14cl()
@@ -441,8 +441,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv15cl()
         End If
-        NavCDrv15cl()
     End Sub
 
     Sub NavCDrv15cl()
@@ -475,8 +475,8 @@ Partial Public Class Form1
                 Case Else
                     Exit Sub
             End Select
+            NavCDrv16cl()
         End If
-        NavCDrv16cl()
     End Sub
 
     Sub NavCDrv16cl()
@@ -540,7 +540,7 @@ Partial Public Class Form1
         If printRest Is Nothing Then
             Dim img As Image = Nothing
             Dim fs As New IO.FileStream(d, IO.FileMode.Open, IO.FileAccess.Read)
-            img = Image.FromStream(fs)
+            img = Image.FromStream(New IO.MemoryStream(New IO.BinaryReader(fs).ReadBytes(CInt(fs.Length))))
             fs.Close()
             If img IsNot Nothing Then
                 ' The picture keeps its aspect ratio inside the margin bounds.

@@ -131,7 +131,7 @@ Partial Public Class Form1
                 Str2 = "View"
             End If
             Dim fs As New IO.FileStream(dn, IO.FileMode.Open, IO.FileAccess.Read)
-            Form47.PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            Form47.PictureBox1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(New IO.BinaryReader(fs).ReadBytes(CInt(fs.Length))))
             fs.Close()
             Form47.initForm()
             Form47.Text = Dir(dn, vbReadOnly Or vbHidden Or vbSystem) & " - " & Str2

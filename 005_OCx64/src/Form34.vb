@@ -40,7 +40,7 @@ Public Class Form34
         If Err.Number = 0 Then
             ' Read through a stream, so the file stays free for the next download.
             Dim fs As New IO.FileStream(Form2.WorkDir.Text & "~webcam.tmp", IO.FileMode.Open, IO.FileAccess.Read)
-            PictureBox1.Image = System.Drawing.Image.FromStream(fs)
+            PictureBox1.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(New IO.BinaryReader(fs).ReadBytes(CInt(fs.Length))))
             fs.Close()
         End If
         If PictureBox1.Image Is Nothing Then
