@@ -40,6 +40,11 @@ Public Class OCx64ExtFormsTests
         Ui.CallPrivate(st, "PictureBox1_MouseDown", st, New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
         Ui.CallPrivate(st, "Form35_KeyUp", st, New KeyEventArgs(Keys.ShiftKey))
         Ui.CallPrivate(st, "PictureBox1_MouseDown", st, New MouseEventArgs(MouseButtons.Left, 1, 60, 60, 0))
+        ' A source at the left edge: where it runs past the picture, the target keeps its colour.
+        Ui.CallPrivate(st, "Form35_KeyDown", st, New KeyEventArgs(Keys.ShiftKey))
+        Ui.CallPrivate(st, "PictureBox1_MouseDown", st, New MouseEventArgs(MouseButtons.Left, 1, 2, 20, 0))
+        Ui.CallPrivate(st, "Form35_KeyUp", st, New KeyEventArgs(Keys.ShiftKey))
+        Ui.CallPrivate(st, "PictureBox1_MouseDown", st, New MouseEventArgs(MouseButtons.Left, 1, 60, 20, 0))
         Ui.CallPrivate(st, "Button6_Click", st, EventArgs.Empty)
         Ui.CallPrivate(ed, "Button2_Click", ed, EventArgs.Empty)
         ed.Hide()
@@ -47,6 +52,8 @@ Public Class OCx64ExtFormsTests
             ' The middle of the stamp is the source's colour, its edge is untouched.
             Assert.Equal(Color.Red.ToArgb(), saved.GetPixel(60, 60).ToArgb())
             Assert.Equal(Color.Blue.ToArgb(), saved.GetPixel(60, 76).ToArgb())
+            Assert.Equal(Color.Red.ToArgb(), saved.GetPixel(70, 20).ToArgb())
+            Assert.Equal(Color.Blue.ToArgb(), saved.GetPixel(50, 20).ToArgb())
         End Using
         Assert.Empty(Ui.Seen)
     End Sub

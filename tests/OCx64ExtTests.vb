@@ -237,6 +237,11 @@ Public Class OCx64ExtTests
         Ui.SetReg("Temporary", "update_helpext", "1")
         Ui.CallPrivate(f, "Timer1_Tick", f, EventArgs.Empty)
         Assert.Equal("Zweiter Text", f.RichTextBox1.Text.Trim())
+        ' Always on top, turned off, stays off at the next start.
+        Ui.CallPrivate(f, "ImmerImVordergrundToolStripMenuItem_Click", f, EventArgs.Empty)
+        Ui.SetReg("Timestamp", "helpext", "")
+        f.initForm()
+        Assert.False(f.TopMost)
         Ui.SetReg("Timestamp", "helpext", "")
     End Sub
 
@@ -310,7 +315,8 @@ Public Class OCx64ExtTests
         Ui.CloseBoxes()
         Dim d = Ui.TempDir()
         TurnedJpeg(Path.Combine(d, "p1.jpg"))
-        WriteSlideshow(Path.Combine(d, "p1.jpg"))
+        File.WriteAllText(Path.Combine(d, "p2.jpg"), "no picture")
+        WriteSlideshow(Path.Combine(d, "p1.jpg"), Path.Combine(d, "p2.jpg"))
         Ui.SetReg("Settings", "Dia_Schau_Effekt", "kein")
         Forms.Form1.startSlideshow()
         Dim f = Forms.Form42
@@ -319,6 +325,13 @@ Public Class OCx64ExtTests
             Ui.Pump(100)
         Next
         Assert.Equal(New Drawing.Size(4, 6), f.Leinwand.Image.Size)
+        ' A picture that cannot be read does not show the previous one again.
+        Ui.CallPrivate(f, "Form42_KeyDown", f, New KeyEventArgs(Keys.Right))
+        For i = 1 To 150
+            If CInt(Ui.GetField(f, "bildPos")) = 2 Then Exit For
+            Ui.Pump(100)
+        Next
+        Assert.Null(f.Leinwand.Image)
         Ui.CallPrivate(f, "Form42_KeyDown", f, New KeyEventArgs(Keys.Escape))
         Ui.Pump(1000)
         Assert.True(f.IsDisposed)
