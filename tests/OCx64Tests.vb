@@ -301,6 +301,20 @@ Public Class OCx64Tests
     End Sub
 
     <Fact>
+    Public Sub Batch_rename_in_the_second_pane_needs_a_name()
+        File.WriteAllText(Path.Combine(b, "c.txt"), "c")
+        r.Fenster.Text = "2" : f.EinlesenLokal()
+        f.ListView2.Handle.ToString()
+        For Each i As ListViewItem In f.ListView2.Items : i.Selected = i.Text = "c.txt" : Next
+        Dim dlg = OCx64.My.MyProject.Forms.Form42
+        dlg.initForm()
+        dlg.RadioButton1.Checked = True
+        Ui.CallPrivate(dlg, "Button1_Click", dlg, EventArgs.Empty)
+        Assert.Equal({"c.txt"}, Directory.GetFiles(b).Select(Function(x) Path.GetFileName(x)))
+        Assert.Equal({"Sie müssen das Feld ""Neuer Dateiname"" ausfüllen, bevor Sie fortfahren können."}, Ui.Seen)
+    End Sub
+
+    <Fact>
     Public Sub Self_diagnosis_finds_a_changed_program_file()
         Ui.SetReg("Settings", "Longer_Timeout", "9")
         Dim zip = Path.Combine(My.Application.Info.DirectoryPath, "OCx64.och") ' the last of the 22 files

@@ -210,6 +210,13 @@ Public Class OCx64ViewTests
     End Sub
 
     <Fact>
+    Public Sub Down_from_an_app_filter_without_hits_keeps_running()
+        f.ListView4.Items.Clear()
+        Ui.CallPrivate(f, "TextBox2_KeyDown", f.TextBox2, New KeyEventArgs(Keys.Down))
+        Assert.Empty(f.ListView4.Items)
+    End Sub
+
+    <Fact>
     Public Sub Convert_data_sizes_and_refuse_no_number()
         Dim res As String() = Nothing
         Dim left = -1
