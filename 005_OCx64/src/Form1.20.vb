@@ -277,11 +277,12 @@ Partial Public Class Form1
         Dim NewIsFilefolder As Integer = 0
         Dim OldIsFilefolder As Integer = 0
         If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & labelEditOld) Then OldIsFilefolder = 1
-        If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & e.Label.ToString) Then NewIsFilefolder = 1
-        If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & e.Label.ToString) Then NewIsFilefolder = 1
+        Dim caseOnly As Boolean = String.Equals(labelEditOld, e.Label.ToString, StringComparison.OrdinalIgnoreCase)
+        If Not caseOnly AndAlso My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & e.Label.ToString) Then NewIsFilefolder = 1
+        If Not caseOnly AndAlso My.Computer.FileSystem.FileExists(Form2.Location_b.Text & e.Label.ToString) Then NewIsFilefolder = 1
 
-        ' Rename runs only when no file or folder with the new name exists; otherwise the old item
-        ' stays and the message below reports the failure.
+        ' Rename runs only when no other file or folder with the new name exists; otherwise the old
+        ' item stays and the message below reports the failure.
         If NewIsFilefolder = 0 Then
             ' The item passes through the fixed name ___RENAME___TEMP; if the second step leaves
             ' it there, the next line moves it back to its old name.
@@ -290,10 +291,10 @@ Partial Public Class Form1
             If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & "___RENAME___TEMP") Or My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & "___RENAME___TEMP") Then Rename(Form2.Location_b.Text & "___RENAME___TEMP", Form2.Location_b.Text & labelEditOld)
         End If
 
-        ' Under On Error Resume Next a failed Rename raises nothing, so success is judged only by
-        ' whether the old path is gone.
+        ' Under On Error Resume Next a failed Rename raises nothing, so success is judged by
+        ' whether the old path is gone, or for a change of letter case only, by its spelling on disk.
         If OldIsFilefolder = 1 Then
-            If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & labelEditOld) Then
+            If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & labelEditOld) AndAlso (Not caseOnly OrElse oldNameOnDisk(Form2.Location_b.Text, labelEditOld)) Then
                 e.CancelEdit = True
                 If Form2.lang.Text = "1" Then
                     MsgBox("The folder could not be renamed.", vbCritical, "Rename")
@@ -302,7 +303,7 @@ Partial Public Class Form1
                 End If
             End If
         Else
-            If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & labelEditOld) Then
+            If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & labelEditOld) AndAlso (Not caseOnly OrElse oldNameOnDisk(Form2.Location_b.Text, labelEditOld)) Then
                 e.CancelEdit = True
                 If Form2.lang.Text = "1" Then
                     MsgBox("The file could not be renamed.", vbCritical, "Rename")
