@@ -117,6 +117,12 @@ Public Class OCx64FileOpsTests
         Assert.Empty(Ui.Seen)
         Assert.Equal("a.txt", File.ReadAllText(Path.Combine(b, "a.txt")))
         Assert.True(File.Exists(Path.Combine(b, "c.txt")))
+
+        ' The parent entry ".." in the selection is left out; the rest is still copied.
+        File.Delete(Path.Combine(b, "c.txt"))
+        Sel("..", "c.txt")
+        f.copyToOtherWindow()
+        Assert.True(File.Exists(Path.Combine(b, "c.txt")))
     End Sub
 
     <Fact>

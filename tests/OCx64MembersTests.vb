@@ -182,6 +182,14 @@ Public Class OCx64MembersTests
         Ui.CallPrivate(f, "PictureBox1_DoubleClick", f, EventArgs.Empty)
         Assert.True(seen.Count = 2, String.Join("|", seen) & " last=" & v)
         Assert.Equal({"bild.png - Betrachten 6", "bild.png - Betrachten 6"}, seen)
+
+        ' A .csv that another program holds locked leaves the preview at once.
+        File.WriteAllText(Path.Combine(a, "daten.csv"), "a;b;" & vbCrLf)
+        f.AufgabenVorschauToolStripMenuItem.Checked = True
+        Using lock As New FileStream(Path.Combine(a, "daten.csv"), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            f.Quickview(Path.Combine(a, "daten.csv").Replace("/", "\"), 0)
+        End Using
+        Assert.False(f.DataGridView1.Visible)
     End Sub
 
     <Fact>
