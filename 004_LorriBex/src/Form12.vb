@@ -65,18 +65,22 @@ Public Class Form12
                 Me.Refresh()
 
                 ' The old result is deleted so the wait loop below only ends once OCx64Ext.exe has
-                ' written a value for this picture; 99999 is the default while the key is absent.
+                ' written a value for this picture, or has ended; 99999 is the default while the key
+                ' is absent.
                 ' The loop spins without pumping messages, so the dialog neither repaints nor
                 ' reacts until then.
                 DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
                 SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", Form4.Sammelkorb_work.Items.Item(i).ToString)
-                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe" & " /chkorientation", vbHide)
-                Do While GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999
+                Dim helperId As Integer = 0
+                Dim helperStart As Date = Now
+                helperId = Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe""" & " /chkorientation", vbHide)
+                Do While GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999 AndAlso Not Form3.helperExited(helperId, helperStart)
 
                 Loop
                 Check_Orientation = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
 
 
+                Form4.tempField.Image = Nothing
                 Form4.tempField.Image = Image.FromFile(Replace(Form4.Sammelkorb_work.Items.Item(i).ToString, "\", IO.Path.DirectorySeparatorChar))
 
                 If Check_Orientation = 3 Then
@@ -133,7 +137,7 @@ Public Class Form12
                     Form4.tempField.Image = image
                 End If
 
-                Dim Bild As Bitmap
+                Dim Bild As Bitmap = Nothing
 
 
                 ' Option 0 keeps the size, 1 scales by a percentage, 2 fits into the box given in

@@ -219,13 +219,15 @@ Partial Public Class Form3
         ' value left from an earlier image.
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", LorriBex.Form4.Dateien.Items(ImageSelected).ToString)
-        Shell(My.Application.Info.DirectoryPath & "\" & "OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
+        Dim helperStart As Date = Now
+        Dim helperId As Integer = Shell("""" & My.Application.Info.DirectoryPath & "\" & "OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide)
 rescanloop:
         ' The default 99999 means the helper has not written its result yet, so the key is read
-        ' again until it appears.
+        ' again until it appears or the helper has ended.
         startScan = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999)
-        If startScan = 99999 Then GoTo rescanloop
+        If startScan = 99999 AndAlso Not helperExited(helperId, helperStart) Then GoTo rescanloop
         rotateresult = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
+        LorriBex.Form4.tempField.Image = LorriBex.Form4.Clear.Image.Clone
         Dim fsx As New FileStream(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, FileMode.Open, FileAccess.Read)
         LorriBex.Form4.tempField.Image = System.Drawing.Image.FromStream(fsx)
         fsx.Close()

@@ -59,8 +59,9 @@ Public Class Form5
         Dim pfad As String = Form4.Dateien.Items(pos - 1).ToString
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", pfad)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
-        Do While GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999
+        Dim helperStart As Date = Now
+        Dim helperId As Integer = Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide)
+        Do While GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) = 99999 AndAlso Not Form3.helperExited(helperId, helperStart)
         Loop
         Dim rotateresult As String = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
         Dim fs As New FileStream(pfad, FileMode.Open, FileAccess.Read)
