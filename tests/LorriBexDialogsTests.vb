@@ -280,6 +280,40 @@ Public Class LorriBexDialogsTests
     End Sub
 
     <Fact>
+    Public Sub Print_goes_on_when_the_helper_ends_unanswered_and_leaves_an_unreadable_photo_blank()
+        Farbe(d, "a.png", 40, 30, Color.Red)
+        File.WriteAllText(d & "/b.png", "kein Bild")
+        Open(d)
+        F4.Sammelkorb_work.Items.Clear()
+        Dim seiten As New List(Of Bitmap)
+        Dim vorschau As New PreviewPrintController()
+        f.PrintDocument1.PrintController = vorschau
+        Dim nachSeite As PrintEventHandler = Sub() seiten.Add(New Bitmap(vorschau.GetPreviewPageInfo()(0).Image))
+        AddHandler f.PrintDocument1.EndPrint, nachSeite
+        f.PageSetupDialog1.PageSettings = f.PrintDocument1.DefaultPageSettings
+        f.setThumbnailPrintBeginning(0)
+        ' Only a late answer, 10 s on, would end a wait that ignores the helper's end.
+        Dim fertig = False, t0 = Now
+        Dim spaet As New Threading.Thread(
+            Sub()
+                Do Until fertig
+                    If Now > t0.AddSeconds(10) AndAlso GetSetting(App, "Temporary", "Check_Orientation_res", "x") = "x" Then SaveSetting(App, "Temporary", "Check_Orientation_res", "0")
+                    Threading.Thread.Sleep(20)
+                Loop
+            End Sub) With {.IsBackground = True}
+        spaet.Start()
+        Try
+            Assert.Equal("/chkorientation" & vbLf & "/chkorientation", Logged("OCx64Ext.exe", Sub() f.PrintDocument1.Print()))
+        Finally
+            fertig = True
+            RemoveHandler f.PrintDocument1.EndPrint, nachSeite
+            f.PrintDocument1.PrintController = New StandardPrintController()
+        End Try
+        Assert.InRange((Now - t0).TotalSeconds, 0, 5)
+        Assert.Equal(1, Kacheln(seiten(0)))
+    End Sub
+
+    <Fact>
     Public Sub Display_filter_by_type_and_date_and_off_again()
         Photos(d, "a.png", "b.jpg", "alt.jpg")
         File.SetLastWriteTime(d & "/alt.jpg", Now.AddDays(-5))
