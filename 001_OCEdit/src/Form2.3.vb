@@ -245,9 +245,9 @@ Partial Public Class Form2
                 If isViewOnly = 1 Then
                     ' In view-only mode "/v" is appended directly after the file name on the new
                     ' instance's command line.
-                    Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & OpenFileDialog1.FileName & "/v", vbNormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & OpenFileDialog1.FileName & "/v", vbNormalFocus)
                 Else
-                    Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & OpenFileDialog1.FileName, vbNormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & OpenFileDialog1.FileName, vbNormalFocus)
                 End If
 
             End If

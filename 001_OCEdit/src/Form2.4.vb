@@ -446,7 +446,7 @@ Partial Public Class Form2
         hideMenus()
         ' "New" starts a separate OCEdit.exe from the program folder rather than clearing this
         ' document. Shell returns without waiting.
-        Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe""", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 
@@ -527,7 +527,7 @@ Partial Public Class Form2
         On Error Resume Next
         Cursor = Cursors.WaitCursor
         hideMenus()
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /ascii", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /ascii", AppWinStyle.NormalFocus)
         ' Because of On Error Resume Next, the cursor is reset even when the launch fails.
         Cursor = Cursors.Arrow
 
@@ -539,7 +539,7 @@ Partial Public Class Form2
         On Error Resume Next
         Cursor = Cursors.WaitCursor
         hideMenus()
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /textbausteine", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /textbausteine", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 

@@ -29,7 +29,7 @@ Partial Public Class Form2
             Dim orientation As String
             DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
             SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", OpenFileDialog1.FileName)
-            Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide)
             ' Milliseconds since a fixed date. Only the difference from the loop's own reading
             ' matters, so any fixed date works.
             Dim time_start As Double = System.DateTime.UtcNow.Subtract(New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds
@@ -119,7 +119,7 @@ Partial Public Class Form2
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         Call hideMenus()
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /eclp", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /eclp", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -127,7 +127,7 @@ Partial Public Class Form2
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         Call hideMenus()
-        Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe 44", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe"" 44", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -284,7 +284,7 @@ Partial Public Class Form2
         ' The parameter must be in the registry before the helper starts, because the helper is
         ' launched without waiting for it.
         SaveSetting("Operation Center x64 Platform", "Temporary", "md5_param", CStr(3))
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /md5", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /md5", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

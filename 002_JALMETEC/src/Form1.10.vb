@@ -82,7 +82,7 @@ Partial Public Class Form1
             Err.Clear()
             ' Shell returns once the process starts, so the cursor resets right away, not when
             ' extraction ends. Under On Error Resume Next, a missing executable leaves no message.
-            Shell(My.Application.Info.DirectoryPath & "\OCCmpr.exe /unzip", vbNormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCCmpr.exe"" /unzip", vbNormalFocus)
             Me.Cursor = Cursors.Arrow
 
         End If

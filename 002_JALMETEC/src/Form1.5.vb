@@ -14,10 +14,10 @@ Partial Public Class Form1
         If startExtSignalTimer + 7000 < (Date.UtcNow() - #1/1/2016#).TotalMilliseconds Then
             ' Only 1 (hit) and 0 (error) start the helper; other values do nothing.
             If p = 1 Then 'Treffer gefunden
-                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /msge", vbHide, False)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /msge", vbHide, False)
             End If
             If p = 0 Then 'Fehler!
-                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /msgf", vbHide, False)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /msgf", vbHide, False)
             End If
         End If
     End Sub

@@ -445,9 +445,9 @@ Partial Public Class Form1
         ' explorer.exe, which uses the file's associated program.
         If GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1) = 1 Then
             If gfxedit = 1 Then
-                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /peditor" & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /peditor" & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             Else
-                Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             End If
         Else
             Shell("explorer.exe " & Chr(34) & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & Chr(34), AppWinStyle.NormalFocus)

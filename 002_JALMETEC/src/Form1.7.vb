@@ -85,7 +85,7 @@ Partial Public Class Form1
             End If
             ' Files that are not pictures go to OCEdit.exe in the application folder. Shell
             ' returns without waiting for the editor to close.
-            Call Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & "" & "/v", AppWinStyle.NormalFocus, False)
+            Call Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & Form3.locationLocal.Text & ListView1.SelectedItems(0).Text & "" & "/v", AppWinStyle.NormalFocus, False)
         End If
 
     End Sub
@@ -306,7 +306,7 @@ Partial Public Class Form1
         ' The wait cursor shows only while ochelp.exe is started. Shell returns once the process
         ' is launched, and style 1 is a normal window with focus.
         Me.Cursor = Cursors.WaitCursor
-        retValue = Shell(My.Application.Info.DirectoryPath & "\ochelp.exe 10", 1)
+        retValue = Shell("""" & My.Application.Info.DirectoryPath & "\ochelp.exe"" 10", 1)
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -283,7 +283,7 @@ Partial Public Class Form1
         On Error Resume Next
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         ' This starts OCEdit.exe from the program folder with no file argument.
-        Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe""", AppWinStyle.NormalFocus)
         Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Sub
 

@@ -523,7 +523,7 @@ Public Class Form1
         Me.Cursor = Cursors.WaitCursor
         SaveSetting("Operation Center x64 Platform", "Temporary", "HelpExt", RichTextBox1.Rtf)
         SaveSetting("Operation Center x64 Platform", "Temporary", "update_helpext", 1)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /helpext", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /helpext", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -563,7 +563,7 @@ Public Class Form1
         Me.Cursor = Cursors.WaitCursor
         SaveSetting("Operation Center x64 Platform", "Temporary", "HelpExt", RichTextBox1.Rtf)
         SaveSetting("Operation Center x64 Platform", "Temporary", "update_helpext", 1)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /helpext", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /helpext", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

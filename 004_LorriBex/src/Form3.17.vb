@@ -285,7 +285,7 @@ two:    If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
         Cursor = Cursors.WaitCursor
         ' With no stored setting, the default of 1 selects the built-in editor.
         If GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1) = 1 Then
-            Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /peditor" & fileToEdit, AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /peditor" & fileToEdit, AppWinStyle.NormalFocus)
         Else
             ' The quotes keep a path containing spaces as a single argument.
             Shell("explorer.exe " & Chr(34) & fileToEdit & Chr(34), AppWinStyle.NormalFocus)

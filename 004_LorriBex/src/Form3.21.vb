@@ -205,7 +205,7 @@ Partial Public Class Form3
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe 50", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe"" 50", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -336,7 +336,7 @@ Partial Public Class Form3
         ' launches.
         FileClose(2)
 
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /slideshow", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /slideshow", AppWinStyle.NormalFocus)
         ' Shell returns without waiting for the started program, so the wait cursor only covers
         ' the launch.
         Me.Cursor = Cursors.Arrow

@@ -78,7 +78,7 @@ Partial Public Class Form3
             SaveSetting("Operation Center x64 Platform", "Settings", "ZIP_Pfad", SaveFileDialog1.FileName)
             ' Shell returns without waiting, so packing is still running when the cursor resets
             ' below.
-            Shell(My.Application.Info.DirectoryPath & "\OCCmpr.exe /zip", vbNormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCCmpr.exe"" /zip", vbNormalFocus)
 
             Me.Cursor = Cursors.Arrow
 20:         If ErrNum = 1 Then

@@ -40,7 +40,7 @@ Partial Public Class Form3
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", Path)
 
-        Shell(My.Application.Info.DirectoryPath.ToString & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide, False)
+        Shell("""" & My.Application.Info.DirectoryPath.ToString & "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide, False)
 
         Dim systemTime As Date = DateTime.UtcNow()
         ' Only differences between such values are used, so the fixed start date just serves as a
@@ -133,7 +133,7 @@ Partial Public Class Form3
 
         Form4.tempField.Image = Form4.Clear.Image.Clone
         ' The helper is started with /wallpaper only after the PNG has been written.
-        Shell(My.Application.Info.DirectoryPath.ToString & "\OCx64Ext.exe /wallpaper", AppWinStyle.NormalFocus, False)
+        Shell("""" & My.Application.Info.DirectoryPath.ToString & "\OCx64Ext.exe"" /wallpaper", AppWinStyle.NormalFocus, False)
 
         Me.Cursor = Cursors.Arrow
 

@@ -484,7 +484,7 @@ bypass_quickview:
                 DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
 
                 SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", dn)
-                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide, False)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide, False)
                 ' Milliseconds since a fixed date serve only as a clock; only the difference from
                 ' this start value matters.
                 Dim startTimeout2 As Double = (Date.UtcNow - New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds
@@ -760,7 +760,7 @@ csvOpenFailed:
             ' 1 continues, 0 gives up, and the default 99 means no answer yet. After 5000 ms
             ' without an answer it gives up as well.
             DeleteSetting("Operation Center x64 Platform", "Temporary", ".net452")
-            Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /dotnet452", AppWinStyle.Hide, False)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /dotnet452", AppWinStyle.Hide, False)
             Dim startTimeout2 As Double = (Date.UtcNow - New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds
 waitDotNet:
             If GetSetting("Operation Center x64 Platform", "Temporary", ".net452", CStr(99)) = 0 Then GoTo 40
@@ -772,7 +772,7 @@ dotNetReady:
             ' value. "no" means failure. An empty or missing value means the text is ready in
             ' ~preview.tmp under Form2.WorkDir. The same 5000 ms limit applies, timed afresh.
             SaveSetting("Operation Center x64 Platform", "Temporary", "xmldoc_preview", dn)
-            Shell(My.Application.Info.DirectoryPath & "\OCPreviewExt.exe /xmldoc_preview", AppWinStyle.Hide, False)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCPreviewExt.exe"" /xmldoc_preview", AppWinStyle.Hide, False)
             startTimeout2 = (Date.UtcNow - New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds
 waitPreview:
             If GetSetting("Operation Center x64 Platform", "Temporary", "xmldoc_preview", "") = "" Then GoTo previewReady

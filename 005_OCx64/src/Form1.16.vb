@@ -242,7 +242,7 @@ nochmal:
             SaveSetting("Operation Center x64 Platform", "Temporary", "ZIP_Destination", targetFile)
 
             Err.Clear()
-            Shell(My.Application.Info.DirectoryPath & "\OCCmpr.exe /unzip", 1)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCCmpr.exe"" /unzip", 1)
 
             Me.Cursor = Cursors.Arrow
         End If

@@ -548,8 +548,8 @@ Partial Public Class Form1
         ' Signals are held back for 7000 ms (7 s) after startExtSignals. p = 1 and p = 0 choose
         ' the two signals, and any other value plays none.
         If (startExtSignalTimer + 7000) < (Date.UtcNow - New Date(2016, 1, 1, 0, 0, 0)).TotalMilliseconds Then
-            If p = 1 Then Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /msge", AppWinStyle.Hide)
-            If p = 0 Then Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /msgf", AppWinStyle.Hide)
+            If p = 1 Then Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /msge", AppWinStyle.Hide)
+            If p = 0 Then Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /msgf", AppWinStyle.Hide)
         End If
     End Sub
 

@@ -282,7 +282,7 @@ Partial Public Class Form1
   End If
   ' The active pane's folder is saved for JALMETEC.exe before it starts, and the address is passed as
   ' its argument.
-  Call Shell(My.Application.Info.DirectoryPath & "\JALMETEC.exe " & ToolStripTextBox1.Text.ToString, vbNormalFocus)
+  Call Shell("""" & My.Application.Info.DirectoryPath & "\JALMETEC.exe"" " & ToolStripTextBox1.Text.ToString, vbNormalFocus)
   Me.Cursor=Cursors.Arrow
   Exit Sub
  End If

@@ -52,9 +52,9 @@ Partial Public Class Form1
 
                 ' Picture types go to the picture editor. All other files go to the text editor.
                 If passOn = 1 Then
-                    Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /peditor" & Form2.Location_b.Text & ListView2.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /peditor" & Form2.Location_b.Text & ListView2.SelectedItems(0).Text, AppWinStyle.NormalFocus)
                 Else
-                    Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & Form2.Location_b.Text & ListView2.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & Form2.Location_b.Text & ListView2.SelectedItems(0).Text, AppWinStyle.NormalFocus)
                 End If
             Else
                 Shell("explorer.exe " & Chr(34) & Form2.Location_b.Text & ListView2.SelectedItems(0).Text & Chr(34), AppWinStyle.NormalFocus)
@@ -95,9 +95,9 @@ Partial Public Class Form1
 
             If GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1) = 1 Then
                 If passOn = 1 Then
-                    Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /peditor" & Form2.Location.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /peditor" & Form2.Location.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
                 Else
-                    Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & Form2.Location.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & Form2.Location.Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
                 End If
             Else
                 Shell("explorer.exe " & Chr(34) & Form2.Location.Text & ListView1.SelectedItems(0).Text & Chr(34), AppWinStyle.NormalFocus)
@@ -124,7 +124,7 @@ Partial Public Class Form1
         Next
 
         If imageType = 2 Then
-            Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & dn & "/v", AppWinStyle.NormalFocus, False, -1)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & dn & "/v", AppWinStyle.NormalFocus, False, -1)
         Else
             Dim Str2 = "Betrachten"
             If Form2.lang.Text = "1" Then

@@ -91,9 +91,9 @@ Partial Public Class Form1
                 End If
             End If
             If Form2.Fenster.Text = "2" Then
-                Shell(My.Application.Info.DirectoryPath + "\LorriBex.exe " + Form2.Location_b.Text, 1)
+                Shell("""" + My.Application.Info.DirectoryPath + "\LorriBex.exe"" " + Form2.Location_b.Text, 1)
             Else
-                Shell(My.Application.Info.DirectoryPath + "\LorriBex.exe " + Form2.Location.Text, 1)
+                Shell("""" + My.Application.Info.DirectoryPath + "\LorriBex.exe"" " + Form2.Location.Text, 1)
             End If
             Me.Cursor = Cursors.Arrow
         End If
@@ -139,7 +139,7 @@ Partial Public Class Form1
             ' read as the answer for this image.
             DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
             SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", tmpImg)
-            Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /chkorientation", 0)
+            Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /chkorientation", 0)
             'wait for result
             Dim currentTime As Double = (DateTime.UtcNow - New DateTime(2016, 1, 1, 0, 0, 0)).TotalMilliseconds
             ' Waits until the helper writes a result or 5000 ms have passed. 99999 is the default
@@ -233,7 +233,7 @@ Partial Public Class Form1
             ' Resets the shared preview to the blank image once the wallpaper is saved.
             Form2.TempField.Image.Dispose()
             Form2.TempField.Image = Form2.Clear.Image.Clone
-            Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /wallpaper", 1)
+            Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /wallpaper", 1)
             Me.Cursor = Cursors.Arrow
         End If
     End Sub

@@ -306,7 +306,7 @@ Partial Public Class Form1
             SaveSetting("Operation Center x64 Platform", "Settings", "LastDirectory_FTP", Form2.Location.Text)
         End If
 
-        Shell(My.Application.Info.DirectoryPath & "\JALMETEC.exe", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\JALMETEC.exe""", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
     Public Sub ZIPArchivToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ZIPArchivToolStripMenuItem.Click

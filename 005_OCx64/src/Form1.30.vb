@@ -368,7 +368,7 @@ Partial Public Class Form1
         ' The list file is closed before the helper is started with /slideshow, so its contents
         ' are complete on disk.
         FileClose(2)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /slideshow", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /slideshow", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -417,7 +417,7 @@ Partial Public Class Form1
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
         checkHideMenu()
-        Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe""", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

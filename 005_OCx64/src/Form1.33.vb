@@ -78,7 +78,7 @@ Partial Public Class Form1
             If jdtii = 1 Then
                 If GetSetting("Operation Center x64 Platform", "boot", "fingerprint", "") = "2222000161514" Then
                     SaveSetting("Operation Center x64 Platform", "Boot", "$$$", "6400000008020400000000000103a_00000000ccccc813000000000007800")
-                    Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /restart", AppWinStyle.NormalFocus)
+                    Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /restart", AppWinStyle.NormalFocus)
                     Application.Exit()
                     Exit Sub
                 End If

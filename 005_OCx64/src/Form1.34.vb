@@ -419,7 +419,7 @@ checkHideMenu()
 Me.Cursor = Cursors.WaitCursor
 ' The helper is expected next to this program's executable; the switch after the name picks which
 ' tool it opens.
-Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /datenrettung", vbNormalFocus)
+Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /datenrettung", vbNormalFocus)
 ' On Error Resume Next lets this line run even when Shell fails, so the cursor is reset.
 Me.Cursor = Cursors.Arrow
 End Sub
@@ -433,21 +433,21 @@ End Sub
 On Error Resume Next
 checkHideMenu()
 Me.Cursor = Cursors.WaitCursor
-Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /download", vbNormalFocus)
+Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /download", vbNormalFocus)
 Me.Cursor = Cursors.Arrow
 End Sub
     Private Sub AudioAufzeichnenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AudioAufzeichnenToolStripMenuItem.Click
 On Error Resume Next
 checkHideMenu()
 Me.Cursor = Cursors.WaitCursor
-Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /audiorec", vbNormalFocus)
+Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /audiorec", vbNormalFocus)
 Me.Cursor = Cursors.Arrow
 End Sub
     Private Sub ScreenCaptureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScreenCaptureToolStripMenuItem.Click
 On Error Resume Next
 checkHideMenu()
 Me.Cursor = Cursors.WaitCursor
-Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /capture", vbNormalFocus)
+Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /capture", vbNormalFocus)
 Me.Cursor = Cursors.Arrow
 End Sub
     Private Sub ProgrammDeinstallierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgrammDeinstallierenToolStripMenuItem.Click
@@ -470,7 +470,7 @@ On Error Resume Next
 Me.Cursor = Cursors.WaitCursor
 checkHideMenu()
 ' Started without a file argument, so the editor opens empty.
-Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe", vbNormalFocus)
+Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe""", vbNormalFocus)
 Me.Cursor = Cursors.Arrow
 
 End Sub

@@ -101,7 +101,7 @@ Partial Public Class Form1
             ' printimg. Both settings must be written before Shell starts it.
             SaveSetting("Operation Center x64 Platform", "Temporary", "md5_param", 4)
             SaveSetting("Operation Center x64 Platform", "Temporary", "printimg", printfile)
-            Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe" & " /md5", AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe""" & " /md5", AppWinStyle.NormalFocus)
             Exit Sub
         End If
 
@@ -160,7 +160,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         SaveSetting("Operation Center x64 Platform", "Temporary", "md5_param", 3)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe" & " /md5", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe""" & " /md5", AppWinStyle.NormalFocus)
 
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class Form1
         Form2.printFileList.SaveFile(Form2.WorkDir.Text & "~print.rtf", RichTextBoxStreamType.RichText)
 
         SaveSetting("Operation Center x64 Platform", "Temporary", "md5_param", 3)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe" & " /md5", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe""" & " /md5", AppWinStyle.NormalFocus)
 
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class Form1
     Public Sub SucheInBeschreibungen()
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe " & "/search1", AppWinStyle.NormalFocus, False, -1)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" " & "/search1", AppWinStyle.NormalFocus, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -34,7 +34,7 @@ Partial Public Class Form1
     Public Sub SucheAnwendungen()
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe " & "/search2", AppWinStyle.NormalFocus, False, -1)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" " & "/search2", AppWinStyle.NormalFocus, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -188,7 +188,7 @@ Partial Public Class Form1
     Public Sub restartApp()
         On Error Resume Next
         isRestarting = 1
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe " & "/restart", AppWinStyle.NormalFocus, False, -1)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" " & "/restart", AppWinStyle.NormalFocus, False, -1)
         Application.Exit()
         End
     End Sub
@@ -230,7 +230,7 @@ Partial Public Class Form1
     Public Sub NormaleSuche()
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe " & "/search0", AppWinStyle.NormalFocus, False, -1)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" " & "/search0", AppWinStyle.NormalFocus, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -238,7 +238,7 @@ Partial Public Class Form1
     Public Sub SucheMitIndexierung()
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe " & "/search3", AppWinStyle.NormalFocus, False, -1)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" " & "/search3", AppWinStyle.NormalFocus, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -317,7 +317,7 @@ Partial Public Class Form1
         On Error Resume Next
         checkHideMenu()
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe " & "/color", AppWinStyle.NormalFocus, False, -1)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" " & "/color", AppWinStyle.NormalFocus, False, -1)
         Me.Cursor = Cursors.Arrow
     End Sub
 

@@ -582,11 +582,11 @@ gefunden:
 
         If Form2.Fenster.Text = "2" Then
 
-            Shell(My.Application.Info.DirectoryPath & "\LorriBex.exe " & Form2.Location_b.Text, AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\LorriBex.exe"" " & Form2.Location_b.Text, AppWinStyle.NormalFocus)
 
         Else
 
-            Shell(My.Application.Info.DirectoryPath & "\LorriBex.exe " & Form2.Location.Text, AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\LorriBex.exe"" " & Form2.Location.Text, AppWinStyle.NormalFocus)
 
         End If
 
@@ -616,7 +616,7 @@ gefunden:
 
         Me.Cursor = Cursors.WaitCursor
 
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /feedback", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /feedback", AppWinStyle.NormalFocus)
 
         Me.Cursor = Cursors.Arrow
     End Sub

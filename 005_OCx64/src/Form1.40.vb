@@ -290,7 +290,7 @@ Partial Public Class Form1
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
         ' With Wait set to False, Shell returns at once, so the wait cursor shows only while the
         ' helper is being launched. OCx64Ext.exe must sit in the application directory.
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /power", AppWinStyle.MinimizedFocus, False)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /power", AppWinStyle.MinimizedFocus, False)
         Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
@@ -394,7 +394,7 @@ Partial Public Class Form1
         On Error Resume Next
         checkHideMenu()
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /website", AppWinStyle.NormalFocus, False)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /website", AppWinStyle.NormalFocus, False)
         Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 

@@ -198,7 +198,7 @@ Partial Public Class Form1
         ' Visual Basic settings key for "Operation Center x64 Platform".
         SaveSetting("Operation Center x64 Platform", "Settings", "Feedback_Reminder", 0)
         Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /feedback", AppWinStyle.NormalFocus)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /feedback", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 
@@ -213,7 +213,7 @@ Partial Public Class Form1
         End If
         ' Launched at once with the drive letter glued to the switch. For example, "D:\" gives
         ' "/checkdriveD".
-        Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /checkdrive" + stuff, AppWinStyle.NormalFocus)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /checkdrive" + stuff, AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 

@@ -205,9 +205,9 @@ Partial Public Class Form25
         Cursor = Cursors.WaitCursor
         If Form2.lang.Text = "1" Then
             ' English help gets the "EN" suffix on the same argument.
-            Shell(My.Application.Info.DirectoryPath + "\OCHelp.exe 40EN", AppWinStyle.NormalFocus)
+            Shell("""" + My.Application.Info.DirectoryPath + "\OCHelp.exe"" 40EN", AppWinStyle.NormalFocus)
         Else
-            Shell(My.Application.Info.DirectoryPath + "\OCHelp.exe 40", AppWinStyle.NormalFocus)
+            Shell("""" + My.Application.Info.DirectoryPath + "\OCHelp.exe"" 40", AppWinStyle.NormalFocus)
         End If
         Cursor = Cursors.Arrow
     End Sub
@@ -466,7 +466,7 @@ Partial Public Class Form25
         End If
         ' The autostart tool is launched even after the warning.
         Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath + "\OCSZ.exe", AppWinStyle.NormalFocus)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OCSZ.exe""", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 

@@ -73,7 +73,7 @@ Partial Public Class Form25
                 End If
                 ' /resetall also clears the license, chosen by CheckBox7. Shell does not wait for
                 ' the helper to finish.
-                Shell(My.Application.Info.DirectoryPath + "\OCFix.exe /resetall", AppWinStyle.NormalFocus, False)
+                Shell("""" + My.Application.Info.DirectoryPath + "\OCFix.exe"" /resetall", AppWinStyle.NormalFocus, False)
             End If
         Else
             If Form2.lang.Text = "1" Then
@@ -88,7 +88,7 @@ Partial Public Class Form25
                     MsgBox("Operation Center wird jetzt neu gestartet. Bitte speichern Sie Ihre Arbeit bevor Sie fortfahren, falls der Editor geöffnet sein sollte.", MsgBoxStyle.Exclamation, "Grundeinstellungen wiederherstellen")
                 End If
                 ' /reset leaves the license in place.
-                Shell(My.Application.Info.DirectoryPath + "\OCFix.exe /reset", AppWinStyle.NormalFocus, False)
+                Shell("""" + My.Application.Info.DirectoryPath + "\OCFix.exe"" /reset", AppWinStyle.NormalFocus, False)
             End If
         End If
     End Sub

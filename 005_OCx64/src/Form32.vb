@@ -85,7 +85,7 @@ Public Class Form32
             ' in Form47.
             If imageType = 2 Then
                 Dim I As Integer
-                I = Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & OpenFileDialog1.FileName & "/v", AppWinStyle.NormalFocus, False, -1)
+                I = Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & OpenFileDialog1.FileName & "/v", AppWinStyle.NormalFocus, False, -1)
             Else
                 Dim Str2 = "Betrachten"
                 If Form2.lang.Text = "1" Then
@@ -358,7 +358,7 @@ Public Class Form32
         On Error Resume Next
         Cursor = Cursors.WaitCursor
         Dim I As Integer
-        I = Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe 65", AppWinStyle.NormalFocus, False, -1)
+        I = Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe"" 65", AppWinStyle.NormalFocus, False, -1)
         Cursor = Cursors.Arrow
     End Sub
 

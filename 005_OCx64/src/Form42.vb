@@ -230,7 +230,7 @@ Public Class Form42
     Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath + "\OCHelp.exe 32", AppWinStyle.NormalFocus)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OCHelp.exe"" 32", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

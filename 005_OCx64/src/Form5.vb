@@ -77,7 +77,7 @@ Public Class Form5
 
         ' The packer reads the archive path from Settings\ZIP_Pfad and the files from User\ZIP\.
         If modus = 2 And abbruch = 0 And fehler = 0 Then
-            Shell(My.Application.Info.DirectoryPath & "\OCCmpr.exe /zip", AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCCmpr.exe"" /zip", AppWinStyle.NormalFocus)
         End If
         If abbruch = 1 Then
             If Form2.lang.Text = "1" Then

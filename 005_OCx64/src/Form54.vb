@@ -19,7 +19,7 @@ Public Class Form54
         On Error Resume Next
         Form1.unsetLater()
         ' OCSZ.exe has to sit in the application directory. Shell returns without waiting for it.
-        Shell(My.Application.Info.DirectoryPath & "\OCSZ.exe", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCSZ.exe""", AppWinStyle.NormalFocus)
         Me.Close()
     End Sub
 

@@ -277,9 +277,9 @@ Public Class Form9
                 If Form2.lang.Text = "1" Then
                     ' The EN argument is passed only when the language setting is "1"; any other
                     ' value gets the plain argument.
-                    Call Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe 59EN", vbNormalFocus)
+                    Call Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe"" 59EN", vbNormalFocus)
                 Else
-                    Call Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe 59", vbNormalFocus)
+                    Call Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe"" 59", vbNormalFocus)
                 End If
                 Me.Cursor = Cursors.Arrow
             End If

@@ -112,7 +112,7 @@ Partial Public Class Form1
             Threading.Thread.Sleep(200)
         Loop
         Err.Clear()
-        Shell(My.Application.Info.DirectoryPath & "\OCx64.exe", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64.exe""", AppWinStyle.NormalFocus)
         If Err.Number <> 0 Then
             If lang.Text = "1" Then
                 MsgBox("Operation Center could not be started.", MsgBoxStyle.Critical, "Operation Center")

@@ -603,9 +603,9 @@ Public Class Form16
         Me.Cursor = Cursors.WaitCursor
 
         If (Form1.lang.Text = "1") Then
-            Shell(My.Application.Info.DirectoryPath + "\" + "ochelp.exe 17EN", vbNormalFocus)
+            Shell("""" + My.Application.Info.DirectoryPath + "\" + "ochelp.exe"" 17EN", vbNormalFocus)
         Else
-            Shell(My.Application.Info.DirectoryPath + "\" + "ochelp.exe 17", vbNormalFocus)
+            Shell("""" + My.Application.Info.DirectoryPath + "\" + "ochelp.exe"" 17", vbNormalFocus)
         End If
 
         Me.Cursor = Cursors.Arrow

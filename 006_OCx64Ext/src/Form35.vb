@@ -369,7 +369,7 @@ Public Class Form35
         Cursor = Cursors.WaitCursor
         Dim DirString As String
         DirString = My.Application.Info.DirectoryPath
-        Shell(DirString & "\ochelp.exe 21", AppWinStyle.NormalFocus)
+        Shell("""" & DirString & "\ochelp.exe"" 21", AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 

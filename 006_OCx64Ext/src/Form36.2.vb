@@ -40,7 +40,7 @@ Partial Public Class Form36
             Form2.ShowDialog()
         Else
             Me.Cursor = Cursors.WaitCursor
-            Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text & "/v", AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text & "/v", AppWinStyle.NormalFocus)
             Me.Cursor = Cursors.Arrow
         End If
     End Sub
@@ -69,9 +69,9 @@ Partial Public Class Form36
         ' setting has been changed. Otherwise Explorer opens the file with its associated program.
         If CDbl(GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1)) = 1 Then
             If typeBild = 1 Then
-                Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /peditor" & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /peditor" & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             Else
-                Shell(My.Application.Info.DirectoryPath & "\OCEdit.exe " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell("""" & My.Application.Info.DirectoryPath & "\OCEdit.exe"" " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             End If
         Else
             Shell("explorer.exe " & Chr(34) & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text & Chr(34), AppWinStyle.NormalFocus)
@@ -82,7 +82,7 @@ Partial Public Class Form36
     Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\OCHelp.exe 47", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCHelp.exe"" 47", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

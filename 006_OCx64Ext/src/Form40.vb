@@ -372,7 +372,7 @@ Public Class Form40
             End If
             Timer1.Enabled = False
             DeleteSetting("Operation Center x64 Platform", "Timestamp", "website")
-            Shell(My.Application.Info.DirectoryPath + "\OCx64Ext.exe /website", AppWinStyle.NormalFocus)
+            Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /website", AppWinStyle.NormalFocus)
             Application.Exit()
             Exit Sub
         End If
@@ -929,7 +929,7 @@ Public Class Form40
     Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath + "\OCHelp.exe 58", AppWinStyle.NormalFocus)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OCHelp.exe"" 58", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 

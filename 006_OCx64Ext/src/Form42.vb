@@ -66,7 +66,7 @@ Public Class Form42
 
         ' The helper reads the file path from Check_Orientation_of and answers in
         ' Check_Orientation_res.
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide)
 
 checkOrientationResult:
 

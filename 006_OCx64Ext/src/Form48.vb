@@ -136,7 +136,7 @@ Public Class Form48
 		End If
 		If e.KeyCode = Keys.F1 Then
 			Me.Cursor = Cursors.WaitCursor
-			Shell(My.Application.Info.DirectoryPath + "\ochelp.exe", AppWinStyle.NormalFocus)
+			Shell("""" + My.Application.Info.DirectoryPath + "\ochelp.exe""", AppWinStyle.NormalFocus)
 			Me.Cursor = Cursors.Arrow
 		End If
 	End Sub

@@ -373,7 +373,7 @@ Public Class Form51
     Private Sub HilfeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
         On Error Resume Next
         Me.Cursor = Cursors.WaitCursor
-        Shell(My.Application.Info.DirectoryPath & "\" & "OCHelp.exe 46", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\" & "OCHelp.exe"" 46", AppWinStyle.NormalFocus)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -433,7 +433,7 @@ Public Class Form51
         Else
 
             Me.Cursor = Cursors.WaitCursor
-            Shell(My.Application.Info.DirectoryPath & "\" & "OCEdit.exe " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text & "/v", AppWinStyle.NormalFocus)
+            Shell("""" & My.Application.Info.DirectoryPath & "\" & "OCEdit.exe"" " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text & "/v", AppWinStyle.NormalFocus)
             Me.Cursor = Cursors.Arrow
 
         End If
@@ -466,9 +466,9 @@ Public Class Form51
         If GetSetting("Operation Center x64 Platform", "Settings", "Internal_Editor", 1) = 1 Then
 
             If pic = True Then
-                Shell(My.Application.Info.DirectoryPath & "\" & "OCx64Ext.exe /peditor" & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell("""" & My.Application.Info.DirectoryPath & "\" & "OCx64Ext.exe"" /peditor" & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             Else
-                Shell(My.Application.Info.DirectoryPath & "\" & "OCEdit.exe " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
+                Shell("""" & My.Application.Info.DirectoryPath & "\" & "OCEdit.exe"" " & ListView1.SelectedItems(0).SubItems(1).Text & ListView1.SelectedItems(0).Text, AppWinStyle.NormalFocus)
             End If
 
         Else

@@ -18,7 +18,7 @@ Public Class Form56
         On Error Resume Next
         Timer1.Enabled = False
 
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /slideshow_fireeffect", AppWinStyle.NormalFocus)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /slideshow_fireeffect", AppWinStyle.NormalFocus)
         ' Waits until the effect process sets its start flag. The flag is then deleted so the next
         ' start waits again.
         Do
@@ -92,7 +92,7 @@ Public Class Form56
         ' 99999 means the helper has not answered yet.
         DeleteSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res")
         SaveSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_of", bfile)
-        Shell(My.Application.Info.DirectoryPath & "\OCx64Ext.exe /chkorientation", AppWinStyle.Hide)
+        Shell("""" & My.Application.Info.DirectoryPath & "\OCx64Ext.exe"" /chkorientation", AppWinStyle.Hide)
         Do
         Loop Until GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 99999) <> 99999
         image_rot = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
