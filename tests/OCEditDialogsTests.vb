@@ -1,4 +1,4 @@
-''' <summary>OCEdit (issue 4): each dialog, opened from its menu in a running editor, changes the document; Cancel leaves it.</summary>
+''' <summary>OCEdit: each dialog, opened from its menu in a running editor, changes the document; Cancel leaves it.</summary>
 <Collection("UI")>
 Public Class OCEditDialogsTests
     Private Shared ReadOnly Forms As OCEdit.My.MyProject.MyForms = OCEdit.My.MyProject.Forms

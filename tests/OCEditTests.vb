@@ -94,7 +94,7 @@ Friend Module OCEditUi
     End Function
 End Module
 
-''' <summary>OCEdit (issue 3): start, open, save, edit, search, text tools, view, CSV table and hand-offs.</summary>
+''' <summary>OCEdit: start, open, save, edit, search, text tools, view, CSV table and hand-offs.</summary>
 <Collection("UI")>
 Public Class OCEditTests
 
