@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.FileIO.FileSystem
 Imports System.IO
 Imports System.Threading
-Imports ZipFiles
+Imports System.IO.Compression
 Imports System.Security.Permissions
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Text
