@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Drawing.Printing
 Imports OCx64Ext.My.MyProject
 
-''' <summary>OCx64Ext: the switches other programs call that had no code.</summary>
+''' <summary>OCx64Ext: the switches other programs call.</summary>
 <Collection("UI")>
 Public Class OCx64ExtSwitchesTests
 

@@ -271,7 +271,7 @@ Public Class OCx64MembersTests
         Dim e1 = Page(p1)
         Ui.CallPrivate(f, "PrintDocument1_PrintPage", f.PrintDocument1, e1)
         Assert.True(e1.HasMorePages)
-        Dim e2 = Page(p2)
+        Dim e2 As Drawing.Printing.PrintPageEventArgs
         Dim pages = 1
         Do
             e2 = Page(p2)

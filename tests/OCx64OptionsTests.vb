@@ -248,7 +248,7 @@ Public Class OCx64OptionsTests
                                Next
                            End Sub
         t.Start()
-        Ui.CallPrivate(f, "LinkLabel4_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+        Ui.CallPrivate(f, "LinkLabel4_LinkClicked", f, Left)
         Assert.Equal(exe, f.TextBox1.Text)
         f.Apply()
         Assert.Equal(exe, GetSetting("Operation Center x64 Platform", "Settings", "Individual_Editor"))
