@@ -333,18 +333,18 @@ Partial Public Class Form2
                 End If
                 Exit Do
             End If
-            Dim wbx
+            Dim antwort
             If Form3.lang.Text = "1" Then
-                wbx = MsgBox("Do you want to replace this appearance?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Replace")
+                antwort = MsgBox("Do you want to replace this appearance?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Replace")
             Else
-                wbx = MsgBox("Möchten Sie dieses Vorkommen ersetzen?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Ersetzen")
+                antwort = MsgBox("Möchten Sie dieses Vorkommen ersetzen?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Ersetzen")
             End If
             ' After Yes the match is replaced. After No the match stays selected, so the next pass
             ' starts one character past its start.
-            If wbx = MsgBoxResult.Yes Then
+            If antwort = MsgBoxResult.Yes Then
                 RichTextBox1.SelectedText = TextBox3.Text
             End If
-            If wbx = MsgBoxResult.Cancel Then
+            If antwort = MsgBoxResult.Cancel Then
                 Exit Do
             End If
         Loop
@@ -480,13 +480,13 @@ Partial Public Class Form2
             Else
                 If isRichtext = 1 Then
                     Cursor = Cursors.Arrow
-                    Dim wbx
+                    Dim antwort
                     If Form3.lang.Text = "1" Then
-                        wbx = MsgBox("Do you really want to save this document as a text file? All formatting and embedded objects, like images, will be lost.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Save as")
+                        antwort = MsgBox("Do you really want to save this document as a text file? All formatting and embedded objects, like images, will be lost.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Save as")
                     Else
-                        wbx = MsgBox("Möchten Sie dieses Dokument wirklich im Textformat speichern? Sämtliche Formatierungen und eingebettete Objekte, wie Bilder, gehen verloren.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Speichern unter")
+                        antwort = MsgBox("Möchten Sie dieses Dokument wirklich im Textformat speichern? Sämtliche Formatierungen und eingebettete Objekte, wie Bilder, gehen verloren.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Speichern unter")
                     End If
-                    If wbx = MsgBoxResult.No Then
+                    If antwort = MsgBoxResult.No Then
                         ' Declining returns before changed is reset and before the title is
                         ' updated, so the document still counts as unsaved.
                         Exit Sub
