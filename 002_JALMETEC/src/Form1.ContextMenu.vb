@@ -370,14 +370,14 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        ' fileExists is set to 1 when the archive is NOT on disk after the copy. This catches a
+        ' archiveMissing is set to 1 when the archive is NOT on disk after the copy. This catches a
         ' copy that failed silently under On Error Resume Next.
-        Dim fileExists As Integer = 0
+        Dim archiveMissing As Integer = 0
         If Not My.Computer.FileSystem.FileExists(Form3.locationLocal.Text & newName) Then
-            fileExists = 1
+            archiveMissing = 1
         End If
 
-        If fileExists = 1 Then 'Fehler
+        If archiveMissing = 1 Then 'Fehler
             Me.Cursor = System.Windows.Forms.Cursors.Arrow
             If Form3.lang.Text = "1" Then
                 MsgBox("The ZIP archive could not be created.", 16, "Create new ZIP archive")

@@ -247,15 +247,15 @@ Partial Public Class Form1
             ListView2.Items.Add(New ListViewItem(New String(6) {"..", "", "Ordner", "", "", "", ""}, "Ordner"))
         End If
 
-        Dim TestT As Integer
-        Dim TestZ As Integer
+        Dim filesFound As Integer
+        Dim foldersFound As Integer
 
-        TestZ = 0
-        TestT = 0
+        foldersFound = 0
+        filesFound = 0
         sizeUC = 0
 
-        Dim sizeATemp As String
-        Dim iSp0 As String
+        Dim ordnerName As String
+        Dim dateiName As String
 
         MyData = fileList.ToArray 'Caching, die Liste wird vollständig übernommen
 
@@ -283,7 +283,7 @@ Partial Public Class Form1
 
             parts = MyData(RowA).ToString.Split(New Char() {" "c}) 'Zeile anhand von einfachem Leerzeichen aufsplitten zwischen den Spalten
 
-            sizeATemp = parts(8).ToString 'Erster Teil der Datei-/Ordnerbezeichnung (evt. enthält diese leerzeichen > dann müssen alle weiteren Teile addiert werden.)
+            ordnerName = parts(8).ToString 'Erster Teil der Datei-/Ordnerbezeichnung (evt. enthält diese leerzeichen > dann müssen alle weiteren Teile addiert werden.)
 
             ' Names with spaces are rebuilt from the ninth field on; an empty field, left by a
             ' trailing space, ends the name.
@@ -291,7 +291,7 @@ Partial Public Class Form1
                 'Ab 9. Teil startet der Dateiname, können dann keine Leerzeichen nicht mehr als Trenner genutzt werden.
                 If Len(parts(LE).ToString) > 0 Then 'Texte zugeben, nicht gefüllte werden übersprungen
 
-                    sizeATemp = sizeATemp & " " & parts(LE).ToString 'Es wird ein einfaches Leerzeichen reingeschrieben, weil mehrere Leerzeichen vorher rausgefiltert wurden
+                    ordnerName = ordnerName & " " & parts(LE).ToString 'Es wird ein einfaches Leerzeichen reingeschrieben, weil mehrere Leerzeichen vorher rausgefiltert wurden
                 Else
                     Exit For 'Nur wenn kein Bezeichnung kommt
                 End If
@@ -300,8 +300,8 @@ Partial Public Class Form1
             ' The first letter of the permissions decides the kind: "d" is listed as a folder here
             ' and "-" as a file in the second pass; other entries are skipped by both passes.
             If Microsoft.VisualBasic.Left(parts(0).ToString, 1) = "d" Then
-                ListView2.Items.Add(New ListViewItem(New String(6) {sizeATemp, "", "Ordner", "", "", "", ""}, "Ordner"))
-                TestZ = TestZ + 1
+                ListView2.Items.Add(New ListViewItem(New String(6) {ordnerName, "", "Ordner", "", "", "", ""}, "Ordner"))
+                foldersFound = foldersFound + 1
             End If
         Next
 
@@ -344,13 +344,13 @@ Partial Public Class Form1
 
                 End If
 
-                iSp0 = parts(8).ToString 'Erster Teil des Dateinamens
+                dateiName = parts(8).ToString 'Erster Teil des Dateinamens
 
                 For LE = 9 To parts.Length - 1 'Alle weteren Texte
                     'Ab 9. Teil startet der Dateiname, können dann keine Leerzeichen nicht mehr als Trenner genutzt werden.
                     If Len(parts(LE).ToString) > 0 Then 'Texte zugeben, nicht gefüllte werden übersprungen
 
-                        iSp0 = iSp0 & " " & parts(LE).ToString 'Es wird ein einfaches Leerzeichen reingeschrieben, weil mehrere Leerzeichen vorher rausgefiltert wurden
+                        dateiName = dateiName & " " & parts(LE).ToString 'Es wird ein einfaches Leerzeichen reingeschrieben, weil mehrere Leerzeichen vorher rausgefiltert wurden
                     Else
                         Exit For 'Nur wenn kein Bezeichnung kommt
                     End If
@@ -358,8 +358,8 @@ Partial Public Class Form1
                 Next
 
                 ' Column layout: 0 name, 1 shown size, 2 type, 4 padded size for sorting.
-                ListView2.Items.Add(New ListViewItem(New String(6) {iSp0, sizeC, "Datei", "", Form3.Temp.Text, "", ""}, "Datei"))
-                TestT = TestT + 1
+                ListView2.Items.Add(New ListViewItem(New String(6) {dateiName, sizeC, "Datei", "", Form3.Temp.Text, "", ""}, "Datei"))
+                filesFound = filesFound + 1
 
             End If
 
@@ -372,18 +372,18 @@ Partial Public Class Form1
 
         'Meldung ________________________________________________________________________________________________________
         If Form3.lang.Text = "1" Then
-            If TestZ + TestT = 1 Then
+            If foldersFound + filesFound = 1 Then
                 ' Str puts a leading space before non-negative numbers; Trim removes it here,
                 ' while the later Str calls rely on it as the separating space.
-                Gesamt_Objekte = Trim(Str(TestZ + TestT)) & " object, including"
+                Gesamt_Objekte = Trim(Str(foldersFound + filesFound)) & " object, including"
             Else
-                Gesamt_Objekte = Trim(Str(TestZ + TestT)) & " objects, including"
+                Gesamt_Objekte = Trim(Str(foldersFound + filesFound)) & " objects, including"
             End If
         Else
-            If TestZ + TestT = 1 Then
-                Gesamt_Objekte = Trim(Str(TestZ + TestT)) & " Objekt, darunter"
+            If foldersFound + filesFound = 1 Then
+                Gesamt_Objekte = Trim(Str(foldersFound + filesFound)) & " Objekt, darunter"
             Else
-                Gesamt_Objekte = Trim(Str(TestZ + TestT)) & " Objekte, darunter"
+                Gesamt_Objekte = Trim(Str(foldersFound + filesFound)) & " Objekte, darunter"
             End If
         End If
 
@@ -403,27 +403,27 @@ Partial Public Class Form1
         End If
 
         ' Without folders the folder part is skipped and the text goes straight to the file count.
-        If TestZ = 0 Then
+        If foldersFound = 0 Then
             GoTo NUL
         End If
 
         If Form3.lang.Text = "1" Then
-            If TestZ = 1 Then
-                Gesamt_Objekte = Gesamt_Objekte & Str(TestZ) & " folder"
+            If foldersFound = 1 Then
+                Gesamt_Objekte = Gesamt_Objekte & Str(foldersFound) & " folder"
             Else
-                Gesamt_Objekte = Gesamt_Objekte & Str(TestZ) & " folders"
+                Gesamt_Objekte = Gesamt_Objekte & Str(foldersFound) & " folders"
             End If
         Else
-            Gesamt_Objekte = Gesamt_Objekte & Str(TestZ) & " Ordner"
+            Gesamt_Objekte = Gesamt_Objekte & Str(foldersFound) & " Ordner"
         End If
 
-        If TestZ = 0 Then
+        If foldersFound = 0 Then
             GoTo NUL
         End If
 
         ' " and" joins the parts only when both folders and files exist, e.g. "5 objects,
         ' including 2 folders and 3 files (...)."
-        If TestT = 0 Then
+        If filesFound = 0 Then
             GoTo NUL
         Else
             If Form3.lang.Text = "1" Then
@@ -435,25 +435,25 @@ Partial Public Class Form1
 
 NUL:
         'Objektanzahl
-        If TestZ + TestT = 0 Then
+        If foldersFound + filesFound = 0 Then
             If Form3.lang.Text = "1" Then
                 Gesamt_Objekte = "No objects found."
             Else
                 Gesamt_Objekte = "Keine Objekte gefunden."
             End If
         Else
-            If TestT = 1 Then
+            If filesFound = 1 Then
                 If Form3.lang.Text = "1" Then
-                    Gesamt_Objekte = Gesamt_Objekte & Str(TestT) & " file (" & KB & ")."
+                    Gesamt_Objekte = Gesamt_Objekte & Str(filesFound) & " file (" & KB & ")."
                 Else
-                    Gesamt_Objekte = Gesamt_Objekte & Str(TestT) & " Datei (" & KB & ")."
+                    Gesamt_Objekte = Gesamt_Objekte & Str(filesFound) & " Datei (" & KB & ")."
                 End If
             Else
-                If TestT > 0 Then
+                If filesFound > 0 Then
                     If Form3.lang.Text = "1" Then
-                        Gesamt_Objekte = Gesamt_Objekte & Str(TestT) & " files (" & KB & ")."
+                        Gesamt_Objekte = Gesamt_Objekte & Str(filesFound) & " files (" & KB & ")."
                     Else
-                        Gesamt_Objekte = Gesamt_Objekte & Str(TestT) & " Dateien (" & KB & ")."
+                        Gesamt_Objekte = Gesamt_Objekte & Str(filesFound) & " Dateien (" & KB & ")."
                     End If
                 End If
             End If
@@ -697,11 +697,11 @@ NUL:
         End If
 
         ' RenameTo names the target within the folder of the old entry.
-        Dim FtpWebRequest As FtpWebRequest = Form2.ftpAnfrage(Form3.locationServer.Text & labelEditOld, WebRequestMethods.Ftp.Rename)
-        FtpWebRequest.RenameTo = e.Label.ToString
+        Dim anfrage As FtpWebRequest = Form2.ftpAnfrage(Form3.locationServer.Text & labelEditOld, WebRequestMethods.Ftp.Rename)
+        anfrage.RenameTo = e.Label.ToString
 
         Err.Clear()
-        FtpWebRequest.GetResponse().Close()
+        anfrage.GetResponse().Close()
 
         If Err.Number > 0 Then 'Ordner/Datei wurde nicht umbenannt
             e.CancelEdit = True

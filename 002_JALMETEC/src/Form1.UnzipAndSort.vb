@@ -40,7 +40,7 @@ Partial Public Class Form1
 
 
             Dim fn, dn1 As String
-            Dim FolderIsEmpty As Integer = 0
+            Dim FolderHasContent As Integer = 0
             dn1 = Selectedlocal
             ' Hidden, system and read-only entries and subfolders are included, so any entry other
             ' than "." and ".." counts as content.
@@ -48,11 +48,11 @@ Partial Public Class Form1
             Do While fn <> ""
                 If fn = "." Or fn = ".." Then
                 Else
-                    FolderIsEmpty = 1
+                    FolderHasContent = 1
                 End If
                 fn = Dir()
             Loop
-            If FolderIsEmpty = 1 Then
+            If FolderHasContent = 1 Then
 
                 Dim result As Object
                 If Form3.lang.Text = "1" Then
