@@ -573,7 +573,6 @@ Public Class Form1
         'Search
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
-        Dim thexxx As Integer = 0
         FileOpen(1, My.Application.Info.DirectoryPath & "\OCx64.och", OpenMode.Input)
 
         Dim a1 As String = LineInput(1)
