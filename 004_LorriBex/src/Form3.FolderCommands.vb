@@ -141,13 +141,13 @@ Partial Public Class Form3
         Loop
         If t = 0 Then
             'no files, ask
-            Dim asd
+            Dim antwort
             If Form4.lang.Text = "1" Then
-                asd = MsgBox("Do you want to delete this empty folder?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete this Folder")
+                antwort = MsgBox("Do you want to delete this empty folder?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete this Folder")
             Else
-                asd = MsgBox("Möchten Sie diesen leeren Ordner löschen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Diesen Ordner löschen")
+                antwort = MsgBox("Möchten Sie diesen leeren Ordner löschen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Diesen Ordner löschen")
             End If
-            If asd = MsgBoxResult.Yes Then
+            If antwort = MsgBoxResult.Yes Then
             Else
                 Exit Sub
             End If

@@ -11,8 +11,8 @@ Partial Public Class Form3
 
         Dim a As String
         Dim finalPic As New Bitmap(3000, 3000)
-        Dim picPerSite As Integer = 600
-        Dim position As Integer = 600
+        Dim cellWidth As Integer = 600
+        Dim cellHeight As Integer = 600
         Dim xAxis As Integer = 0
         Dim yAxis As Integer = 0
 
@@ -170,18 +170,18 @@ Partial Public Class Form3
             End If
 
             '25 Felder mit Vorschaubildern füllen
-            Dim destinationArr1() As Point = {New Point(xAxis, yAxis), New Point(xAxis + picPerSite, yAxis), New Point(xAxis, yAxis + position)}
+            Dim destinationArr1() As Point = {New Point(xAxis, yAxis), New Point(xAxis + cellWidth, yAxis), New Point(xAxis, yAxis + cellHeight)}
             Using g1 As Graphics = Graphics.FromImage(finalPic)
                 g1.DrawImage(newImage2, destinationArr1)
             End Using
             newImage2.Dispose()
 
-            xAxis = xAxis + 600
+            xAxis = xAxis + cellWidth
             ' The sheet is 5×5 cells of 600 px on a 3000×3000 bitmap. At x = 3000 the row wraps
             ' and y moves down one cell.
             If xAxis = 3000 Then
                 xAxis = 0
-                yAxis = yAxis + 600
+                yAxis = yAxis + cellHeight
             End If
 
             i2 = i2 + 1
@@ -189,27 +189,27 @@ Partial Public Class Form3
 20:
         ' The sheet is printed at 85% of the page width, Fix truncating the 15% part. On a
         ' 850×1100 page (hundredths of an inch) this gives 850 - 127 = 723.
-        Dim shiftLeft As Integer = (PageSetupDialog1.PageSettings.Bounds.Width - Fix(PageSetupDialog1.PageSettings.Bounds.Width * 0.15))
+        Dim printWidth As Integer = (PageSetupDialog1.PageSettings.Bounds.Width - Fix(PageSetupDialog1.PageSettings.Bounds.Width * 0.15))
         ' finalPic is square, so the height equals the width.
-        Dim ap3 As Integer = (shiftLeft / (finalPic.Width / finalPic.Height))
+        Dim printHeight As Integer = (printWidth / (finalPic.Width / finalPic.Height))
 
-        Dim shiftRight As Integer = ((PageSetupDialog1.PageSettings.Bounds.Width / 2) - Fix(shiftLeft / 2))
+        Dim printLeft As Integer = ((PageSetupDialog1.PageSettings.Bounds.Width / 2) - Fix(printWidth / 2))
 
         ' If the square does not fit the height less twice the side margin, it is sized from 85%
         ' of the height instead. On an 1100×850 page 935 > 684, so it becomes 723 and is centred
         ' at x = 550 - 361 = 189.
-        If ap3 > (PageSetupDialog1.PageSettings.Bounds.Height - (shiftRight * 2)) Then
+        If printHeight > (PageSetupDialog1.PageSettings.Bounds.Height - (printLeft * 2)) Then
             ' Die Seite nimmt die Breite des Bildes an - Höhe anpassen
-            ap3 = (PageSetupDialog1.PageSettings.Bounds.Height - Fix(PageSetupDialog1.PageSettings.Bounds.Height * 0.15))
-            shiftLeft = (ap3 / (finalPic.Height / finalPic.Width))
-            shiftRight = ((PageSetupDialog1.PageSettings.Bounds.Width / 2) - Fix(shiftLeft / 2))
+            printHeight = (PageSetupDialog1.PageSettings.Bounds.Height - Fix(PageSetupDialog1.PageSettings.Bounds.Height * 0.15))
+            printWidth = (printHeight / (finalPic.Height / finalPic.Width))
+            printLeft = ((PageSetupDialog1.PageSettings.Bounds.Width / 2) - Fix(printWidth / 2))
 
         End If
 
         ' This centres vertically. 1100 / 2 - Fix(723 / 2) gives 189.
-        Dim shiftTop As Integer = (PageSetupDialog1.PageSettings.Bounds.Height / 2) - Fix(ap3 / 2)
+        Dim shiftTop As Integer = (PageSetupDialog1.PageSettings.Bounds.Height / 2) - Fix(printHeight / 2)
 
-        e.Graphics.DrawImage(finalPic, shiftRight, shiftTop, shiftLeft, ap3)
+        e.Graphics.DrawImage(finalPic, printLeft, shiftTop, printWidth, printHeight)
         finalPic.Dispose()
     End Sub
 

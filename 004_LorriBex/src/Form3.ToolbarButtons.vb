@@ -40,18 +40,18 @@ Partial Public Class Form3
             Kill(Target & "\Thumbnails\*.*")
 
             My.Computer.FileSystem.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\")
-            Dim dummy As String
+            Dim datei As String
             If My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\") = True Then
                 ' Read-only, hidden and system files are included alongside normal ones, so the
                 ' folder is emptied completely. SetAttr to Normal comes first because Kill fails
                 ' on read-only files.
-                dummy = Dir(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\*.*", FileAttribute.ReadOnly Or FileAttribute.Hidden Or FileAttribute.System)
-                Do Until dummy = ""
-                    SetAttr(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\" & dummy, FileAttribute.Normal)
-                    Kill(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\" & dummy)
+                datei = Dir(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\*.*", FileAttribute.ReadOnly Or FileAttribute.Hidden Or FileAttribute.System)
+                Do Until datei = ""
+                    SetAttr(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\" & datei, FileAttribute.Normal)
+                    Kill(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\" & datei)
                     ' Dir() with no argument continues the last Dir pattern. No other Dir call may
                     ' run inside this loop.
-                    dummy = Dir()
+                    datei = Dir()
                 Loop
             End If
 
@@ -281,63 +281,63 @@ Partial Public Class Form3
 
 
         Dim enc As System.Text.Encoding = System.Text.Encoding.Default
-        Dim guy As String
+        Dim tagId As String
         ' Slots 1 to 7 hold a label each. A value is appended only if the picture carries that
         ' tag, so a missing tag shows its bare label.
-        Dim abc(10) As String
+        Dim exifLines(10) As String
         If Form4.lang.Text = "1" Then
-            abc(1) = "Camera manufacturer: "
-            abc(2) = "Camera model: "
-            abc(3) = "Software version: "
-            abc(4) = "Date: "
-            abc(5) = "Objective manufacturer: "
-            abc(6) = "Objective model: "
-            abc(7) = "Flash: "
+            exifLines(1) = "Camera manufacturer: "
+            exifLines(2) = "Camera model: "
+            exifLines(3) = "Software version: "
+            exifLines(4) = "Date: "
+            exifLines(5) = "Objective manufacturer: "
+            exifLines(6) = "Objective model: "
+            exifLines(7) = "Flash: "
         Else
-            abc(1) = "Kamerahersteller: "
-            abc(2) = "Kameramodell: "
-            abc(3) = "Softwareversion: "
-            abc(4) = "Aufnahmedatum: "
-            abc(5) = "Objektivhersteller: "
-            abc(6) = "Objektivmodell: "
-            abc(7) = "Blitz: "
+            exifLines(1) = "Kamerahersteller: "
+            exifLines(2) = "Kameramodell: "
+            exifLines(3) = "Softwareversion: "
+            exifLines(4) = "Aufnahmedatum: "
+            exifLines(5) = "Objektivhersteller: "
+            exifLines(6) = "Objektivmodell: "
+            exifLines(7) = "Blitz: "
         End If
         Dim propItem As System.Drawing.Imaging.PropertyItem
         For Each propItem In Form4.tempField.Image.PropertyItems
             ' ToString("X") gives uppercase hex with no leading zeros, so tag 0x010F compares as
             ' "10F". These are the EXIF Make, Model, Software, DateTimeOriginal, LensMake and
             ' LensModel tags.
-            guy = propItem.Id.ToString("X")
+            tagId = propItem.Id.ToString("X")
             ' EXIF ASCII values end in a NUL byte, and Len - 1 drops it: "ABC" plus NUL has Len 4
             ' and yields "ABC". A zero Len gives a negative count, which raises an error that On
             ' Error Resume Next skips.
-            If guy = "10F" Then abc(1) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
-            If guy = "110" Then abc(2) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
-            If guy = "131" Then abc(3) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
-            If guy = "A433" Then abc(5) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
-            If guy = "A434" Then abc(6) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
-            If guy = "9003" Then abc(4) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
-            If guy = "9209" Then
+            If tagId = "10F" Then exifLines(1) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
+            If tagId = "110" Then exifLines(2) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
+            If tagId = "131" Then exifLines(3) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
+            If tagId = "A433" Then exifLines(5) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
+            If tagId = "A434" Then exifLines(6) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
+            If tagId = "9003" Then exifLines(4) &= enc.GetString(propItem.Value, 0, propItem.Len - 1)
+            If tagId = "9209" Then
                 ' Every value in this list is odd, so "online" is shown only for these listed
                 ' first bytes. Other odd bytes (3, 0x11 and others) fall through to "not used".
                 ' Only the first byte of the Flash value (tag 0x9209) is read.
                 If Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "1" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "5" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "7" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "9" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "D" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "F" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "19" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "1D" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "1F" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "41" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "45" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "47" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "49" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "4D" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "4F" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "59" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "5D" Or Hex(Asc(enc.GetString(propItem.Value, 0, 1))) = "5F" Then
                     If Form4.lang.Text = "1" Then
-                        abc(7) &= "online"
+                        exifLines(7) &= "online"
                     Else
-                        abc(7) &= "eingeschaltet"
+                        exifLines(7) &= "eingeschaltet"
                     End If
                 Else
                     If Form4.lang.Text = "1" Then
-                        abc(7) &= "not used"
+                        exifLines(7) &= "not used"
                     Else
-                        abc(7) &= "nicht verwendet"
+                        exifLines(7) &= "nicht verwendet"
                     End If
                 End If
             End If
         Next
         For i As Integer = 1 To 7
-            Form13.ListBox1.Items.Add(abc(i))
+            Form13.ListBox1.Items.Add(exifLines(i))
         Next
 
         Form13.initForm()
