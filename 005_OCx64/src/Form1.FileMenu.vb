@@ -97,16 +97,16 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton24_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton24.Click
         On Error Resume Next
-        Dim xyz As String
-        xyz = Form2.Fenster.Text
+        Dim curWindow As String
+        curWindow = Form2.Fenster.Text
         ' Fenster.Text is read before MainMenu is hidden and written back afterwards. This way the
         ' pane used below is the one that was active at the click, whatever hiding the menu does
         ' to it. leaveQuickview is 1 only while the menu is hidden.
         Me.leaveQuickview = 1
         Me.MainMenu.Visible = False
         Me.leaveQuickview = 0
-        Form2.Fenster.Text = xyz
-        If xyz = "2" Then
+        Form2.Fenster.Text = curWindow
+        If curWindow = "2" Then
             Me.ListView2.Focus()
         Else
             Me.ListView1.Focus()
@@ -135,13 +135,13 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton25_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton25.Click
         On Error Resume Next
-        Dim xyz As String
-        xyz = Form2.Fenster.Text
+        Dim curWindow As String
+        curWindow = Form2.Fenster.Text
         Me.leaveQuickview = 1
         Me.MainMenu.Visible = False
         Me.leaveQuickview = 0
-        Form2.Fenster.Text = xyz
-        If xyz = "2" Then
+        Form2.Fenster.Text = curWindow
+        If curWindow = "2" Then
             Me.ListView2.Focus()
         Else
             Me.ListView1.Focus()
@@ -185,13 +185,13 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton26_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton26.Click
         On Error Resume Next
-        Dim xyz As String
-        xyz = Form2.Fenster.Text
+        Dim curWindow As String
+        curWindow = Form2.Fenster.Text
         Me.leaveQuickview = 1
         Me.MainMenu.Visible = False
         Me.leaveQuickview = 0
-        Form2.Fenster.Text = xyz
-        If xyz = "2" Then
+        Form2.Fenster.Text = curWindow
+        If curWindow = "2" Then
             Me.ListView2.Focus()
         Else
             Me.ListView1.Focus()
@@ -225,13 +225,13 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton27_Click(sender As Object, e As System.EventArgs) Handles ToolStripButton27.Click
         On Error Resume Next
-        Dim xyz As String
-        xyz = Form2.Fenster.Text
+        Dim curWindow As String
+        curWindow = Form2.Fenster.Text
         Me.leaveQuickview = 1
         Me.MainMenu.Visible = False
         Me.leaveQuickview = 0
-        Form2.Fenster.Text = xyz
-        If xyz = "2" Then
+        Form2.Fenster.Text = curWindow
+        If curWindow = "2" Then
             Me.ListView2.Focus()
         Else
             Me.ListView1.Focus()

@@ -304,8 +304,8 @@ Partial Public Class Form1
             Exit Sub
         End If
 
-        Dim dobjektex
-        Dim dobjetexist As Integer
+        Dim objectExists
+        Dim objectMissing As Integer
         Dim del
         Dim zwpath As String
 
@@ -333,22 +333,22 @@ Partial Public Class Form1
         secPathCheck()
 
 
-        dobjetexist = 0
+        objectMissing = 0
 
         If Form2.Fenster.Text = "2" Then
             For l As Integer = 0 To ListView2.SelectedItems.Count - 1
 
-                dobjektex = 0
+                objectExists = 0
                 If My.Computer.FileSystem.FileExists(Form2.Location_b.Text & ListView2.SelectedItems.Item(l).Text) Then
-                    dobjektex = 1
+                    objectExists = 1
                 End If
                 If My.Computer.FileSystem.DirectoryExists(Form2.Location_b.Text & ListView2.SelectedItems.Item(l).Text) Then
-                    dobjektex = 1
+                    objectExists = 1
                 End If
 
 
-                If dobjektex = 0 Then
-                    dobjetexist = 1
+                If objectExists = 0 Then
+                    objectMissing = 1
                     Exit For
                 End If
 
@@ -358,22 +358,22 @@ Partial Public Class Form1
             ' the whole delete, not just that item.
             For l As Integer = 0 To ListView1.SelectedItems.Count - 1
 
-                dobjektex = 0
+                objectExists = 0
                 If My.Computer.FileSystem.FileExists(Form2.Location.Text & ListView1.SelectedItems.Item(l).Text) Then
-                    dobjektex = 1
+                    objectExists = 1
                 End If
                 If My.Computer.FileSystem.DirectoryExists(Form2.Location.Text & ListView1.SelectedItems.Item(l).Text) Then
-                    dobjektex = 1
+                    objectExists = 1
                 End If
 
-                If dobjektex = 0 Then
-                    dobjetexist = 1
+                If objectExists = 0 Then
+                    objectMissing = 1
                     Exit For
                 End If
 
             Next
         End If
-        If dobjetexist = 1 Then
+        If objectMissing = 1 Then
             Me.Cursor = Cursors.Arrow
             If Form2.lang.Text = "1" Then
                 MsgBox("At least one of the selected objects does not exist anymore. The process was cancelled.", MsgBoxStyle.Critical, "Delete")

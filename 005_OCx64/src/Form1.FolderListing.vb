@@ -580,8 +580,8 @@ skipD11B:
 
         ' Free space is shown truncated in KB, as MB above 1 MiB, or as GB above 1 GiB with one
         ' decimal, e.g. 5,368,709,120 bytes gives "5.0 GB".
-        Dim giggi As Double = Fix(long_free / 1024)
-        Dim sortFreeSpace As String = giggi.ToString & " KB"
+        Dim kiloBytes As Double = Fix(long_free / 1024)
+        Dim sortFreeSpace As String = kiloBytes.ToString & " KB"
 
         If long_free > 1048576 Then
             sortFreeSpace = Format(long_free / 1048576, "#.0").ToString & " MB"
@@ -641,8 +641,8 @@ skipD11B:
 skip12:
         ' The total uses >= limits, so exactly 1 MiB shows "1.0 MB", while free space at the same
         ' value still shows KB.
-        giggi = Fix(gesamtGroesse / 1024)
-        totalSize = giggi.ToString & " KB"
+        kiloBytes = Fix(gesamtGroesse / 1024)
+        totalSize = kiloBytes.ToString & " KB"
 
         If gesamtGroesse >= 1048576 Then
             totalSize = Format(gesamtGroesse / 1048576, "#.0").ToString & " MB"

@@ -206,7 +206,7 @@ Partial Public Class Form1
         If ZweitesDateifensterToolStripMenuItem1.Checked = False Then Exit Sub
         Me.Cursor = Cursors.WaitCursor
         checkHideMenu()
-        Dim rootPath = Form2.Fenster.Text, rootPath2 = Form2.Location.Text, rootPath3 = Form2.Location_b.Text
+        Dim curWindow = Form2.Fenster.Text, oldLocation = Form2.Location.Text, oldLocation_b = Form2.Location_b.Text
         Dim x, y, ix1, ix2, i, j As Integer
         ' Selection is recorded by item index, not by name. After the swap each pane's old indices
         ' are selected in the other pane, which matches only if both listings keep their order.
@@ -225,9 +225,9 @@ Partial Public Class Form1
         Next j
         ' The two pane paths are exchanged, then each pane is reloaded. Fenster is set to "2" and
         ' then "1" so EinlesenLokal reads each pane in turn, and it ends at "1".
-        secPath0 = rootPath3 : secPath1 = rootPath2
-        Form2.Location.Text = rootPath3
-        Form2.Location_b.Text = rootPath2
+        secPath0 = oldLocation_b : secPath1 = oldLocation
+        Form2.Location.Text = oldLocation_b
+        Form2.Location_b.Text = oldLocation
         Form2.Fenster.Text = "2"
         EinlesenLokal()
         Form2.Fenster.Text = "1"
@@ -243,7 +243,7 @@ Partial Public Class Form1
             End If
         Next y
         ' Focus follows the content: if pane 2 was active, its folder is now in ListView1.
-        If rootPath = "2" Then
+        If curWindow = "2" Then
             ListView1.Focus()
         Else
             ListView2.Focus()

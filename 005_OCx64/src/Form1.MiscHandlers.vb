@@ -117,18 +117,18 @@ Partial Public Class Form1
         On Error Resume Next
         Cursor = Cursors.WaitCursor
         checkHideMenu()
-        Dim stuff As String = ""
+        Dim driveLetter As String = ""
         If Form2.Fenster.Text = "2" Then
             ' Only the first character of the pane path is passed. For "C:\Daten\" the command
             ' becomes "OCx64Ext.exe /bereinigenC", with no space after the switch. An empty path
             ' gives just "/bereinigen".
-            stuff = Strings.Left(Form2.Location_b.Text, 1)
+            driveLetter = Strings.Left(Form2.Location_b.Text, 1)
         Else
-            stuff = Strings.Left(Form2.Location.Text, 1)
+            driveLetter = Strings.Left(Form2.Location.Text, 1)
         End If
         ' This handler does not call Shell. The command is stored in execStr and Timer3 is enabled
         ' right after.
-        execStr = My.Application.Info.DirectoryPath + "\OCx64Ext.exe /bereinigen" + stuff
+        execStr = My.Application.Info.DirectoryPath + "\OCx64Ext.exe /bereinigen" + driveLetter
         Timer3.Enabled = True
     End Sub
 
@@ -205,15 +205,15 @@ Partial Public Class Form1
     Private Sub PrüfenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrüfenToolStripMenuItem.Click
         On Error Resume Next
         Cursor = Cursors.WaitCursor
-        Dim stuff As String = ""
+        Dim driveLetter As String = ""
         If Form2.Fenster.Text = "2" Then
-            stuff = Strings.Left(Form2.Location_b.Text, 1)
+            driveLetter = Strings.Left(Form2.Location_b.Text, 1)
         Else
-            stuff = Strings.Left(Form2.Location.Text, 1)
+            driveLetter = Strings.Left(Form2.Location.Text, 1)
         End If
         ' Launched at once with the drive letter glued to the switch. For example, "D:\" gives
         ' "/checkdriveD".
-        Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /checkdrive" + stuff, AppWinStyle.NormalFocus)
+        Shell("""" + My.Application.Info.DirectoryPath + "\OCx64Ext.exe"" /checkdrive" + driveLetter, AppWinStyle.NormalFocus)
         Cursor = Cursors.Arrow
     End Sub
 

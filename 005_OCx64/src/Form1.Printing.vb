@@ -547,12 +547,12 @@ Partial Public Class Form1
 
         ' A second call while the panel is open hides it and returns focus to the active list.
         If SearchMenu.Visible = True Then
-            Dim tempLocation As String
-            tempLocation = Form2.Fenster.Text
+            Dim curWindow As String
+            curWindow = Form2.Fenster.Text
 
             SearchMenu.Visible = False
 
-            If tempLocation = "2" Then
+            If curWindow = "2" Then
                 ListView2.Focus()
             Else
                 ListView1.Focus()
@@ -603,8 +603,8 @@ Partial Public Class Form1
 
     Private Sub ToolStripButton17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton17.Click
         On Error Resume Next
-        Dim tempLocation As String
-        tempLocation = Form2.Fenster.Text
+        Dim curWindow As String
+        curWindow = Form2.Fenster.Text
 
         leaveQuickview = 1
         SearchMenu.Visible = False
@@ -612,9 +612,9 @@ Partial Public Class Form1
 
         ' Fenster is restored before searching so SucheInBeschreibungen works on the pane that was
         ' active.
-        Form2.Fenster.Text = tempLocation
+        Form2.Fenster.Text = curWindow
 
-        If tempLocation = "2" Then
+        If curWindow = "2" Then
             ListView2.Focus()
         Else
             ListView1.Focus()

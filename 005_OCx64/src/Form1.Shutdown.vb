@@ -6,7 +6,6 @@ Partial Public Class Form1
     Public Sub layout1Correction()
         On Error Resume Next
         resizing(2)
-        Dim ccc = Me.Width
         MenuStrip1.Visible = True
         ' Each SendToBack moves its control to the back, so Mover_T ends furthest back.
         Line1.SendToBack()
@@ -23,7 +22,6 @@ Partial Public Class Form1
         ' With Nav.Width 200 and windowPanel.Width 50, Fix(56.0) gives 56, so Left is 144.
         windowPanel.Left = Nav.Width - Fix(windowPanel.Width * 1.12)
         windowPanel0.Left = windowPanel.Left
-        ccc = Me.Width
     End Sub
 
     Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize

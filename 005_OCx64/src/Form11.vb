@@ -4,7 +4,7 @@ Public Class Form11
         ' Stop the timer first so the whole calculation runs once, inside this one tick.
         Timer1.Enabled = False
 
-        Dim xxx As Integer = 0
+        Dim cancelled As Integer = 0
         Dim y As Integer
         Dim sum As Long
         Dim x As Integer
@@ -29,7 +29,7 @@ Public Class Form11
                     ' A title with exactly one trailing space means the user pressed Cancel, so
                     ' the remaining items are left unchanged.
                     If Me.Text = "Ordnergrößen berechnen " Or Me.Text = "Calculate Folder Sizes " Then
-                        xxx = 1 : Exit For
+                        cancelled = 1 : Exit For
                     Else
                         ' Column 1 gets the size with group separators, e.g. 1234567 becomes
                         ' "1,234,567" in English culture.
@@ -53,7 +53,7 @@ Public Class Form11
 
                     ' Checks for a trailing space, which covers both languages.
                     If Strings.Right(Me.Text, 1) = " " Then
-                        xxx = 1 : Exit For
+                        cancelled = 1 : Exit For
                     Else
                         Form1.ListView1.SelectedItems(y).SubItems(1).Text = sum2.ToString("n0")
                     End If
@@ -62,7 +62,7 @@ Public Class Form11
             Next
         End If
 
-10:     If xxx = 1 Then
+10:     If cancelled = 1 Then
             If Form2.lang.Text = "1" Then
                 MsgBox("Cancelled by user.", MsgBoxStyle.Information, Me.Text)
             Else

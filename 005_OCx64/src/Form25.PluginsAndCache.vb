@@ -443,21 +443,21 @@ Partial Public Class Form25
         On Error Resume Next
         Dim drive As IO.DriveInfo
         Dim allDrives As IO.DriveInfo()
-        Dim found As Integer = 0
+        Dim USBinstall As Integer = 0
         allDrives = IO.DriveInfo.GetDrives()
         For Each drive In allDrives
             ' Compares the drive letter and colon of each drive with those of the install folder,
             ' ignoring case.
             If LCase(Strings.Left(drive.Name, 2)) = LCase(Strings.Left(My.Application.Info.DirectoryPath, 2)) Then
                 ' Only a fixed drive suppresses the warning; removable, network or other types set
-                ' found.
+                ' USBinstall.
                 If drive.DriveType = IO.DriveType.Fixed Then
                 Else
-                    found = 1
+                    USBinstall = 1
                 End If
             End If
         Next
-        If found = 1 Then
+        If USBinstall = 1 Then
             If Form2.lang.Text = "1" Then
                 MsgBox("Operation Center is not installed on the hard disk of this PC, so automatic execution is not possible when starting Windows.", vbInformation, Text)
             Else

@@ -219,7 +219,6 @@ Public Class Form32
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim retVal As Object
             Dim drive As IO.DriveInfo
-            Dim overallfound As Integer = 0
             ' Only the first selected file's drive is checked, by comparing its first two
             ' characters, e.g. "e:", with each drive name. A path whose first two characters match
             ' no drive passes without a check.

@@ -103,7 +103,7 @@ Public Class Form9
             End If
         End If
 
-        Dim INISTAb = GetSetting("Operation Center x64 Platform", "Boot", "Last_Update", "")
+        Dim lastUpdate = GetSetting("Operation Center x64 Platform", "Boot", "Last_Update", "")
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         Dim updateVersionInfo As String
@@ -111,9 +111,9 @@ Public Class Form9
 
         If Form2.lang.Text = "1" Then
             ' The update line is added only when Last_Update differs from this baseline value.
-            If INISTAb = "02.05.2018" Then
+            If lastUpdate = "02.05.2018" Then
             Else
-                updateVersionInfo = vbCrLf & "Contains the update of " & INISTAb & "."
+                updateVersionInfo = vbCrLf & "Contains the update of " & lastUpdate & "."
             End If
             Me.Label1.Text = "Operation Center x64 Professional" & updateVersionInfo & vbCrLf & vbCrLf & _
                 "Copyright © 1997-2018 Lukas Brenner," & vbCrLf & _
@@ -134,9 +134,9 @@ Public Class Form9
             End If
 
         Else
-            If INISTAb = "02.05.2018" Then
+            If lastUpdate = "02.05.2018" Then
             Else
-                updateVersionInfo = vbCrLf & "Enthält das Update vom " & INISTAb & "."
+                updateVersionInfo = vbCrLf & "Enthält das Update vom " & lastUpdate & "."
             End If
             Me.Label1.Text = "Operation Center x64 Professional" & updateVersionInfo & vbCrLf & vbCrLf & _
                 "Copyright © 1997-2018 Lukas Brenner," & vbCrLf & _
