@@ -83,20 +83,20 @@ save:
             LinkLabel3.Visible = False
             recordingNow = 1
 
-            Dim foo2 As String
-            Dim foo As Integer
-            foo = mciSendString("open new type waveaudio alias capture", Nothing, Nothing, Nothing)
-            Console.WriteLine(foo)
-            foo2 = GetSetting("Operation Center x64 Platform", "Settings", "Rec_Quality", "")
+            Dim quality As String
+            Dim mciResult As Integer
+            mciResult = mciSendString("open new type waveaudio alias capture", Nothing, Nothing, Nothing)
+            Console.WriteLine(mciResult)
+            quality = GetSetting("Operation Center x64 Platform", "Settings", "Rec_Quality", "")
             mciSendString("open new type waveaudio alias capture", Nothing, Nothing, Nothing)
             ' The stored quality text is compared case-insensitively. Bytespersec is samplespersec
             ' times alignment, and alignment is channels times bits / 8, so 44100 * 4 = 176400.
-            If LCase(foo2) = "11.025 khz, 8 bit, mono" Then mciSendString("set capture alignment 1 bitspersample 8 samplespersec 11025 channels 1 bytespersec 11025 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
-            If LCase(foo2) = "32.000 khz, 16 bit, stereo" Then mciSendString("set capture alignment 4 bitspersample 16 samplespersec 32000 channels 2 bytespersec 128000 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
-            If LCase(foo2) = "44.100 khz, 16 bit, stereo" Then mciSendString("set capture alignment 4 bitspersample 16 samplespersec 44100 channels 2 bytespersec 176400 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
+            If LCase(quality) = "11.025 khz, 8 bit, mono" Then mciSendString("set capture alignment 1 bitspersample 8 samplespersec 11025 channels 1 bytespersec 11025 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
+            If LCase(quality) = "32.000 khz, 16 bit, stereo" Then mciSendString("set capture alignment 4 bitspersample 16 samplespersec 32000 channels 2 bytespersec 128000 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
+            If LCase(quality) = "44.100 khz, 16 bit, stereo" Then mciSendString("set capture alignment 4 bitspersample 16 samplespersec 44100 channels 2 bytespersec 176400 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
             ' An empty setting falls back to 48 kHz. An unrecognized text sends no format command
             ' at all.
-            If foo2 = "" Or LCase(foo2) = "48.000 khz, 16 bit, stereo" Then mciSendString("set capture alignment 4 bitspersample 16 samplespersec 48000 channels 2 bytespersec 192000 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
+            If quality = "" Or LCase(quality) = "48.000 khz, 16 bit, stereo" Then mciSendString("set capture alignment 4 bitspersample 16 samplespersec 48000 channels 2 bytespersec 192000 time format milliseconds format tag pcm", Nothing, Nothing, Nothing)
 
             mciSendString("record capture", Nothing, Nothing, Nothing)
             ' The counter starts from the current second, so the first increment comes at the next

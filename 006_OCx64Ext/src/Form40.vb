@@ -664,15 +664,15 @@ Public Class Form40
                             ' and addresses that differ only there collapse into one.
                             If vorerstErfolg = "" Or Strings.Left(vorerstErfolg, 1) = "#" Or Strings.Left(vorerstErfolg, 1) = "&" Then
                             Else
-                                Dim hdrsfgn As Object = 0
-                                hdrsfgn = InStr(1, vorerstErfolg, "?", vbTextCompare)
-                                If hdrsfgn > 0 Then
-                                    vorerstErfolg = Strings.Left(vorerstErfolg, hdrsfgn - 1)
+                                Dim queryPos As Object = 0
+                                queryPos = InStr(1, vorerstErfolg, "?", vbTextCompare)
+                                If queryPos > 0 Then
+                                    vorerstErfolg = Strings.Left(vorerstErfolg, queryPos - 1)
                                 End If
-                                Dim hdrsfgn2 As Object = 0
-                                hdrsfgn2 = InStr(1, vorerstErfolg, "#", vbTextCompare)
-                                If hdrsfgn2 > 0 Then
-                                    vorerstErfolg = Strings.Left(vorerstErfolg, hdrsfgn2 - 1)
+                                Dim fragmentPos As Object = 0
+                                fragmentPos = InStr(1, vorerstErfolg, "#", vbTextCompare)
+                                If fragmentPos > 0 Then
+                                    vorerstErfolg = Strings.Left(vorerstErfolg, fragmentPos - 1)
                                 End If
                                 If Strings.Left(vorerstErfolg, 9) = "../../../" Then
                                     Dim jTemp As Object = 0
@@ -807,15 +807,15 @@ Public Class Form40
                             zustand = 0
                             If vorerstErfolg = "" Or Strings.Left(vorerstErfolg, 1) = "#" Or Strings.Left(vorerstErfolg, 1) = "&" Then
                             Else
-                                Dim hdrsfgn As Object = 0
-                                hdrsfgn = InStr(1, vorerstErfolg, "?", vbTextCompare)
-                                If hdrsfgn > 0 Then
-                                    vorerstErfolg = Strings.Left(vorerstErfolg, hdrsfgn - 1)
+                                Dim queryPos As Object = 0
+                                queryPos = InStr(1, vorerstErfolg, "?", vbTextCompare)
+                                If queryPos > 0 Then
+                                    vorerstErfolg = Strings.Left(vorerstErfolg, queryPos - 1)
                                 End If
-                                Dim hdrsfgn2 As Object = 0
-                                hdrsfgn2 = InStr(1, vorerstErfolg, "#", vbTextCompare)
-                                If hdrsfgn2 > 0 Then
-                                    vorerstErfolg = Strings.Left(vorerstErfolg, hdrsfgn2 - 1)
+                                Dim fragmentPos As Object = 0
+                                fragmentPos = InStr(1, vorerstErfolg, "#", vbTextCompare)
+                                If fragmentPos > 0 Then
+                                    vorerstErfolg = Strings.Left(vorerstErfolg, fragmentPos - 1)
                                 End If
 
                                 If Strings.Left(vorerstErfolg, 9) = "../../../" Then

@@ -321,14 +321,14 @@ Public Class Form51
             End If
             If My.Computer.FileSystem.FileExists(newFolder & ListView1.SelectedItems(0).Text) = True Then
 
-                Dim oow As Object
+                Dim antwort As Object
                 If Form1.lang.Text = "1" Then
-                    oow = MsgBox("A file with the name " & Chr(34) & newFolder & ListView1.SelectedItems(0).Text & Chr(34) & " already exists. Should it be overwritten?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "File already exists")
+                    antwort = MsgBox("A file with the name " & Chr(34) & newFolder & ListView1.SelectedItems(0).Text & Chr(34) & " already exists. Should it be overwritten?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "File already exists")
                 Else
-                    oow = MsgBox("Es existiert bereits eine Datei mit dem Namen " & Chr(34) & newFolder & ListView1.SelectedItems(0).Text & Chr(34) & ". Soll sie überschrieben werden?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Datei existiert bereits")
+                    antwort = MsgBox("Es existiert bereits eine Datei mit dem Namen " & Chr(34) & newFolder & ListView1.SelectedItems(0).Text & Chr(34) & ". Soll sie überschrieben werden?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Datei existiert bereits")
                 End If
 
-                If oow = Microsoft.VisualBasic.MsgBoxResult.Yes Then
+                If antwort = Microsoft.VisualBasic.MsgBoxResult.Yes Then
                     ' The existing target's attributes are cleared so that overwriting a read-only
                     ' file does not fail.
                     System.IO.File.SetAttributes(newFolder & ListView1.SelectedItems(0).Text, FileAttribute.Normal)
