@@ -184,8 +184,7 @@ Partial Public Class Form1
         ' Dunkelgrau (48, 48, 53) gives 50, 50, 55 and 45, 45, 50. Which strip gets which factor
         ' is set line by line, so keep each strip's factor when editing. A channel of 244 or more
         ' would scale to 256 or above, so each scaled channel is capped at 255 before FromArgb.
-        ' The Weiß palette (252) reaches this cap on every
-        ' 1.05 line.
+        ' The Weiß palette (252) reaches this cap on every 1.05 line.
         Mover_Tb.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
         Mover_Lb.BackColor = Color.FromArgb(Math.Min(255, Fix(Form2.backCol3.BackColor.R * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.G * 1.05)), Math.Min(255, Fix(Form2.backCol3.BackColor.B * 1.05)))
         Mover_Rb.BackColor = Color.FromArgb(Fix(Form2.backCol3.BackColor.R * 0.95), Fix(Form2.backCol3.BackColor.G * 0.95), Fix(Form2.backCol3.BackColor.B * 0.95))

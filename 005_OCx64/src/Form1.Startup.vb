@@ -219,8 +219,8 @@ Partial Public Class Form1
         Dim hoehe As Integer
         hoehe = My.Computer.Screen.WorkingArea.Top + My.Computer.Screen.WorkingArea.Height
         ' Stored Window_left and Window_top are absolute, as Me.Left and Me.Top are saved; the
-        ' defaults are offset from the working area's origin. With a
-        ' working area at 0,0 of 1920x1040, breite is 1920 and hoehe is 1040. The defaults then
+        ' defaults are offset from the working area's origin. With a working area at 0,0 of
+        ' 1920x1040, breite is 1920 and hoehe is 1040. The defaults then
         ' give Left 9.6, Top 5.2, Width 1900.8 and Height 1029.6.
         Left = GetSetting("Operation Center x64 Platform", "Settings", "Window_left", My.Computer.Screen.WorkingArea.Left + breite * 0.005)
         Top = GetSetting("Operation Center x64 Platform", "Settings", "Window_top", My.Computer.Screen.WorkingArea.Top + hoehe * 0.005)
