@@ -247,6 +247,19 @@ Public Class JALMETECTests
     End Sub
 
     <Fact>
+    Public Sub Root_of_the_server_pane_lists_the_server_root()
+        ServerFile("a/b/c.txt", 1)
+        Login()
+        Pick(f.ListView2, "a")
+        Ui.CallPrivate(f, "ListView2_DoubleClick", f, EventArgs.Empty)
+        res.Fenster.Text = "2"
+        f.Stammordner()
+        Assert.Equal("/", res.locationServer.Text)
+        Assert.Equal({"a"}, Names(f.ListView2))
+        Assert.Empty(Ui.Seen)
+    End Sub
+
+    <Fact>
     Public Sub Upload_and_download_files_but_no_folders()
         File.WriteAllText(Path.Combine(local, "up.txt"), "hallo")
         Directory.CreateDirectory(Path.Combine(local, "dir"))
@@ -339,6 +352,19 @@ Public Class JALMETECTests
         Ui.CallPrivate(f, "ListView2_AfterLabelEdit", f, edit)
         Assert.True(edit.CancelEdit)
         Assert.Equal({"Die Datei konnte nicht umbenannt werden."}, Ui.Seen)
+    End Sub
+
+    <Fact>
+    Public Sub A_local_folder_whose_new_name_fails_keeps_its_name_and_says_so()
+        Directory.CreateDirectory(Path.Combine(local, "ordner"))
+        f.EinlesenLokal()
+        Dim i = Index(f.ListView1, "ordner")
+        Ui.CallPrivate(f, "ListView1_BeforeLabelEdit", f, New LabelEditEventArgs(i))
+        Dim edit As New LabelEditEventArgs(i, New String("x"c, 300)) ' longer than a name may be
+        Ui.CallPrivate(f, "ListView1_AfterLabelEdit", f, edit)
+        Assert.True(edit.CancelEdit)
+        Assert.Equal({Path.Combine(local, "ordner")}, Directory.GetFileSystemEntries(local))
+        Assert.Equal({"Der Ordner konnte nicht umbenannt werden."}, Ui.Seen)
     End Sub
 
     <Fact>

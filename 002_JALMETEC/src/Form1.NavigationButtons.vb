@@ -184,14 +184,16 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Goes to the root of the drive in the active pane's path.
+    ''' Goes to the root of the active pane: of the drive in the local path, or "/" on the server.
     ''' </summary>
     Sub Stammordner()
         On Error Resume Next
 
         If Form3.Fenster.Text = "2" Then
-            ' Left(…,2) keeps the drive letter and colon, so "D:\Musik\Alt\" becomes "D:\".
-            Form3.locationServer.Text = Microsoft.VisualBasic.Left(Form3.locationServer.Text, 2) & "\"
+            ' "/" is the server root.
+            Form3.locationServer.Text = "/"
+            EinlesenServer()
+            Exit Sub
         Else
             ' Keeps the root of the local path: "C:\Daten\" becomes "C:\", and on Linux "/home/" becomes "/".
             Form3.locationLocal.Text = IO.Path.GetPathRoot(Form3.locationLocal.Text)

@@ -537,9 +537,9 @@ NUL:
             ' judged below only by whether the old path still exists.
             Rename(Form3.locationLocal.Text & labelEditOld, Form3.locationLocal.Text & "___RENAME___TEMP")
             Rename(Form3.locationLocal.Text & "___RENAME___TEMP", Form3.locationLocal.Text & e.Label.ToString)
-            ' A file still under the temporary name means the second step failed, so it is moved
-            ' back to its old name.
-            If My.Computer.FileSystem.FileExists(Form3.locationLocal.Text & "___RENAME___TEMP") Then
+            ' A file or folder still under the temporary name means the second step failed, so it
+            ' is moved back to its old name.
+            If My.Computer.FileSystem.FileExists(Form3.locationLocal.Text & "___RENAME___TEMP") Or My.Computer.FileSystem.DirectoryExists(Form3.locationLocal.Text & "___RENAME___TEMP") Then
                 Rename(Form3.locationLocal.Text & "___RENAME___TEMP", Form3.locationLocal.Text & labelEditOld)
             End If
         End If
