@@ -364,5 +364,13 @@ Public Class LorriBexDialogsTests
         Assert.Equal(archiv, GetSetting(App, "Settings", "ZIP_Pfad", ""))
         Dim zip = FileIO.SpecialDirectories.MyDocuments & "/Operation Center x64 Platform/User/ZIP"
         Assert.Equal({"a.png", "c.jpg"}, Directory.GetFiles(zip).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
+        ' A photo of the same name from another folder, as in a search result, does not replace it.
+        Directory.CreateDirectory(d & "/unter")
+        Photos(d & "/unter", "a.png")
+        F4.Sammelkorb.Items.Add(Kept(d) & "unter\a.png")
+        Wenn(Function() Dialog("In ZIP-Archiv verpacken"),
+             Sub() Dialog("In ZIP-Archiv verpacken").Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick())
+        Logged("OCCmpr.exe", Sub() Ui.CallPrivate(f, "ToolStripButton15_Click", f, EventArgs.Empty))
+        Assert.Equal({"a - Kopie.png", "a.png", "c.jpg"}, Directory.GetFiles(zip).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
     End Sub
 End Class

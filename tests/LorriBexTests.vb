@@ -126,6 +126,20 @@ Public Class LorriBexTests
         ' A folder that is gone falls back to the example images.
         Open(d & "/fehlt")
         Assert.EndsWith("\Operation Center x64 Platform\App\x64\Example Images\", F4.Location.Text)
+        ' With the example images gone too, that folder is shown empty.
+        Directory.Delete(FileIO.SpecialDirectories.MyDocuments & "/Operation Center x64 Platform/App/x64/Example Images")
+        F4.Location.Text = d & "/fehlt"
+        f.EinlesenLokal()
+        Assert.Equal("Dieser Ordner enthält keine Fotos.", f.Label1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub An_unreadable_photo_does_not_get_the_tile_before_it()
+        Photos(d, "a.png")
+        File.WriteAllText(d & "/b.png", "kein Bild")
+        Open(d)
+        Assert.DoesNotContain("40x30", Tip(f.P1))
+        Assert.Equal(New Size(40, 30), f.P0.Image.Size)
     End Sub
 
     <Fact>

@@ -40,7 +40,8 @@ Partial Public Class Form3
             Form4.Location.Text = Form4.Location.Text & "\"
         End If
         ' A missing folder falls back to the example images folder. The stored setting is reset to
-        ' it only when the program was started without arguments.
+        ' it only when the program was started without arguments. If that folder is missing too,
+        ' it is shown empty, so the list still offers the drives, Desktop and Bilder.
         If Not System.IO.Directory.Exists(Form4.Location.Text) Then
             Dim myDoc As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
             If Microsoft.VisualBasic.Right(myDoc, 1) = "\" Then
@@ -51,8 +52,7 @@ Partial Public Class Form3
                 SaveSetting("Operation Center x64 Platform", "Settings", "Photo_Dir", myDoc & "Operation Center x64 Platform\App\x64\Example Images\")
             End If
             Form4.Location.Text = myDoc & "Operation Center x64 Platform\App\x64\Example Images\"
-            EinlesenLokal()
-            Exit Sub
+            If System.IO.Directory.Exists(Form4.Location.Text) Then EinlesenLokal() : Exit Sub
         End If
         ListView1.Visible = False
         lastClickedStatus.Text = ""

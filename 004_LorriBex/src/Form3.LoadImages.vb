@@ -306,12 +306,19 @@ Partial Public Class Form3
 
                 Dim fs As System.IO.FileStream
                 fs = New System.IO.FileStream(Form4.Thumbnails.Text & tempTN, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                Form4.tempField.Image = System.Drawing.Image.FromStream(fs)
+                ' A copy is kept, since the picture read from the stream needs it open as long as it
+                ' lives.
+                Using loaded As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                    Form4.tempField.Image = New Bitmap(loaded)
+                End Using
                 fs.Close()
                 GoTo next_step
             End If
 ' Reached when caching is off or no valid cached thumbnail exists.
 loadImage:
+            ' A photo that cannot be read leaves this blank, not the tile before, which is released
+            ' below in its place.
+            Form4.tempField.Image = Form4.Clear.Image.Clone
             Form4.tempField.Image = Image.FromFile(Strings.Replace(Form4.Dateien.Items.Item(i).ToString, "\", IO.Path.DirectorySeparatorChar))
             Dim prop As Imaging.PropertyItem
             ' PropertyItems is read once, from the photo as loaded, so replacing tempField.Image
@@ -339,6 +346,7 @@ loadImage:
                             Using g As Graphics = Graphics.FromImage(tempImage)
                                 g.DrawImage(Form4.tempField.Image, destPoints)
                             End Using
+                            Form4.tempField.Image.Dispose()
                             Form4.tempField.Image = tempImage
                         End If
                         ' Value 6 is turned 90 degrees clockwise into a bitmap with width and
@@ -355,6 +363,7 @@ loadImage:
                             Using g As Graphics = Graphics.FromImage(tempImage)
                                 g.DrawImage(Form4.tempField.Image, destPoints)
                             End Using
+                            Form4.tempField.Image.Dispose()
                             Form4.tempField.Image = tempImage
                         End If
                         ' Values 8 and 9 are both turned 90 degrees counter-clockwise. 9 is not an
@@ -371,6 +380,7 @@ loadImage:
                             Using g As Graphics = Graphics.FromImage(tempImage)
                                 g.DrawImage(Form4.tempField.Image, destPoints)
                             End Using
+                            Form4.tempField.Image.Dispose()
                             Form4.tempField.Image = tempImage
                         End If
                 End Select
@@ -429,9 +439,11 @@ loadImage:
             FileClose(1)
 
 after_save:
-            ' This must run before tempField.Image is replaced by the thumbnail on the next line,
-            ' or the tooltip would show the thumbnail's size.
+            ' This must run before tempField.Image is replaced by the thumbnail below, or the
+            ' tooltip would show the thumbnail's size.
             tempSize = CStr(Form4.tempField.Image.Width.ToString & "x" & Form4.tempField.Image.Height.ToString)
+            ' The full-size photo is released, so its file and memory are free again.
+            Form4.tempField.Image.Dispose()
             Form4.tempField.Image = thumbIcon
 
 ' Both paths arrive here with tempField.Image holding the finished thumbnail and tempSize holding

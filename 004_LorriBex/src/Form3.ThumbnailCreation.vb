@@ -48,7 +48,11 @@ Partial Public Class Form3
                     ' Reading through a stream that is closed right away keeps the cache file from
                     ' staying locked, as FromFile would.
                     Dim fileStream As New System.IO.FileStream(Form4.Thumbnails.Text & fn_bin, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                    Form4.tempField.Image = System.Drawing.Image.FromStream(fileStream)
+                    ' A copy is kept, since the picture read from the stream needs it open as long
+                    ' as it lives.
+                    Using loaded As System.Drawing.Image = System.Drawing.Image.FromStream(fileStream)
+                        Form4.tempField.Image = New Bitmap(loaded)
+                    End Using
                     fileStream.Close()
                     GoTo weiter
                 Else
@@ -83,6 +87,7 @@ Partial Public Class Form3
                         Using g As Graphics = Graphics.FromImage(myBitmap)
                             g.DrawImage(Form4.tempField.Image, destinationPoints)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = myBitmap
                     End If
                     If Asc(enc.GetString(prop.Value, 0, prop.Len - 1)) = 6 Then
@@ -96,6 +101,7 @@ Partial Public Class Form3
                         Using g As Graphics = Graphics.FromImage(myBitmap)
                             g.DrawImage(Form4.tempField.Image, destinationPoints)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = myBitmap
                     End If
                     If Asc(enc.GetString(prop.Value, 0, prop.Len - 1)) = 8 Or Asc(enc.GetString(prop.Value, 0, prop.Len - 1)) = 9 Then
@@ -109,6 +115,7 @@ Partial Public Class Form3
                         Using g As Graphics = Graphics.FromImage(myBitmap)
                             g.DrawImage(Form4.tempField.Image, destinationPoints)
                         End Using
+                        Form4.tempField.Image.Dispose()
                         Form4.tempField.Image = myBitmap
                     End If
                 End If
@@ -150,6 +157,9 @@ Partial Public Class Form3
 
                 Me.Refresh()
             End If
+            ' The full-size photo is released, so its file and memory are free again.
+            Form4.tempField.Image.Dispose()
+            Form4.tempField.Image = Form4.Clear.Image.Clone
 
 weiter:
 10:

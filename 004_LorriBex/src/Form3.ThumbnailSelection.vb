@@ -229,7 +229,10 @@ rescanloop:
         rotateresult = GetSetting("Operation Center x64 Platform", "Temporary", "Check_Orientation_res", 0)
         LorriBex.Form4.tempField.Image = LorriBex.Form4.Clear.Image.Clone
         Dim fsx As New FileStream(LorriBex.Form4.Dateien.Items(ImageSelected).ToString, FileMode.Open, FileAccess.Read)
-        LorriBex.Form4.tempField.Image = System.Drawing.Image.FromStream(fsx)
+        ' A copy is kept, since the picture read from the stream needs it open as long as it lives.
+        Using loaded As System.Drawing.Image = System.Drawing.Image.FromStream(fsx)
+            LorriBex.Form4.tempField.Image = New Bitmap(loaded)
+        End Using
         fsx.Close()
         noTransform = 1
         If rotateresult = 3 Then
