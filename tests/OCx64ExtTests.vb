@@ -186,6 +186,11 @@ Public Class OCx64ExtTests
             Assert.False(File.Exists(Path.Combine(dst, "fehlt.txt")))
             Assert.Equal({"Mindestens ein Download ist fehlgeschlagen."}, Ui.Seen)
             Assert.Equal(dst & "\", GetSetting("Operation Center x64 Platform", "Temporary", "Download_Pfad"))
+            ' A blank line between two URLs: each status lands in its own URL's row.
+            f.TextBox1.Text = url & "fehlt.txt" & vbCrLf & vbCrLf & url & "eins.txt"
+            f.TextBox2.Text = Ui.TempDir() & "\"
+            Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Assert.Equal({"fehlgeschlagen", "abgeschlossen"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
         Finally
             server.Kill()
         End Try
@@ -220,6 +225,37 @@ Public Class OCx64ExtTests
             Assert.Equal("<html>B</html>", File.ReadAllText(Path.Combine(dst, "b.html")))
             Assert.True(File.Exists(Path.Combine(dst, "a.html")))
             Assert.False(Directory.Exists(Path.Combine(dst, "privat")))
+        Finally
+            server.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Website_keeps_to_each_of_several_robots_rules()
+        Ui.CloseBoxes()
+        Dim site = Ui.TempDir()
+        For Each d In {"geheim", "intern", "z"}
+            Directory.CreateDirectory(Path.Combine(site, d))
+        Next
+        ' Rules with "*" pass the link filter and are judged page by page; the last two have no trailing slash.
+        File.WriteAllText(Path.Combine(site, "robots.txt"), "User-agent: *" & vbLf & "Disallow: /privat/" & vbLf & "Disallow: /*geheim/" & vbLf & "Disallow: /*intern" & vbLf & "Disallow: /alt/b" & vbLf)
+        File.WriteAllText(Path.Combine(site, "index.html"), "<html><a href=""geheim/g.html"">g</a> <a href=""intern/i.html"">i</a> <a href=""z/b.html"">b</a></html>")
+        File.WriteAllText(Path.Combine(site, "geheim", "g.html"), "<html><a href=""/g2.html"">g2</a></html>")
+        File.WriteAllText(Path.Combine(site, "intern", "i.html"), "<html><a href=""/i2.html"">i2</a></html>")
+        File.WriteAllText(Path.Combine(site, "z", "b.html"), "<html><a href=""/c.html"">c</a></html>")
+        Dim url As String = ""
+        Dim server = Serve(site, url)
+        Try
+            Ui.SetReg("Timestamp", "website", "")
+            Forms.Form1.startSwitch("/website")
+            Dim f = Forms.Form40
+            f.TextBox1.Text = url
+            Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
+            Dim found = f.CheckedListBox1.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList()
+            ' Disallowed pages are not read, so their links are not found; /z/b.html is outside /alt/b.
+            Assert.DoesNotContain(url & "g2.html", found)
+            Assert.DoesNotContain(url & "i2.html", found)
+            Assert.Contains(url & "c.html", found)
         Finally
             server.Kill()
         End Try

@@ -347,10 +347,13 @@ Public Class Form16
 
         Dim target As String
         Dim tempErr As Integer = 0
+        ' zeile is the list row of url(zz): a blank slot has no row.
+        Dim zeile As Integer = -1
         For zz = 1 To 10
 
             If url(zz) = "" Then
             Else
+                zeile = zeile + 1
 
                 Dim i1 As Integer
                 target = ""
@@ -365,9 +368,9 @@ Public Class Form16
 5:
 
                 If (Form1.lang.Text = "1") Then
-                    ListView1.Items(zz - 1).SubItems(1).Text = "Download in progress"
+                    ListView1.Items(zeile).SubItems(1).Text = "Download in progress"
                 Else
-                    ListView1.Items(zz - 1).SubItems(1).Text = "Download läuft"
+                    ListView1.Items(zeile).SubItems(1).Text = "Download läuft"
                 End If
 
                 Dim tempSize As Long = 0
@@ -427,9 +430,9 @@ Public Class Form16
                 If Microsoft.VisualBasic.Left(res.StatusCode, 2) = "30" Or Microsoft.VisualBasic.Left(res.StatusCode, 3) = "404" Then
 
                     If (Form1.lang.Text = "1") Then
-                        ListView1.Items(zz - 1).SubItems(1).Text = "failed"
+                        ListView1.Items(zeile).SubItems(1).Text = "failed"
                     Else
-                        ListView1.Items(zz - 1).SubItems(1).Text = "fehlgeschlagen"
+                        ListView1.Items(zeile).SubItems(1).Text = "fehlgeschlagen"
                     End If
 
                     tempErr = 1
@@ -456,9 +459,9 @@ Public Class Form16
 
                     If b = 1 Then
                         If (Form1.lang.Text = "1") Then
-                            ListView1.Items(zz - 1).SubItems(1).Text = "cancelled"
+                            ListView1.Items(zeile).SubItems(1).Text = "cancelled"
                         Else
-                            ListView1.Items(zz - 1).SubItems(1).Text = "abgebrochen"
+                            ListView1.Items(zeile).SubItems(1).Text = "abgebrochen"
                         End If
 
                         GoTo 20
@@ -468,17 +471,17 @@ Public Class Form16
                         If My.Computer.FileSystem.FileExists(TextBox2.Text + target) Then
 
                             If (Form1.lang.Text = "1") Then
-                                ListView1.Items(zz - 1).SubItems(1).Text = "completed"
+                                ListView1.Items(zeile).SubItems(1).Text = "completed"
                             Else
-                                ListView1.Items(zz - 1).SubItems(1).Text = "abgeschlossen"
+                                ListView1.Items(zeile).SubItems(1).Text = "abgeschlossen"
                             End If
 
                         Else
 
                             If (Form1.lang.Text = "1") Then
-                                ListView1.Items(zz - 1).SubItems(1).Text = "failed"
+                                ListView1.Items(zeile).SubItems(1).Text = "failed"
                             Else
-                                ListView1.Items(zz - 1).SubItems(1).Text = "fehlgeschlagen"
+                                ListView1.Items(zeile).SubItems(1).Text = "fehlgeschlagen"
                             End If
 
                             tempErr = 1

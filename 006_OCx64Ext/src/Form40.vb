@@ -516,9 +516,10 @@ Public Class Form40
                     End If
                 End If
             Next
-            If Strings.Right(Domain2, 1) = "/" Then k = 1
+            If Strings.Right(Domain2, 1) = "/" Then k = 1 Else k = 0
             For b2 = 0 To j - 1
                 k5 = 0
+                Array.Clear(arr, 0, arr.Length)
                 ' Each rule segment is cut at every "*" into the pieces arr(0) to arr(k5), so "*"
                 ' stands for any run of characters between them.
                 For b = 1 To Len(arr3(b2))
@@ -542,7 +543,7 @@ Public Class Form40
                         End If
                     Next
                 Else
-                    For x1 = 0 To k5 - 1
+                    For x1 = 0 To k5
                         Dim plus As Object = 0
                         plus = InStr(1, " " + arr2(b2), arr(x1), vbTextCompare)
 
@@ -554,7 +555,7 @@ Public Class Form40
             Next
             If k = 1 Then
             Else
-                b2 = j
+                b2 = j - 1
                 For x1 = 0 To k5
                     Dim plus As Object = 0
                     plus = InStr(1, " " + arr2(b2), arr(x1), vbTextCompare)
