@@ -101,8 +101,10 @@ Public Class OCx64Tests
         Assert.StartsWith("Keine Objekte gefunden, ", f.Status2.Text)
 
         File.WriteAllText(Path.Combine(a, "drei.txt"), "")
+        Directory.SetLastWriteTime(Path.Combine(a, "Ordner"), New DateTime(2020, 1, 1, 13, 5, 0))
         Ui.CallPrivate(f, "NeuEinlesenToolStripMenuItem_Click", f, EventArgs.Empty)
         Assert.Contains("drei.txt", Pane(f.ListView1))
+        Assert.Equal("20200101130500", Item(f.ListView1, "Ordner").SubItems(6).Text) ' a folder's date key, 24-hour clock too
     End Sub
 
     Private Shared ReadOnly Lmb As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
@@ -298,6 +300,22 @@ Public Class OCx64Tests
         Ui.CallPrivate(dlg, "Button1_Click", dlg, EventArgs.Empty)
         Assert.True(File.Exists(Path.Combine(a, "BILD (1).TXT")))
         Assert.Equal("1", GetSetting("Operation Center x64 Platform", "Settings", "Multi_Rename_Option"))
+        Assert.Empty(Ui.Seen)
+    End Sub
+
+    <Fact>
+    Public Sub Batch_rename_tells_when_a_file_could_not_be_renamed()
+        f.ListView1.Handle.ToString()
+        r.Fenster.Text = "1"
+        For Each i As ListViewItem In f.ListView1.Items : i.Selected = i.Text = "eins.txt" Or i.Text = "zwei.csv" : Next
+        File.Delete(Path.Combine(a, "eins.txt")) ' gone since the folder was listed
+        Dim dlg = OCx64.My.MyProject.Forms.Form42
+        dlg.initForm()
+        dlg.RadioButton1.Checked = True
+        dlg.TextBox1.Text = "Bild"
+        Ui.CallPrivate(dlg, "Button1_Click", dlg, EventArgs.Empty)
+        Assert.True(File.Exists(Path.Combine(a, "Bild (2).csv")))
+        Assert.Equal({"Mindestens eine Datei konnte nicht umbenannt werden."}, Ui.Seen)
     End Sub
 
     <Fact>
@@ -314,12 +332,35 @@ Public Class OCx64Tests
         Assert.Equal({"Sie müssen das Feld ""Neuer Dateiname"" ausfüllen, bevor Sie fortfahren können."}, Ui.Seen)
     End Sub
 
+    ''' <summary>Empty stand-ins for those of the 22 program files that are not beside the program here (no build makes OCx64A.exe, few make a manifest).</summary>
+    Private Function StandIns() As List(Of String)
+        Dim names = {"OCx64.exe", "OCx64.exe.manifest", "OCx64A.exe", "OCx64A.exe.manifest", "OCx64Ext.exe", "OCx64Ext.exe.manifest", "OCCmpr.exe", "OCCmpr.exe.manifest", "OCEdit.exe", "OCEdit.exe.manifest", "OCFix.exe", "JALMETEC.exe", "JALMETEC.exe.manifest", "OCHelp.exe", "OCHelp.exe.manifest", "LorriBex.exe", "LorriBex.exe.manifest", "OCPreviewExt.exe", "OCSZ.exe", "OCSZ.exe.manifest", "zip", "OCx64.och"}
+        Dim made = names.Select(Function(n) Path.Combine(My.Application.Info.DirectoryPath, n)).Where(Function(p) Not File.Exists(p)).ToList()
+        For Each p In made : File.WriteAllText(p, "") : Next
+        Return made
+    End Function
+
+    <Fact>
+    Public Sub Self_diagnosis_reports_a_missing_program_file()
+        Ui.SetReg("Settings", "Longer_Timeout", "9")
+        Dim made = StandIns()
+        Try
+            f.updateSelftestValues()
+            File.Delete(made(0))
+            Ui.CallPrivate(f, "SelbstdiagnoseToolStripMenuItem_Click", f, EventArgs.Empty)
+        Finally
+            For Each p In made : File.Delete(p) : Next
+        End Try
+        Assert.Equal({"Es wurden Fehler festgestellt. Um mögliche Fehlfunktionen zu vermeiden, sollten Sie Operation Center umgehend neu installieren."}, Ui.Seen)
+    End Sub
+
     <Fact>
     Public Sub Self_diagnosis_finds_a_changed_program_file()
         Ui.SetReg("Settings", "Longer_Timeout", "9")
         Dim zip = Path.Combine(My.Application.Info.DirectoryPath, "OCx64.och") ' the last of the 22 files
         Dim had = File.Exists(zip)
         If Not had Then File.WriteAllText(zip, "Hilfe")
+        Dim made = StandIns()
         Dim orig = File.ReadAllBytes(zip)
         f.updateSelftestValues() ' as an installed update stores them
         Ui.CallPrivate(f, "SelbstdiagnoseToolStripMenuItem_Click", f, EventArgs.Empty)
@@ -329,6 +370,7 @@ Public Class OCx64Tests
             Ui.CallPrivate(f, "SelbstdiagnoseToolStripMenuItem_Click", f, EventArgs.Empty)
         Finally
             If had Then File.WriteAllBytes(zip, orig) Else File.Delete(zip)
+            For Each p In made : File.Delete(p) : Next
         End Try
         Assert.Equal({"Es wurden Fehler festgestellt. Um mögliche Fehlfunktionen zu vermeiden, sollten Sie Operation Center umgehend neu installieren."}, Ui.Seen)
     End Sub

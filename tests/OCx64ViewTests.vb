@@ -39,6 +39,38 @@ Public Class OCx64ViewTests
     End Sub
 
     <Fact>
+    Public Sub About_box_closes_on_Enter_before_its_fade_in()
+        Dim faded = False
+        OnceShown(Function() OCx64.My.MyProject.Forms.Form9, Sub(x)
+                                                                  Ui.CallPrivate(x, "Timer1_Tick", x, EventArgs.Empty) ' sets up the fade-in
+                                                                  Ui.SetField(x, "t", 0) ' its first step has not run
+                                                                  Ui.CallPrivate(x, "Form9_KeyDown", x, New KeyEventArgs(Keys.Enter))
+                                                                  Ui.Pump(1000)
+                                                                  faded = Not CType(x, OCx64.Form9).Timer3.Enabled
+                                                                  If Not faded Then x.Close() ' the fade would run on for ever
+                                                              End Sub)
+        Ui.CallPrivate(f, "ÜberOperationCenterToolStripMenuItem_Click", f, EventArgs.Empty)
+        Assert.True(faded)
+        Assert.False(OCx64.My.MyProject.Forms.Form9.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub About_box_fades_in_each_time_it_opens()
+        For n = 1 To 2
+            Dim shown = 0.0
+            OnceShown(Function() OCx64.My.MyProject.Forms.Form9, Sub(x)
+                                                                      Ui.Pump(800) ' the fade-in runs first
+                                                                      shown = x.Opacity
+                                                                      Ui.CallPrivate(x, "Form9_KeyDown", x, New KeyEventArgs(Keys.Escape))
+                                                                      Ui.Pump(800)
+                                                                      If CType(x, OCx64.Form9).Timer3.Enabled Then x.Close() ' a fade that cannot end
+                                                                  End Sub)
+            Ui.CallPrivate(f, "ÜberOperationCenterToolStripMenuItem_Click", f, EventArgs.Empty)
+            Assert.Equal(1.0, shown)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub New_chooser_makes_folder_and_ZIP()
         Ui.CallPrivate(f, "NeuToolStripMenuItem1_Click", f, EventArgs.Empty)
         OnceShown(Function() OCx64.My.MyProject.Forms.Form40, Sub(x)

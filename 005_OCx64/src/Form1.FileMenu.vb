@@ -579,8 +579,9 @@ Partial Public Class Form1
         If rs = 1 Then
 
             ' If GetAttr fails, On Error Resume Next skips the assignment, so intA stays 0 and
-            ' every box opens unchecked.
-            intA = GetAttr(newStr)
+            ' every box opens unchecked. Only the four bits the boxes show are kept, so the value is
+            ' always one of the sums tested below.
+            intA = GetAttr(newStr) And (FileAttribute.ReadOnly Or FileAttribute.Hidden Or FileAttribute.System Or FileAttribute.Archive)
 
             Dim rsN, rsA, rsX, rsOpt As Integer
 
@@ -590,9 +591,8 @@ Partial Public Class Form1
             rsOpt = 0
             ' GetAttr returns a sum of attribute bits: ReadOnly 1, Hidden 2, System 4, Directory
             ' 16, Archive 32. ReadOnly maps to rsA, Hidden to rsN, System to rsX and Archive to
-            ' rsOpt. The Directory bit is ignored, so 17 to 23 mirror 1 to 7. For example, 35 = 32
-            ' + 2 + 1 sets rsOpt, rsN and rsA. Any value not listed, such as 48 for an archived
-            ' folder or 128 for a plain file, leaves all four flags at 0.
+            ' rsOpt. The Directory bit is masked off above, so 17 to 23, which mirror 1 to 7, do
+            ' not occur. For example, 35 = 32 + 2 + 1 sets rsOpt, rsN and rsA.
             If intA = 1 Then
                 rsA = 1
             End If

@@ -181,6 +181,14 @@ Public Class Form42
                     SaveSetting("Operation Center x64 Platform", "Settings", "Multi_Rename_Option", 1)
                 End If
             End If
+            ' Resume Next keeps a failed rename's error in Err, so one message covers all files.
+            If Err.Number <> 0 Then
+                If Form2.lang.Text = "1" Then
+                    MsgBox("At least one file could not be renamed.", MsgBoxStyle.Critical, Me.Text)
+                Else
+                    MsgBox("Mindestens eine Datei konnte nicht umbenannt werden.", MsgBoxStyle.Critical, Me.Text)
+                End If
+            End If
         End If
 30:
         ' The pane is reloaded only after a rename ran here. If Form29 was shown, abortIndv

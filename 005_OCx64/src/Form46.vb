@@ -68,7 +68,10 @@ Public Class Form46
             Next
             Dim val As String = GetSetting("Operation Center x64 Platform", "Selfdiag", "Val_" & i.ToString, 0)
             Dim val2 As String = val.ToString
+            Err.Clear()
             If val2 = (FileLen(My.Application.Info.DirectoryPath & "\" & daten(i)) + (vgl * 7)).ToString Then
+                ' A missing file makes FileLen fail, and Resume Next goes on here.
+                If Err.Number <> 0 Then fehler = 1
             Else
                 ' fehler is never reset, so the loop keeps checking every file and one mismatch is
                 ' enough to report an error.

@@ -25,6 +25,8 @@ Public Class Form9
     Public Sub initForm()
         On Error Resume Next
         resInitDone = 0
+        ' Forgetting the size drawn last makes resizing start Timer1, so each showing fades in.
+        resWatcher = ""
         If Form2.lang.Text = "1" Then
             Me.Text = "About Operation Center"
         End If
@@ -269,8 +271,9 @@ Public Class Form9
             t2 = 1
         End If
         Form55.Opacity = t2
-        ' Only at 0 is the form closed, and the agreement opened if the link started the fade.
-        If t = 0 Then
+        ' Only at 0 is the form closed, and the agreement opened if the link started the fade. A
+        ' fade begun before the first fade-in step starts at 0 and ends below it.
+        If t <= 0 Then
             Me.Timer3.Enabled = False
             If linkClicked = 1 Then
                 Me.Cursor = Cursors.WaitCursor
