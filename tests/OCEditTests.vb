@@ -172,6 +172,19 @@ Public Class OCEditTests
         Assert.Equal(1, GetField(f, "changed"))
         ' What was saved opens again as it was, umlauts and ß kept.
         Assert.Equal("Grüße aus Köln", Editor(txt2).RichTextBox1.Text)
+
+        ' A save or save as that fails (the file is locked) says so and leaves the document as it is, unsaved.
+        f = Editor(txt)
+        f.RichTextBox1.Text = "neu"
+        SetField(f, "isRichtext", 1)
+        Using File.Open(txt, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Answering(Sub() Ui.CallPrivate(f, "SpeichernToolStripMenuItem1_Click", f, EventArgs.Empty), "No", "OK")
+            Assert.Equal("neu", f.RichTextBox1.Text)
+            Assert.Equal(1, GetField(f, "changed"))
+            f.SaveFileDialog1.OverwritePrompt = False
+            Answering(Sub() f.speichernUnter(), "|" & txt, "OK")
+            Assert.Equal(1, GetField(f, "changed"))
+        End Using
     End Sub
 
     <Fact>
@@ -242,6 +255,10 @@ Public Class OCEditTests
         Assert.Equal(0, f.RichTextBox1.SelectionStart)
         Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty)
         Assert.Equal(12, f.RichTextBox1.SelectionStart)
+        Assert.Equal(5, f.RichTextBox1.SelectionLength)
+        ' A match right at the caret is found.
+        f.RichTextBox1.Select(12, 0)
+        Ui.CallPrivate(f, "Button1_Click", f, EventArgs.Empty)
         Assert.Equal(5, f.RichTextBox1.SelectionLength)
         Ui.CallPrivate(f, "Button7_Click", f, EventArgs.Empty)
         Ui.Pump(300)
@@ -363,6 +380,16 @@ Public Class OCEditTests
         f = Editor(csv)
         Assert.Equal("a", f.DataGridView1(0, 0).Value)
         Assert.Equal("y", f.DataGridView1(1, 1).Value)
+
+        ' A save or save as that fails (the file is locked) says so and leaves the table unsaved.
+        Ui.CallPrivate(f, "LöschenToolStripMenuItem1_Click", f, EventArgs.Empty)
+        Using File.Open(csv, FileMode.Open, FileAccess.Read, FileShare.None)
+            Answering(Sub() Ui.CallPrivate(f, "SpeichernToolStripMenuItem1_Click", f, EventArgs.Empty), "OK")
+            Assert.Equal(1, GetField(f, "changed"))
+            f.SaveFileDialog1.OverwritePrompt = False
+            Answering(Sub() f.saveCSVas(), "|" & csv, "OK")
+            Assert.Equal(1, GetField(f, "changed"))
+        End Using
     End Sub
 
     <Fact>

@@ -24,6 +24,9 @@ Partial Public Class Form2
         Me.Cursor = Cursors.WaitCursor
         Call saveCSV(SaveFileDialog1.FileName)
         Me.Cursor = Cursors.Arrow
+        ' saveCSV resets changed only when the save worked, so a changed table that failed to save
+        ' keeps its name and title.
+        If changed = 1 Then Exit Sub
         dateiName = SaveFileDialog1.FileName
 
         If Form3.lang.Text = "1" Then
@@ -55,7 +58,8 @@ Partial Public Class Form2
         hideMenus()
 
         ' loadCSV uses the same fixed file number 1, so the two must not have a file open at the
-        ' same time.
+        ' same time. Err is cleared first so the check below reflects the save alone.
+        Err.Clear()
         FileOpen(1, dn, OpenMode.Output)
 
         Dim line As String
@@ -87,6 +91,15 @@ Partial Public Class Form2
 10:
         Next Row
         FileClose(1)
+        ' A failed save is reported and leaves the changed mark as it was.
+        If Err.Number > 0 Then
+            If Form3.lang.Text = "1" Then
+                MsgBox("An error occurred while saving. Please save this file in a different location to avoid data loss.", MsgBoxStyle.Critical, "Save")
+            Else
+                MsgBox("Beim Speichern trat ein Fehler auf. Bitte speichern Sie diese Datei an einem anderen Ort, um Datenverlust zu vermeiden.", MsgBoxStyle.Critical, "Speichern")
+            End If
+            Exit Sub
+        End If
         changed = 0
         Call updateStatus()
     End Sub
@@ -170,10 +183,10 @@ Partial Public Class Form2
                 x = 1
             End If
 
-            ' When the user chose to drop the formatting, the file is read back as plain text so
-            ' the box shows what was actually stored. The selection is saved before LoadFile and
-            ' restored afterwards.
-            If positionIsNeeded = 1 Then
+            ' When the user chose to drop the formatting and the save worked, the file is read back
+            ' as plain text so the box shows what was actually stored. The selection is saved
+            ' before LoadFile and restored afterwards.
+            If positionIsNeeded = 1 And x = 0 Then
                 Dim selStart As Integer
                 Dim selLength As Integer
 
@@ -186,7 +199,8 @@ Partial Public Class Form2
                 RichTextBox1.SelectionLength = selLength
             End If
 
-            changed = 0
+            ' A failed save leaves the document marked changed, so closing still asks.
+            If x = 0 Then changed = 0
 
             Call updateStatus()
             Me.Cursor = Cursors.Arrow

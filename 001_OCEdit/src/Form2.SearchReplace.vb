@@ -122,6 +122,8 @@ Partial Public Class Form2
 
         If RichTextBox1.SelectionStart + RichTextBox1.SelectionLength = 0 Then
             n = 0
+        ElseIf RichTextBox1.SelectionLength = 0 Then
+            n = RichTextBox1.SelectionStart + 1
         Else
             ' InStr counts from 1, so SelectionStart + 1 is the first character of the current
             ' selection, and + 2 starts one past it. This keeps the same match from being found
@@ -518,7 +520,8 @@ Partial Public Class Form2
                 End If
             End If
             Cursor = Cursors.Arrow
-            changed = 0
+            ' A failed save leaves the document marked changed, so closing still asks.
+            If stat = 0 Then changed = 0
         End If
         updateStatus()
 
