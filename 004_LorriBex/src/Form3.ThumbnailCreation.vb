@@ -71,6 +71,9 @@ Partial Public Class Form3
             End If
 5:
             enc = System.Text.Encoding.Default
+            ' A photo that cannot be read leaves this blank, not the picture before, which may be
+            ' a tile's and is released below in its place.
+            Form4.tempField.Image = Form4.Clear.Image.Clone
             Form4.tempField.Image = System.Drawing.Bitmap.FromFile(Strings.Replace(Form4.Dateien.Items(i).ToString, "\", IO.Path.DirectorySeparatorChar))
             ' Tag 0x112 is the EXIF Orientation tag. Asc takes the first byte of its value, and
             ' the image is turned upright before scaling.
