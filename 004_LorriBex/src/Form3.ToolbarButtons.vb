@@ -59,8 +59,7 @@ Partial Public Class Form3
 
             Dim ErrNum As Integer = 0
 
-            Dim Newdir, ext, stamm As String
-            Dim n As Integer
+            Dim Newdir As String
 
             For i As Integer = 0 To Form4.Sammelkorb_work.Items.Count - 1
                 ' Dir returns only the file name, which places the copy directly in the ZIP
@@ -69,17 +68,7 @@ Partial Public Class Form3
                 Newdir = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Operation Center x64 Platform\User\ZIP\" & Dir(Form4.Sammelkorb_work.Items(i).ToString, FileAttribute.ReadOnly Or FileAttribute.Hidden Or FileAttribute.System)
                 ' A name already copied, from another folder of the basket, is named as duplicating
                 ' names it: "a.jpg" becomes "a - Kopie.jpg", then "a - Kopie (2).jpg" and so on.
-                If File.Exists(Newdir) Then
-                    ext = Mid(Newdir, InStrRev(Newdir, "."))
-                    stamm = Strings.Left(Newdir, Len(Newdir) - Len(ext)) & " - Kopie"
-                    If Form4.lang.Text = "1" Then stamm = Strings.Left(Newdir, Len(Newdir) - Len(ext)) & " - Copy"
-                    Newdir = stamm & ext
-                    n = 1
-                    Do While File.Exists(Newdir)
-                        n = n + 1
-                        Newdir = stamm & " (" & n & ")" & ext
-                    Loop
-                End If
+                If File.Exists(Newdir) Then Newdir = Form15.Kopiename(Newdir)
 
                 ' Newdir names no file by now, so this call errors and is skipped.
                 File.SetAttributes(Newdir, FileAttribute.Normal)
