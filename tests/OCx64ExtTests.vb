@@ -203,8 +203,11 @@ Public Class OCx64ExtTests
         If Directory.Exists(WorkDir) Then Directory.Delete(WorkDir, True) ' as on a fresh home
         Directory.CreateDirectory(Path.Combine(site, "privat"))
         File.WriteAllText(Path.Combine(site, "robots.txt"), "User-agent: *" & vbLf & "Disallow: /privat/" & vbLf)
-        File.WriteAllText(Path.Combine(site, "index.html"), "<html><a href=""privat/x.html"">x</a> <a href=""a.html"">a</a></html>")
-        File.WriteAllText(Path.Combine(site, "a.html"), "<html><a href=""b.html"">b</a></html>")
+        Directory.CreateDirectory(Path.Combine(site, "unter"))
+        ' neu/fehlt.html does not exist; unter/ is a folder link from a page that is not a folder.
+        File.WriteAllText(Path.Combine(site, "index.html"), "<html><a href=""privat/x.html"">x</a> <a href=""a.html"">a</a> <a href=""neu/fehlt.html"">n</a></html>")
+        File.WriteAllText(Path.Combine(site, "a.html"), "<html><a href=""b.html"">b</a> <a href=""unter/"">u</a></html>")
+        File.WriteAllText(Path.Combine(site, "unter", "index.html"), "<html>U</html>")
         File.WriteAllText(Path.Combine(site, "b.html"), "<html>B</html>")
         File.WriteAllText(Path.Combine(site, "privat", "x.html"), "<html>X</html>")
         Dim url As String = ""
@@ -217,14 +220,15 @@ Public Class OCx64ExtTests
             Assert.Equal(FileIO.SpecialDirectories.MyDocuments & "\Downloads\", f.TextBox2.Text) ' the default target, a full path
             f.TextBox1.Text = url
             Ui.CallPrivate(f, "LinkLabel3_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
-            ' The disallowed page is neither read nor listed.
-            Assert.Equal({url & "a.html", url & "b.html"}, f.CheckedListBox1.Items.Cast(Of Object).Select(Function(o) o.ToString))
-            Assert.Equal({url, url & "a.html", url & "b.html"}, Forms.Form41.listDone.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            ' The disallowed page is neither read nor listed; the missing one adds no links.
+            Assert.Equal({url & "a.html", url & "neu/fehlt.html", url & "b.html", url & "unter/"}, f.CheckedListBox1.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            Assert.Equal({url, url & "a.html", url & "neu/fehlt.html", url & "b.html", url & "unter/"}, Forms.Form41.listDone.Items.Cast(Of Object).Select(Function(o) o.ToString))
             f.TextBox2.Text = dst & "\"
             Ui.CallPrivate(f, "LinkLabel4_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing, MouseButtons.Left))
             Assert.Equal("<html>B</html>", File.ReadAllText(Path.Combine(dst, "b.html")))
             Assert.True(File.Exists(Path.Combine(dst, "a.html")))
             Assert.False(Directory.Exists(Path.Combine(dst, "privat")))
+            Assert.Equal("<html>U</html>", File.ReadAllText(Path.Combine(dst, "unter", "index.html")))
         Finally
             server.Kill()
         End Try

@@ -599,6 +599,8 @@ Public Class Form40
         File.SetAttributes(WorkDir + "~website.tmp", 0)
         My.Computer.FileSystem.DeleteFile(WorkDir + "~website.tmp")
         My.Computer.Network.DownloadFile(adr, WorkDir + "~website.tmp", "", "", False, dwnl_timeout, True)
+        ' A page that could not be loaded is read as empty, not as the page before it.
+        Form41.RichTextBox1.Text = ""
         Form41.RichTextBox1.LoadFile(WorkDir + "~website.tmp", RichTextBoxStreamType.PlainText)
         File.SetAttributes(WorkDir + "~website.tmp", 0)
         My.Computer.FileSystem.DeleteFile(WorkDir + "~website.tmp")
@@ -739,7 +741,7 @@ Public Class Form40
                                 If Strings.LCase(Strings.Left(vorerstErfolg, 7)) = "http://" Or Strings.LCase(Strings.Left(vorerstErfolg, 8)) = "https://" Or Strings.LCase(Strings.Left(vorerstErfolg, 6)) = "ftp://" Then
                                 Else
                                     Dim tempStr As String = ""
-                                    If Strings.Right(vorerstErfolg, 1) = "/" Then
+                                    If Strings.Right(adr, 1) = "/" Then
                                         tempStr = Strings.Left(adr, Len(adr) - 1)
                                     Else
                                         For xTemp = Len(adr) To 1 Step -1
@@ -881,7 +883,7 @@ Public Class Form40
                                 If Strings.LCase(Strings.Left(vorerstErfolg, 7)) = "http://" Or Strings.LCase(Strings.Left(vorerstErfolg, 8)) = "https://" Or Strings.LCase(Strings.Left(vorerstErfolg, 6)) = "ftp://" Then
                                 Else
                                     Dim tempStr As String = ""
-                                    If Strings.Right(vorerstErfolg, 1) = "/" Then
+                                    If Strings.Right(adr, 1) = "/" Then
                                         tempStr = Strings.Left(adr, Len(adr) - 1)
                                     Else
                                         For xTemp = Len(adr) To 1 Step -1
