@@ -200,7 +200,7 @@ Public Class LorriBexDialogsTests
                     Try
                         Do
                             Dim c = server.GetContext()
-                            c.Response.OutputStream.Write(png, 0, png.Length)
+                            If c.Request.Url.AbsolutePath = "/fehlt.jpg" Then c.Response.StatusCode = 404 Else c.Response.OutputStream.Write(png, 0, png.Length)
                             c.Response.Close()
                         Loop
                     Catch
@@ -214,7 +214,7 @@ Public Class LorriBexDialogsTests
             Wenn(Function() LorriBex.My.MyProject.Forms.Form2,
                  Sub()
                      Dim f2 = LorriBex.My.MyProject.Forms.Form2
-                     For Each u In {"bild.jpg", "b2.jpeg?w=2", "nein.jpg"}
+                     For Each u In {"bild.jpg", "b2.jpeg?w=2", "nein.jpg", "fehlt.jpg"}
                          f2.TextBox1.Text = "http://127.0.0.1:" & port & "/" & u
                          Klick(f2, "Button3_Click")
                      Next
@@ -222,8 +222,10 @@ Public Class LorriBexDialogsTests
                      f2.TextBox3.Text = "Web_"
                      Klick(f2, "Button1_Click")
                  End Sub)
+            Ui.CloseBoxes()
             Ui.CallPrivate(f, "ToolStripButton11_Click", f, EventArgs.Empty)
         End Using
+        Assert.Equal({"Es trat ein Fehler auf."}, Ui.Seen) ' the missing photo
         Assert.Equal({"Urlaub_00001.jpg", "Web_00001.jpg", "Web_00002.jpeg"}, Directory.GetFiles(d).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x).ToArray())
         Assert.Equal(png, File.ReadAllBytes(d & "/Web_00002.jpeg"))
     End Sub

@@ -391,7 +391,11 @@ Public Class Form12
                     server_timeout = 20000
                 End If
 
+                Err.Clear()
                 My.Computer.Network.DownloadFile(Form2.CheckedListBox1.CheckedItems.Item(i).ToString, Form2.TextBox2.Text & Form2.TextBox3.Text & Format(Index_neu, "00000") & "." & ext, "", "", False, server_timeout, True)
+                If Err.Number > 0 Then
+                    fehler = 1
+                End If
                 ' Cancel is only seen between files, never during a download.
                 System.Windows.Forms.Application.DoEvents()
                 If abbruch = 1 Then
@@ -407,6 +411,13 @@ Public Class Form12
                     MsgBox("Abbruch durch Nutzer.", 16, Me.Text)
                 End If
 
+            End If
+            If fehler = 1 Then
+                If Form4.lang.Text = "1" Then
+                    MsgBox("An error occurred.", 16, Me.Text)
+                Else
+                    MsgBox("Es trat ein Fehler auf.", 16, Me.Text)
+                End If
             End If
             Form4.Location.Text = Form2.TextBox2.Text
             Form3.EinlesenLokal()
