@@ -229,6 +229,7 @@ Public Class OCx64ExtTests
             Assert.True(File.Exists(Path.Combine(dst, "a.html")))
             Assert.False(Directory.Exists(Path.Combine(dst, "privat")))
             Assert.Equal("<html>U</html>", File.ReadAllText(Path.Combine(dst, "unter", "index.html")))
+            Assert.Equal({"Mindestens ein Download ist fehlgeschlagen."}, Ui.Seen) ' neu/fehlt.html
         Finally
             server.Kill()
         End Try

@@ -977,6 +977,7 @@ Public Class Form40
             Exit Sub
         End If
         Dim zaehlerImOrdner As Integer = 0
+        Dim tempErr As Integer = 0
         ' The scan stops at the first entry other than "." and "..", so zaehlerImOrdner is 1
         ' exactly when the folder is not empty.
         Dim zaehlerImOrdnerName As String = Dir(pfad2 + "*.*", vbHidden + vbReadOnly + vbSystem + vbDirectory)
@@ -1037,7 +1038,11 @@ Public Class Form40
             ' Only when the folder had content: attributes are cleared first so that an existing
             ' read-only file can be overwritten.
             If zaehlerImOrdner = 1 Then File.SetAttributes(TextBox2.Text + target, 0)
+            Err.Clear()
             My.Computer.Network.DownloadFile(CheckedListBox1.CheckedItems(i).ToString, TextBox2.Text + target, "", "", False, dwnl_timeout, True)
+            If Err.Number > 0 Then
+                tempErr = 1
+            End If
             ProgressBar2.Value = i
             My.Application.DoEvents()
             If abbruch = 2 Then
@@ -1067,7 +1072,16 @@ Public Class Form40
         ProgressBar2.Value = ProgressBar2.Maximum
         Me.AcceptButton = Nothing
         Me.CancelButton = Button1
-        Form1.extSignalAuswertung(1)
+        If tempErr <> 0 Then
+            Form1.extSignalAuswertung(0)
+            If Form1.lang.Text = "1" Then
+                MsgBox("At least one download failed.", MsgBoxStyle.Critical, Me.Text)
+            Else
+                MsgBox("Mindestens ein Download ist fehlgeschlagen.", MsgBoxStyle.Critical, Me.Text)
+            End If
+        Else
+            Form1.extSignalAuswertung(1)
+        End If
     End Sub
 
     ''' <summary>
